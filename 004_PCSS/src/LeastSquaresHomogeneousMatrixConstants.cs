@@ -1,0 +1,9 @@
+namespace PCSS {
+public enum LeastSquaresHomogeneousMatrixConstants {
+        
+        cslshmRightHanded,
+        
+        cslshmLeftHanded,
+    }
+
+}

@@ -1,0 +1,7 @@
+namespace PClient
+{
+    using System.Runtime.InteropServices;
+
+    [ComVisible(false)]
+    public delegate void DGMConnectionsEvents_AfterDeleteEventHandler([MarshalAs(UnmanagedType.IDispatch), In] object pConnection, [In] bool canceled);
+}

@@ -1,0 +1,7 @@
+namespace PClient
+{
+    using System.Runtime.InteropServices;
+
+    [ComVisible(false)]
+    public delegate void DGMConnectionsEvents_BeforeConnectEventHandler([MarshalAs(UnmanagedType.IDispatch), In] object pConnection, out bool cancel);
+}

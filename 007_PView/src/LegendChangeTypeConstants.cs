@@ -1,0 +1,10 @@
+namespace PView
+{
+	public enum LegendChangeTypeConstants
+	{
+		gmlctAll = 1,
+		gmlctPropertySet,
+		gmlctName,
+		gmlctRefresh
+	}
+}

@@ -1,0 +1,9 @@
+namespace PView
+{
+	public enum LegendEntriesAccessConstants
+	{
+		gmlesaReadWrite = 1,
+		gmlesaReadOnly,
+		gmlesaRestricted
+	}
+}

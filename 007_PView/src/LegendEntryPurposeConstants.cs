@@ -1,0 +1,9 @@
+namespace PView
+{
+	public enum LegendEntryPurposeConstants
+	{
+		gmlePurposeRender = 1,
+		gmlePurposeGUI,
+		gmlePurposeAll
+	}
+}

@@ -1,0 +1,11 @@
+namespace PView
+{
+	public enum LegendEntryStatusConstants
+	{
+		gmlEntryDataLoaded = 1,
+		gmlEntryDataNotLoaded,
+		gmlEntryRecordsetClosed,
+		gmlEntryInvalid,
+		gmlEntryValid
+	}
+}

@@ -1,0 +1,8 @@
+namespace PView
+{
+	public enum LegendEntryStyleScalingConstants
+	{
+		gmleStyleScalingPaper = 1,
+		gmleStyleScalingView = 3
+	}
+}

@@ -1,0 +1,7 @@
+namespace PView
+{
+    public enum UniqueValueClassificationTechniqueConstants
+    {
+        gmtcsClassifyByDataValues = 1
+    }
+}

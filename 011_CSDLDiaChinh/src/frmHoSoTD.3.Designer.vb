@@ -1,0 +1,4 @@
+Partial Class frmHoSoTD
+    Inherits System.Windows.Forms.Form
+
+End Class
