@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 
-namespace PDBPipe
+namespace GDO
 {
 	/// <summary>
 	/// GDatabase Interface

@@ -2,7 +2,7 @@ using System;
 using System.Reflection;
 using System.Runtime.InteropServices;
 
-namespace PDBPipe
+namespace GDO
 {
 	/// <summary>
 	/// GError Interface

@@ -1,7 +1,7 @@
 using System.Runtime.InteropServices;
 using System;
 
-namespace PDBPipe
+namespace GDO
 {
 	/// <summary>
 	/// GErrors Interface

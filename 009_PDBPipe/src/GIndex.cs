@@ -2,7 +2,7 @@ using System.Reflection;
 using System.Runtime.InteropServices;
 using System;
 
-namespace PDBPipe
+namespace GDO
 {
 	/// <summary>
 	/// GIndex Interface

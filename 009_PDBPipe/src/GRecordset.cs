@@ -3,7 +3,7 @@ using System.Reflection;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
-namespace PDBPipe
+namespace GDO
 {
 	[Guid("BCBD18C0-72D2-11CF-8357-08003601E5F9")]
 	[DefaultMember("GFields")]

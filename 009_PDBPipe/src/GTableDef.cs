@@ -3,7 +3,7 @@ using System.Reflection;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
-namespace PDBPipe
+namespace GDO
 {
 	[DefaultMember("GFields")]
 	[Guid("9C76DF90-76A1-11CF-8357-08003601E5F9")]

@@ -3,7 +3,7 @@ using System.Collections;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
-namespace PDBPipe
+namespace GDO
 {
 	[Guid("E81F5E20-7126-11CF-8357-08003601E5F9")]
 	[ComImport, TypeLibType(4304)]
