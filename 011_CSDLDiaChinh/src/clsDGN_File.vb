@@ -466,6 +466,21 @@ Partial Public Class clsDGN_File
         insertFieldsData = rvAddDisName
     End Function
 #End Region
+
+    ''' <summary>
+    ''' Places the "2" of "m2" as a half-height raised text after the "m", in the element's own style.
+    ''' </summary>
+    Private Sub XuLy_m2(ByVal objTextElement As MicroStationDGN.TextElement)
+        Dim R As MicroStationDGN.Range3d = objTextElement.Range
+        Dim P As MicroStationDGN.Point3d
+        P.X = R.Low.X + (R.High.X - R.Low.X) * (objTextElement.Text.IndexOf("m2") + 1) / objTextElement.Text.Length
+        P.Y = R.High.Y
+        Dim Mu2 As MicroStationDGN.TextElement = objMSApp.CreateTextElement1(objTextElement, "2", P, objMSApp.Matrix3dFromAxisAndRotationAngle(2, 0))
+        Mu2.TextStyle.Height = (R.High.Y - R.Low.Y) / 2
+        Mu2.TextStyle.Width = (R.High.Y - R.Low.Y) / 2
+        objMSApp.ActiveModelReference.AddElement(Mu2)
+        Mu2.Redraw()
+    End Sub
 #End Region
 
 End Class

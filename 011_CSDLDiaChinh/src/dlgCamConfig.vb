@@ -102,6 +102,17 @@ Public Class dlgCamConfig
         RemoveHandler FormClosing, AddressOf FormClosing_Handler
         MyBase.Close()
     End Sub
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SelectedCamera = Devices.VideoInputDevices(cmbCamera.SelectedIndex)
+        Dim KT As KT_Anh = cmbImgSize.SelectedItem
+        ImgSize = New System.Drawing.Size(KT.Width, KT.Height)
+        KieuXoay = cmbGocXoay.SelectedIndex
+        Registry.SetValue("HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\", "Camera_Device", cmbCamera.SelectedIndex)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\", "Camera_ImageSize", cmbImgSize.SelectedIndex)
+        Registry.SetValue("HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\", "Camera_Rotation", cmbGocXoay.SelectedIndex)
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         'user canceled
         Me.DialogResult = DialogResult.Cancel

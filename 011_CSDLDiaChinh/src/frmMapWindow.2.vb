@@ -96,6 +96,35 @@ Partial Public Class frmMapWindow
         End Try
     End Sub
     ''' <summary>
+    ''' Starts splitting parcel ThuaID: its geometry, numbers and area become the split's original,
+    ''' drawn with its vertices, and the split panel opens.
+    ''' </summary>
+    Private Sub EM_ChiaTach_Thua(ByVal ThuaID As Integer, ByVal BookMark As Object, ByVal byLine As Boolean)
+        Try
+            objRanhThuaRS.FindFirst("ID=" & ThuaID.ToString)
+            If objRanhThuaRS.NoMatch Then Exit Sub
+            OUT_TDGoc_ID = ThuaID
+            OUT_TDGoc_BookMark = BookMark
+            OUT_TDGoc_SoTo = FVal(objRanhThuaRS.Fields("SO_BDDC"), 0)
+            OUT_TDGoc_SoThua = FVal(objRanhThuaRS.Fields("SO_THUA"), 0)
+            objStorage_Service.StorageToGeometry(objRanhThuaRS.Fields(TD_GEOMETRY_FN).Value, OUT_TDGoc_Geo)
+            TDGoc_Area = GeometryArea(OUT_TDGoc_Geo)
+            objTD_Centroid = getCentroid(OUT_TDGoc_Geo)
+            MapView1.MapViewSelectedObjects.Clear()
+            EM_Initvalue(byLine)
+            objTDGoc_DisplaySvc.AppendGeometry(OUT_TDGoc_Geo, objTD_Boundary_Style)
+            Dim i As Integer
+            For i = 1 To OUT_TDGoc_Geo.Points.Count
+                Dim Vertex As New PBasic.PointGeometry
+                Vertex.Origin = OUT_TDGoc_Geo.Points.Item(i)
+                objTDGoc_DisplaySvc.AppendGeometry(Vertex, objTD_Vertex_Style)
+            Next
+            MapView1.Focus()
+        Catch ex As Exception
+            ExceptionHandler(ex, False)
+        End Try
+    End Sub
+    ''' <summary>
     ''' Each service is emptied before it is released so its geometries leave the map. If a service
     ''' is already Nothing, the exception goes to the handler and the steps after it are skipped.
     ''' </summary>

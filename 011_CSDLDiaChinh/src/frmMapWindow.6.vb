@@ -77,6 +77,60 @@ Partial Public Class frmMapWindow
             EM_ClearValue()
         End If
     End Sub
+    ''' <summary>
+    ''' Merges the selected parcels into one and shows it with its area. The list names the parcels
+    ''' whose information the merged parcel may keep. Parcels that do not merge into one piece (not
+    ''' adjacent) are refused.
+    ''' </summary>
+    Private Sub Gop_Thua_Dat()
+        Try
+            Dim i As Integer
+            Dim Geos(MapView1.MapViewSelectedObjects.Count - 1) As Object
+            cmbGopThua_DS.Items.Clear()
+            For i = 1 To MapView1.MapViewSelectedObjects.Count
+                With MapView1.MapViewSelectedObjects.Item(i).Recordset
+                    objStorage_Service.StorageToGeometry(.GFields(TD_GEOMETRY_FN).Value, Geos(i - 1))
+                    cmbGopThua_DS.Items.Add(New clsThuaData(FVal(.GFields("SO_BDDC"), -1), FVal(.GFields("SO_THUA"), -1), _
+                        FVal(.GFields("TEN_CHU")), Not IsDBNull(.GFields("ID_HS_THUADAT").Value), FVal(.GFields("ID"), -1)))
+                End With
+            Next
+            OUT_TDGOP_Geometry = GetMergeredGeometry(Geos)
+            If OUT_TDGOP_Geometry Is Nothing Then
+                MsgBox("Các thửa đất được chọn không liền kề nhau, không thể gộp.", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            OUT_TDGOP_Area = GeometryArea(OUT_TDGOP_Geometry)
+            txtGop_Area.Text = OUT_TDGOP_Area.ToString("#,##0.0")
+            DisplayThuaGop(OUT_TDGOP_Geometry)
+            MapFunct = MAPFUNC_MERGE
+            GrpBoxGopThua.Visible = True
+            cmbGopThua_DS.SelectedIndex = 0
+        Catch ex As Exception
+            ExceptionHandler(ex, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the attribute form on the one selected object; its "KKĐK" button goes on to the
+    ''' dossier form. The map is reloaded afterwards.
+    ''' </summary>
+    Private Sub Edit_ThuocTinh_TD()
+        Try
+            Dim frm As New frmThuocTinhTD
+            frm.objThuaDat_RS = MapView1.MapViewSelectedObjects.Item(1).Recordset
+            frm.ShowDialog(Me)
+            Dim CallKKDK As Boolean = frm.CallKKDK
+            frm.Dispose()
+            If CallKKDK Then
+                Nhap_HS_KKDK()
+            Else
+                ReloadMapData(True)
+            End If
+        Catch ex As Exception
+            ExceptionHandler(ex, False)
+        End Try
+    End Sub
+
     Private Sub DisplayThuaGop(ByVal objGeometry As Object)
         Try
 

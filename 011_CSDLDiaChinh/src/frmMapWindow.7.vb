@@ -72,6 +72,34 @@ Partial Public Class frmMapWindow
             ExceptionHandler(ex, False)
         End Try
     End Sub
+    ''' <summary>
+    ''' Selects the object located at the world point; with bAppend (Ctrl) the earlier selection is
+    ''' kept. The sheet and number of a selected land parcel are kept for the scanned-dossier search.
+    ''' </summary>
+    Private Sub Map_SelectObject(ByVal X As Double, ByVal Y As Double, ByVal bAppend As Boolean)
+        Try
+            Dim SmartGeo As PBasic.PointGeometry = New PBasic.PointGeometry
+            Dim LocateObject As PView.LocatedObjectsCollection = New PView.LocatedObjectsCollection
+            Dim IsMember As Boolean
+            SmartGeo.Origin.X = X
+            SmartGeo.Origin.Y = Y
+            objSmart_Service.PixelTolerance = MapView1.LocateTolerance
+            objSmart_Service.Locate(SmartGeo, MapView1.Dispatch, LocateObject)
+            If Not bAppend Then MapView1.MapViewSelectedObjects.Clear()
+            curSelSoTo = 0
+            curSelSoThua = 0
+            If LocateObject.Count = 0 Then Exit Sub
+            MapView1.MapViewSelectedObjects.IsMember(LocateObject.Item(1), IsMember)
+            If Not IsMember Then MapView1.MapViewSelectedObjects.Add(LocateObject.Item(1))
+            If FVal(LocateObject.Item(1).Recordset.GFields("LANDTYPE"), -1) = 0 Then
+                curSelSoTo = FVal(LocateObject.Item(1).Recordset.GFields("SO_BDDC"), 0)
+                curSelSoThua = FVal(LocateObject.Item(1).Recordset.GFields("SO_THUA"), 0)
+            End If
+        Catch ex As Exception
+            ExceptionHandler(ex, False)
+        End Try
+    End Sub
+
     ' Hàm zoom tới 1 thửa đất có ID của MDB truyền qua
     Sub ZoomTo_ThuaDat(ByVal ID As Integer)
         Try

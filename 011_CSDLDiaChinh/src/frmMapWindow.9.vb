@@ -140,7 +140,7 @@ Partial Public Class frmMapWindow
                 ' fails.
                 tmpLastBackupTime = #1/1/1900#
                 Try
-                    tmpLastBackupTime = CType(Registry.GetValue("HKEY_CURRENT_USER\Software\TorlaZo\DangKyDatDai\", "LastBackup", #1/1/1900#), DateTime)
+                    tmpLastBackupTime = CType(Registry.GetValue(Params_Reg_Path, "LastBackup", #1/1/1900#), DateTime)
                 Catch
                 End Try
                 ' On the first run nothing is recorded, so the current time is stored and no
@@ -148,7 +148,7 @@ Partial Public Class frmMapWindow
                 ' days ago. The stored value is not updated here, so the warning repeats on every
                 ' start until LastBackup is rewritten.
                 If tmpLastBackupTime = #1/1/1900# Then
-                    Registry.SetValue("HKEY_CURRENT_USER\Software\TorlaZo\DangKyDatDai\", "LastBackup", Now) ' xet ngay sao luu 
+                    Registry.SetValue(Params_Reg_Path, "LastBackup", Now) ' xet ngay sao luu 
                 ElseIf Now.Subtract(tmpLastBackupTime).TotalDays > 10 Then
                     MsgBox("Đã hơn 10 ngày bạn đã không Lưu-Dự-Phòng file dữ liệu." + vbNewLine + "Bạn nên chọn chức năng Lưu-Dự-Phòng" + vbNewLine + "để tránh mất dữ liệu khi xảy ra sự cố.", MsgBoxStyle.Exclamation)
                 End If

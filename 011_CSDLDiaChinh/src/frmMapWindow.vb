@@ -80,7 +80,7 @@ Partial Public Class frmMapWindow
     Const SplitType04 As Integer = 4 '--Chia tách thủ công
     Const SplitType05 As Integer = 5 '--Trường hợp có chia tách bóng mát
 
-    Dim objTD_Centroid As point
+    Dim objTD_Centroid As PBasic.point
 
     ''' <summary>
     ''' Defaults to 0, which equals SplitType00, until a split method is set.
@@ -160,14 +160,14 @@ Partial Public Class frmMapWindow
     Dim objLine02 As PBasic.LineGeometry = New LineGeometry
 
 
-    Dim itsPoint01 As point
-    Dim itsPoint02 As point
+    Dim itsPoint01 As PBasic.point
+    Dim itsPoint02 As PBasic.point
     Dim itsType As Integer   '//@@type intersection result
     ''' <summary>
     ''' Declared without bounds, so the array is Nothing until ReDim'd; UBound or Length on it
     ''' before then throws.
     ''' </summary>
-    Dim intsPoints() As point '--Mảng chứa giá trị các điểm giao nhau giữa đường cắt và thửa đất
+    Dim intsPoints() As PBasic.point '--Mảng chứa giá trị các điểm giao nhau giữa đường cắt và thửa đất
 
     Dim TDGoc_Area As Double   '--Diện tích thửa gốc
     '--Biến ngõ vào/ra của hàm TT8_DIVIDER_TOPO
@@ -196,7 +196,7 @@ Partial Public Class frmMapWindow
     ''' False until set, so no measurement counts as finished at start.
     ''' </summary>
     Dim MeasureFinished As Boolean
-    Dim LastMeasurePoint As point 'Biến lưu điểm đo đạc cuối cùng
+    Dim LastMeasurePoint As PBasic.point 'Biến lưu điểm đo đạc cuối cùng
 #End Region
 
 #Region "Thay đổi kích thước bản đồ"

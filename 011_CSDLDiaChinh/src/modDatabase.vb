@@ -144,7 +144,7 @@ Module modDatabase
                 modGeoUtils.RDBKey = modEncrypt.StringToNDec(dbTenXa & dbTenHuyen & dbTenTinh & modEncrypt.HStr(modEncrypt.GetDBRange(DBFilePath, X1, Y1, X2, Y2), 79), 8, "-", 1.279)
                 .Connect()
             End With
-            Registry.SetValue("HKEY_CURRENT_USER\Software\TorlaZo\DangKyDatDai\", "GeoDatabase", DataBase_FileName)
+            Registry.SetValue(Params_Reg_Path, "GeoDatabase", DataBase_FileName)
             Return 0
         Catch ex As Exception
             ' Either connection may not be open yet, so each close is tried on its own.

@@ -79,9 +79,9 @@ Module modGEO_Extract_DGN
         Next
     End Sub
     Private Sub GetLines_1Vung_GTTV(ByVal objThuaPoly As Points, ByVal objOutRect As Points, _
-                                    ByVal objGeometry, ByVal TextNhan As String, ByVal scale As Double, _
+                                    ByVal objGeometry As Object, ByVal TextNhan As String, ByVal scale As Double, _
                                     ByVal objDGN As clsDGN_File, ByVal level As Integer, ByVal color As Integer, _
-                                    ByVal style As Integer, ByRef Lines)
+                                    ByVal style As Integer, ByRef Lines As Object)
         Dim i As Integer
         ' Other geometry types add neither lines nor labels. Collections are walked recursively.
         If objGeometry.Type = "PolygonGeometry" Then
@@ -359,7 +359,7 @@ Module modGEO_Extract_DGN
             objRS.MoveNext()
         Loop
     End Sub
-    Private Sub Ve_NhanDTLG_1Poly(ByVal objGeometry, ByVal scale As Double, ByVal objDGN As clsDGN_File)
+    Private Sub Ve_NhanDTLG_1Poly(ByVal objGeometry As Object, ByVal scale As Double, ByVal objDGN As clsDGN_File)
         Dim i As Integer
         If objGeometry.Type = "PolygonGeometry" Then
             Ve_NhanDienTich_Poly(objGeometry, scale, objDGN)

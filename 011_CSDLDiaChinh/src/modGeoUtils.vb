@@ -110,7 +110,7 @@ Module modGeoUtils
       Return Nothing
     End Try
   End Function
-  Public Function GetLineStyle(ByVal LWidth As Integer, ByVal LColor As Integer, ByVal LType As PView.StyleSequenceTypeConstants) As PView.StyleDefinition
+  Public Function GetLineStyle(ByVal LWidth As Integer, ByVal LColor As Integer, Optional ByVal LType As PView.StyleSequenceTypeConstants = PView.StyleSequenceTypeConstants.cdoSingle) As PView.StyleDefinition
     Try
       Dim myStyleDef As PView.StyleDefinition = Nothing
 
@@ -146,7 +146,7 @@ Module modGeoUtils
       Return Nothing
     End Try
   End Function
-  Public Function GetAreaStyle(ByVal BWidth As Integer, ByVal BColor As Integer, ByVal BType As PView.StyleSequenceTypeConstants, ByVal isFilled As Boolean, ByVal FillColor As Integer) As PView.StyleDefinition
+  Public Function GetAreaStyle(ByVal BWidth As Integer, ByVal BColor As Integer, Optional ByVal BType As PView.StyleSequenceTypeConstants = PView.StyleSequenceTypeConstants.cdoSingle, Optional ByVal isFilled As Boolean = False, Optional ByVal FillColor As Integer = 0) As PView.StyleDefinition
     Try
       Dim myStyleDef As PView.StyleDefinition = Nothing
       Dim tmpStyleDef As PView.StyleDefinition
@@ -766,7 +766,7 @@ Module modGeoUtils
   ''' Nothing when no face is formed. With ReFormatGeometry, objGeo is replaced by the face
   ''' geometry, but only when exactly one face was built.
   ''' </summary>
-  Public Function getCentroid(ByRef objGeo As Object, ByVal ReFormatGeometry As Boolean) As PBasic.point
+  Public Function getCentroid(ByRef objGeo As Object, Optional ByVal ReFormatGeometry As Boolean = False) As PBasic.point
     Try
       Dim TopoFactory As New Topology.TopoFactory
       Dim InputGroupBoundary As Integer
@@ -1187,6 +1187,7 @@ Module modGeoUtils
     HINH_THE = 0
     THUOC_TINH = 1
     CHUYEN_LOP = 2
+    LOAI_BD_GOC = 3
   End Enum
   Public Function GPoint2MPoint(ByVal P As PBasic.point) As MicroStationDGN.Point3d
     Dim tmpPoint As MicroStationDGN.Point3d
