@@ -15,11 +15,14 @@ static int units(const char *s, int n)
     return u;
 }
 
+/* each non-ASCII character becomes '?' per UTF-16 unit: as many bytes as characters */
 static void settle(char *s)
 {
-    int u = units(s, strlen(s));
-    memset(s, '?', u);
-    s[u] = 0;
+    char *w = s;
+    for (; *s; s++)
+        if ((*s & 0x80) == 0) *w++ = *s;
+        else if ((*s & 0xC0) != 0x80) { *w++ = '?'; if ((unsigned char)*s >= 0xF0) *w++ = '?'; }
+    *w = 0;
 }
 
 static char *trim(char *s)

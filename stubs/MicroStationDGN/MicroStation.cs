@@ -132,6 +132,7 @@ namespace MicroStationDGN
 
         IEnumerable<Point3d> Outline()
         {
+            if (Type != MsdElementType.msdElementTypeEllipse && Type != MsdElementType.msdElementTypeText) return Points;
             var o = Points[0];
             double a = Angle * Math.PI / 180, c = Math.Cos(a), s = Math.Sin(a);
             if (Type == MsdElementType.msdElementTypeEllipse)
@@ -139,7 +140,6 @@ namespace MicroStationDGN
                 double w = Math.Sqrt(Math.Pow(R1 * c, 2) + Math.Pow(R2 * s, 2)), h = Math.Sqrt(Math.Pow(R1 * s, 2) + Math.Pow(R2 * c, 2));
                 return new[] { new Point3d { X = o.X - w, Y = o.Y - h, Z = o.Z }, new Point3d { X = o.X + w, Y = o.Y + h, Z = o.Z } };
             }
-            if (Type != MsdElementType.msdElementTypeText) return Points;
             // The text box (width: characters times character width) placed by the justification, then rotated.
             int j = (int)Style.Justification;
             double tw = Text.Length * Style.Width, x0 = -(j / 6) * tw / 2, y0 = (j % 6 - 2) * Style.Height / 2;

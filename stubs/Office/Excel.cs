@@ -127,7 +127,7 @@ namespace Office
         // The sheet's page, its grid showing the cells as they are now.
         internal TabPage Sync()
         {
-            if (page == null)
+            if (page == null || page.IsDisposed)
             {
                 grid = new DataGridView { Dock = DockStyle.Fill, VirtualMode = true, ReadOnly = true, AllowUserToAddRows = false };
                 grid.CellValueNeeded += (s, e) => e.Value = Get(e.RowIndex + 1, e.ColumnIndex + 1);
