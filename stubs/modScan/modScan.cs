@@ -20,19 +20,23 @@ namespace modScan
     {
         public TwainSource GetScanObj { get; } = new TwainSource();
 
-        // Scans one page from the source named by ScannerInfo (none named: the one there is) into the temp folder,
-        // as an image of type ImageType (".jpg", ...); returns the page files.
+        // Scans one page from the source named by ScannerInfo (none named: the one there is) as an image of type
+        // ImageType (".jpg", ...) into the file the calling program names in TwainOperations.Save_ImdFileName (no
+        // extension), or into the temp folder; returns the page files.
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)]
         public List<string> SelectSourceAndScan(string ImageType, bool CloseScannerUIAfterImageTransfer, ref string ScannerInfo)
         {
             var pages = new List<string>();
             if (!string.IsNullOrEmpty(ScannerInfo) && ScannerInfo != TwainSource.Name) return pages;
             GetScanObj.SelectImageSource();
             var codec = ImageCodecInfo.GetImageEncoders().First(c => c.FilenameExtension.Split(';').Contains("*" + ImageType.ToUpperInvariant()));
-            var file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") + ImageType);
+            var named = System.Reflection.Assembly.GetCallingAssembly().GetType("CSDLDiaChinh.TwainOperations")?.GetField("Save_ImdFileName")?.GetValue(null) as string;
+            var file = (string.IsNullOrEmpty(named) ? Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")) : named) + ImageType;
             using (var page = new Bitmap(827, 1169))
+            using (var stream = File.Create(file))
             {
                 using (var g = Graphics.FromImage(page)) g.Clear(Color.White);
-                page.Save(file, codec, null);
+                page.Save(stream, codec, null);
             }
             pages.Add(file);
             return pages;
