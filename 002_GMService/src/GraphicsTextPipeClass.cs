@@ -13,6 +13,13 @@ namespace GMService
     [ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("7438932A-A25F-11D1-B8AA-00609738317A"), ComImport]
     public class GraphicsTextPipeClass : _GraphicsTextPipe, GraphicsTextPipe, IFieldProviderCallback
     {
+        public virtual extern TextAlignConstants Alignment { get; set; }
+        public virtual extern TextPlacementModeConstants PointPlacementMode { get; set; }
+        public virtual extern string StringContent { get; set; }
+        public virtual extern string InputGeometryFieldName { get; set; }
+        public virtual extern GRecordset InputRecordset { get; set; }
+        public virtual extern string OutputGeometryFieldName { get; set; }
+        public virtual extern GRecordset OutputRecordset { get; }
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         public virtual extern void SetupRecordset();
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FRestricted)]

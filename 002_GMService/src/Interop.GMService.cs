@@ -94,7 +94,7 @@ namespace GMService
         }
         
         public void Dispose() {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }
@@ -184,7 +184,7 @@ namespace GMService
         }
         
         public void Dispose() {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }
@@ -274,7 +274,7 @@ namespace GMService
         }
         
         public void Dispose() {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }
@@ -367,13 +367,13 @@ namespace GMService
         [DispId(1745027078)]
         [SpecialName]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        public virtual extern void set_InputRecordset([In()] [Out()] [MarshalAs(UnmanagedType.Interface)] ref PClient.GRecordset p0);
+        public virtual extern void set_InputRecordset([In()] [Out()] [MarshalAs(UnmanagedType.Interface)] ref GDO.GRecordset p0);
         
         [DispId(1745027078)]
         [SpecialName]
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern PClient.GRecordset get_InputRecordset();
+        public virtual extern GDO.GRecordset get_InputRecordset();
         
         [DispId(1745027077)]
         [SpecialName]
@@ -436,7 +436,7 @@ namespace GMService
         
         [TypeLibFunc(((short)(64)))]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        public virtual extern void PopulateField([In()] [MarshalAs(UnmanagedType.Interface)] PDBPipe.GField AddedField);
+        public virtual extern void PopulateField([In()] [MarshalAs(UnmanagedType.Interface)] GDO.GField AddedField);
         
         [TypeLibFunc(((short)(64)))]
         [MethodImpl(MethodImplOptions.InternalCall)]

@@ -156,6 +156,30 @@ namespace MapviewLib {
     [global::System.Runtime.InteropServices.ComSourceInterfacesAttribute("MapviewLib._DMapviewEvents\0\0")]
     [global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(34)))]
     public class GMMapViewClass : GMMapView, _DMapviewEvents_Event, _DMapview {
+        [global::System.Runtime.InteropServices.DispIdAttribute(1)] public virtual extern double ZoomFactor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(2)] public virtual extern double DisplayScale { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(3)] public virtual extern global::PView.Legend Legend { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(4)] public virtual extern object Parent { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(5)] public virtual extern global::PCSS.CoordSystemsMgr CoordSystemsMgr { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(16)] public virtual extern object Dispatch { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(17)] public virtual extern global::PView.DisplayedObjects HighlightedObjects { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(18)] public virtual extern global::PView.DisplayedObjects MapViewSelectedObjects { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(20)] public virtual extern int HighlightColor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(21)] public virtual extern int SelectColor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(22)] public virtual extern int BackgroundColor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(26)] public virtual extern int HWnd { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(27)] public virtual extern bool ConsumedEvent { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(28)] public virtual extern int SelectBehavior { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(31)] public virtual extern double SelectBehaviorZoomFactor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(32)] public virtual extern int SelectBehaviorConditions { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(34)] public virtual extern double DefaultZ { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(35)] public virtual extern int MousePointer { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(36)] public virtual extern int LocateTolerance { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(37)] public virtual extern string CustomCursorFilename { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(38)] public virtual extern bool PreserveMapScaleWhenResizing { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(40)] public virtual extern double Rotation { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(44)] public virtual extern string RenderObjectName { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(46)] public virtual extern bool SendMouseEventToOS { get; set; }
         
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [return: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.I4)]
@@ -363,6 +387,30 @@ namespace MapviewLib {
     [global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4240)))]
     [global::System.Runtime.InteropServices.GuidAttribute("47E3FD0E-88A2-11CF-A17B-08003606E802")]
     public interface _DMapview {
+        [global::System.Runtime.InteropServices.DispIdAttribute(1)] double ZoomFactor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(2)] double DisplayScale { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(3)] global::PView.Legend Legend { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(4)] object Parent { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(5)] global::PCSS.CoordSystemsMgr CoordSystemsMgr { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(16)] object Dispatch { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(17)] global::PView.DisplayedObjects HighlightedObjects { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(18)] global::PView.DisplayedObjects MapViewSelectedObjects { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(20)] int HighlightColor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(21)] int SelectColor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(22)] int BackgroundColor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(26)] int HWnd { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(27)] bool ConsumedEvent { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(28)] int SelectBehavior { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(31)] double SelectBehaviorZoomFactor { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(32)] int SelectBehaviorConditions { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(34)] double DefaultZ { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(35)] int MousePointer { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(36)] int LocateTolerance { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(37)] string CustomCursorFilename { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(38)] bool PreserveMapScaleWhenResizing { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(40)] double Rotation { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(44)] string RenderObjectName { get; set; }
+        [global::System.Runtime.InteropServices.DispIdAttribute(46)] bool SendMouseEventToOS { get; set; }
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [return: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.I4)]
         [global::System.Runtime.InteropServices.DispIdAttribute(6)]

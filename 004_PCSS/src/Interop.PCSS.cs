@@ -8,6 +8,9 @@ namespace PCSS
     [ComImport, ClassInterface(ClassInterfaceType.None), Guid("535f6210-2996-11ce-9bc7-08003622ff01"), TypeLibType(TypeLibTypeFlags.FCanCreate), DefaultMember("CoordSystem")]
     public class CoordSystemsMgrClass : DGMCoordSystemsMgr, CoordSystemsMgr, IGMCoordSystemsMgr
     {
+        [DispId(0)]
+        public virtual extern CoordSystem CoordSystem { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+
         extern CoordSystem IGMCoordSystemsMgr.CoordSystem { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
 
         extern AltCoordSystemPaths IGMCoordSystemsMgr.AltCoordSystemPaths { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }

@@ -116,45 +116,4 @@ namespace AxGMEventControlLib
         }
     }
 
-
-
-    #region Delegates
-
-    public delegate void _DGMEventControlEvents_ActivateEventHandler(object sender, _DGMEventControlEvents_ActivateEvent e);
-
-    public delegate void _DGMEventControlEvents_ClickEventHandler(object sender, _DGMEventControlEvents_ClickEvent e);
-
-    public delegate void _DGMEventControlEvents_CloseEventHandler(object sender, _DGMEventControlEvents_CloseEvent e);
-
-    public delegate void _DGMEventControlEvents_DblClickEventHandler(object sender, _DGMEventControlEvents_DblClickEvent e);
-
-    public delegate void _DGMEventControlEvents_DeactivateEventHandler(object sender, _DGMEventControlEvents_DeactivateEvent e);
-
-    public delegate void _DGMEventControlEvents_DestroyEventHandler(object sender, _DGMEventControlEvents_DestroyEvent e);
-
-    public delegate void _DGMEventControlEvents_GainedFocusEventHandler(object sender, _DGMEventControlEvents_GainedFocusEvent e);
-
-    public delegate void _DGMEventControlEvents_KeyDownEventHandler(object sender, _DGMEventControlEvents_KeyDownEvent e);
-
-    public delegate void _DGMEventControlEvents_KeyPressEventHandler(object sender, _DGMEventControlEvents_KeyPressEvent e);
-
-    public delegate void _DGMEventControlEvents_KeyUpEventHandler(object sender, _DGMEventControlEvents_KeyUpEvent e);
-
-    public delegate void _DGMEventControlEvents_LostFocusEventHandler(object sender, _DGMEventControlEvents_LostFocusEvent e);
-
-    public delegate void _DGMEventControlEvents_MouseDownEventHandler(object sender, _DGMEventControlEvents_MouseDownEvent e);
-
-    public delegate void _DGMEventControlEvents_MouseMoveEventHandler(object sender, _DGMEventControlEvents_MouseMoveEvent e);
-
-    public delegate void _DGMEventControlEvents_MouseUpEventHandler(object sender, _DGMEventControlEvents_MouseUpEvent e);
-
-    public delegate void _DGMEventControlEvents_MoveEventHandler(object sender, _DGMEventControlEvents_MoveEvent e);
-
-    public delegate void _DGMEventControlEvents_OnSizeEventHandler(object sender, _DGMEventControlEvents_OnSizeEvent e);
-
-    public delegate void _DGMEventControlEvents_WheelRotateEventHandler(object sender, _DGMEventControlEvents_WheelRotateEvent e);
-
-    #endregion Delegates
-
-
 }

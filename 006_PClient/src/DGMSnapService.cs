@@ -8,6 +8,8 @@ namespace PClient
     [ComImport]
     public interface DGMSnapService
     {
+        double SnapTolerance { get; set; }
+        int SnapTypes { get; set; }
         [DispId(0x60020004), MethodImpl(MethodImplOptions.InternalCall)]
         bool FindAllSnapPoints([In, MarshalAs(UnmanagedType.IDispatch)] object locatedObject, [In, MarshalAs(UnmanagedType.Interface)] PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object parentGeometry, [MarshalAs(UnmanagedType.Interface)] out PBasic.GeometryCollection snapGeometry, [MarshalAs(UnmanagedType.Interface)] out PBasic.Points snapPoint, [MarshalAs(UnmanagedType.Struct)] out object snapType, [MarshalAs(UnmanagedType.Struct)] out object snapDistance, [MarshalAs(UnmanagedType.Struct)] out object keyPointIndex, [MarshalAs(UnmanagedType.Struct)] out object keyPointTotalIndex);
         [DispId(0x60020005), MethodImpl(MethodImplOptions.InternalCall)]

@@ -7,6 +7,7 @@ namespace PClient {
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public class GeometryDigitizeServiceClass : _DGMGeometryDigitizeService, GeometryDigitizeService {
+        public virtual extern object MapView { get; set; }
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1610743811)]

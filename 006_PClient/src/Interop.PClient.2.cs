@@ -8,6 +8,7 @@ namespace PClient
     using System.Runtime.InteropServices.ComTypes;
     
     
+#if PCLIENT_GDO_REPEATS
     [ComImport()]
     [Guid("12C00EE0-76B4-11CF-8357-08003601E5F9")]
     [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
@@ -33,6 +34,7 @@ namespace PClient
         [DispId(0)]
         GIndex this[[In(), MarshalAs(UnmanagedType.Struct)] object index] { [DispId(0)] [return: MarshalAs(UnmanagedType.Interface)] [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Native)] get; }
     }
+#endif
     
     #pragma warning disable 108
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
@@ -179,6 +181,7 @@ namespace PClient
         gdbDelete = 3,
     }
     
+#if PCLIENT_GDO_REPEATS
     [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [Guid("BCBD18C0-72D2-11CF-8357-08003601E5F9")]
@@ -343,4 +346,5 @@ namespace PClient
         [return: MarshalAs(UnmanagedType.IDispatch)]
         object GetExtension([In(), MarshalAs(UnmanagedType.BStr)] string Name);
     }
+#endif
 }

@@ -8,6 +8,8 @@ namespace PClient {
     [GuidAttribute("24BD4000-F12A-11CF-AC01-08003601B769")]
     [TypeLibTypeAttribute(((short)(2)))]
     public class GeometryEditServiceClass : _DGMGeometryEditService, GeometryEditService {
+        public virtual extern object MapView { get; set; }
+        public virtual extern int GeometryCount { get; }
         
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispId(1610743811)]

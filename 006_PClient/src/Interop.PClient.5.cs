@@ -129,6 +129,8 @@ namespace PClient
     [Guid("3BACB624-206C-11D1-B880-00609738317A")]
     public class SnapServiceClass : DGMSnapService, SnapService
     {
+        public virtual extern double SnapTolerance { get; set; }
+        public virtual extern int SnapTypes { get; set; }
         [DispId(0x60020004)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern bool FindAllSnapPoints([In, MarshalAs(UnmanagedType.IDispatch)] object locatedObject, [In, MarshalAs(UnmanagedType.Interface)] PBasic.point point, [MarshalAs(UnmanagedType.IDispatch)] out object parentGeometry, [MarshalAs(UnmanagedType.Interface)] out PBasic.GeometryCollection snapGeometry, [MarshalAs(UnmanagedType.Interface)] out PBasic.Points snapPoint, [MarshalAs(UnmanagedType.Struct)] out object snapType, [MarshalAs(UnmanagedType.Struct)] out object snapDistance, [MarshalAs(UnmanagedType.Struct)] out object keyPointIndex, [MarshalAs(UnmanagedType.Struct)] out object keyPointTotalIndex);

@@ -32,7 +32,7 @@ namespace PClient {
         
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(15)]
-        void AddRecordsetObject([In()] [MarshalAs(UnmanagedType.Interface)] PCSS.GRecordset pRecordset);
+        void AddRecordsetObject([In()] [MarshalAs(UnmanagedType.Interface)] GDO.GRecordset pRecordset);
     }
     
     [ComImport()]
@@ -73,6 +73,7 @@ namespace PClient {
     [Guid("DAF15B80-E3C5-11CF-ABFE-08003601B769")]
     [TypeLibType(((short)(4304)))]
     public interface _DGMGeometryDigitizeService {
+        object MapView { get; set; }
         
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x60020003)]
@@ -144,6 +145,8 @@ namespace PClient {
     [Guid("24BD4001-F12A-11CF-AC01-08003601B769")]
     [TypeLibType(((short)(4304)))]
     public interface _DGMGeometryEditService {
+        object MapView { get; set; }
+        int GeometryCount { get; }
         
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x60020003)]

@@ -21,8 +21,9 @@ namespace PClient
         public DGMConnectionsEvents_AfterRemoveEventHandler m_AfterRemoveDelegate;
         public int m_dwCookie;
 
-        public void BeforeAdd(string name, ref bool cancel)
+        public void BeforeAdd(string name, out bool cancel)
         {
+            cancel = false;
             if (this.m_BeforeAddDelegate != null)
             {
                 this.m_BeforeAddDelegate(name, out cancel);
@@ -37,8 +38,9 @@ namespace PClient
             }
         }
 
-        public void BeforeDelete(object item, ref bool cancel)
+        public void BeforeDelete(object item, out bool cancel)
         {
+            cancel = false;
             if (this.m_BeforeDeleteDelegate != null)
             {
                 this.m_BeforeDeleteDelegate(item, out cancel);
@@ -53,8 +55,9 @@ namespace PClient
             }
         }
 
-        public void BeforeConnect(object item, ref bool cancel)
+        public void BeforeConnect(object item, out bool cancel)
         {
+            cancel = false;
             if (this.m_BeforeConnectDelegate != null)
             {
                 this.m_BeforeConnectDelegate(item, out cancel);
@@ -69,8 +72,9 @@ namespace PClient
             }
         }
 
-        public void BeforeDisconnect(object item, ref bool cancel)
+        public void BeforeDisconnect(object item, out bool cancel)
         {
+            cancel = false;
             if (this.m_BeforeDisconnectDelegate != null)
             {
                 this.m_BeforeDisconnectDelegate(item, out cancel);
@@ -85,8 +89,9 @@ namespace PClient
             }
         }
 
-        public void BeforeAppend(object item, ref bool cancel)
+        public void BeforeAppend(object item, out bool cancel)
         {
+            cancel = false;
             if (this.m_BeforeAppendDelegate != null)
             {
                 this.m_BeforeAppendDelegate(item, out cancel);
@@ -101,8 +106,9 @@ namespace PClient
             }
         }
 
-        public void BeforeRemove(object item, ref bool cancel)
+        public void BeforeRemove(object item, out bool cancel)
         {
+            cancel = false;
             if (this.m_BeforeRemoveDelegate != null)
             {
                 this.m_BeforeRemoveDelegate(item, out cancel);
@@ -889,7 +895,7 @@ namespace PClient
 
         public void Dispose()
         {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             System.GC.SuppressFinalize(this);
         }
     }

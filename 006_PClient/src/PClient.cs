@@ -28,6 +28,13 @@ namespace PClient
     [ComImport]
     public class ConnectionClass : Connection, DGMConnection, DGMConnectionEvents_Event
     {
+        public virtual extern string Location { get; set; }
+        public virtual extern string Type { get; set; }
+        public virtual extern string Name { get; set; }
+        public virtual extern int Mode { get; set; }
+        public virtual extern string Description { get; set; }
+        public virtual extern int Status { get; }
+        public virtual extern GDatabase Database { get; }
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x60010019)]
         public virtual extern void Connect();
@@ -198,8 +205,9 @@ namespace PClient
     {
         public DGMClipboardEvents_RecordProcessedEventHandler m_RecordProcessedDelegate;
         public int m_dwCookie;
-        public void RecordProcessed(int RecordNumber, string pGuid, ref bool pbCancel)
+        public void RecordProcessed(int RecordNumber, string pGuid, out bool pbCancel)
         {
+            pbCancel = false;
             if (this.m_RecordProcessedDelegate != null)
             {
                 this.m_RecordProcessedDelegate(RecordNumber, pGuid, out pbCancel);
@@ -518,8 +526,9 @@ namespace PClient
         public DGMConnectionEvents_BeforeDisconnectEventHandler m_BeforeDisconnectDelegate;
         public DGMConnectionEvents_AfterDisconnectEventHandler m_AfterDisconnectDelegate;
         public int m_dwCookie;
-        public void BeforeConnect(ref bool pbPerform)
+        public void BeforeConnect(out bool pbPerform)
         {
+            pbPerform = false;
             if (this.m_BeforeConnectDelegate != null)
             {
                 this.m_BeforeConnectDelegate(out pbPerform);
@@ -534,8 +543,9 @@ namespace PClient
             }
         }
 
-        public void BeforeDisconnect(ref bool pbPerform)
+        public void BeforeDisconnect(out bool pbPerform)
         {
+            pbPerform = false;
             if (this.m_BeforeDisconnectDelegate != null)
             {
                 this.m_BeforeDisconnectDelegate(out pbPerform);

@@ -671,6 +671,8 @@ namespace PView
     [Guid("09713454-9D72-11D5-9283-0000E22B9EF0")]
     public class StyleDefinitionClass : _StyleDefinition, StyleDefinition, _StyleDefinitionEvents_Event
     {
+        public virtual extern StyleDefinitions StyleDefinitions { get; }
+        public virtual extern StyleProperties StyleProperties { get; }
         /// <summary>
         /// Wrapper for method PView._StyleDefinition.CreateLink
         /// </summary>
@@ -696,6 +698,7 @@ namespace PView
     [Guid("09713453-9D72-11D5-9283-0000E22B9EF0")]
     public class StyleDefinitionsClass : _StyleDefinitions, StyleDefinitions, System.Collections.IEnumerable
     {
+        public virtual extern StyleDefinition this[object index] { get; }
         /// <summary>
         /// Wrapper for method PView._StyleDefinitions.GetEnumerator
         /// </summary>
@@ -1220,6 +1223,7 @@ namespace PView
     [Guid("09713452-9D72-11D5-9283-0000E22B9EF0")]
     public class StylePropertiesClass : _StyleProperties, StyleProperties, System.Collections.IEnumerable
     {
+        public virtual extern StyleProperty this[object index] { get; }
         /// <summary>
         /// Wrapper for method PView._StyleProperties.GetEnumerator
         /// </summary>

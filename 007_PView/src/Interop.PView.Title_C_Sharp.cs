@@ -221,9 +221,9 @@ namespace PView
     [Guid("09713495-9D72-11D5-9283-0000E22B9EF0")]
     public enum StyleSequenceTypeConstants
     {
-        gmgroSequenceTypeSolid = 0,
+        cdoSingle = 0,
         gmgroSequenceTypeDotted = 1,
-        gmgroSequenceTypeMediumDashed = 2,
+        sstTemporary = 2,
         gmgroSequenceTypeLongDashed = 3,
         gmgroSequenceTypeMediumDashDot = 4,
         gmgroSequenceTypeShortDashed = 5,

@@ -156,6 +156,7 @@ namespace PView {
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public class DisplayedObjectsClass : _DGMDisplayedObjects, DisplayedObjects, IEnumerable {
+        public virtual extern int Count { get; }
         
         [System.Runtime.InteropServices.DispIdAttribute(1)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType=System.Runtime.CompilerServices.MethodCodeType.Runtime)]
@@ -207,11 +208,11 @@ namespace PView {
     
     public enum DisplayModeConstants {
         
-        gmlDisplayModeOn = 1,
+        dgmDisplayMode_Automatic = 1,
         
-        gmlDisplayModeOff = 2,
+        dgmDisplayMode_Off = 2,
         
-        gmlDisplayModeByScale = 3,
+        dgmDisplayMode_Zoom = 3,
     }
     
     public abstract class DisplayScaleConstants {

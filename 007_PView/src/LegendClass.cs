@@ -11,6 +11,7 @@ namespace PView
 	[ComImport]
 	public class LegendClass : _DGMLegend, Legend, _ILegendEvents_Event
 	{
+		public virtual extern LegendEntries LegendEntries { get; }
 		[DispId(1610743831)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[return: MarshalAs(UnmanagedType.Interface)]

@@ -12,6 +12,8 @@ namespace PView
 	[ComImport]
 	public class LegendEntriesClass : _DGMLegendEntries, LegendEntries, IGMLegendEntryEvents_Event, IGMLegendEntries, System.Collections.IEnumerable
 	{
+		public virtual extern int Count { get; }
+		public virtual extern LegendEntry this[object index] { get; }
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(1610743810)]
 		public virtual extern void Append([In] [MarshalAs(UnmanagedType.IDispatch)] object LegendEntry, [Optional] [In] [MarshalAs(UnmanagedType.Struct)] object BeforeIndex, [In] [MarshalAs(UnmanagedType.Struct)] [Optional] object AfterIndex);

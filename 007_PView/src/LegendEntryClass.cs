@@ -10,6 +10,12 @@ namespace PView
 	[ComImport]
 	public class LegendEntryClass : _DGMLegendEntry, LegendEntry
 	{
+		public virtual extern string GeometryFieldName { get; set; }
+		public virtual extern GRecordset InputRecordset { get; set; }
+		public virtual extern object Style { get; set; }
+		public virtual extern bool Locatable { get; set; }
+		public virtual extern DisplayModeConstants DisplayMode { get; set; }
+		public virtual extern object PropertySet { get; }
 		[DispId(1610743839)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void GetDisplayScaleRange(out double Minimum, out double Maximum);

@@ -643,7 +643,7 @@ namespace PView
         
         public void Dispose()
         {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             System.GC.SuppressFinalize(this);
         }
     }
@@ -675,8 +675,9 @@ namespace PView
         
         public int m_dwCookie;
         
-        public void BeforeLegendEntryAppend(PView.LegendEntry pLegendEntry, PView.LegendEntries pTarget, int newIndex, ref bool cancel)
+        public void BeforeLegendEntryAppend(PView.LegendEntry pLegendEntry, PView.LegendEntries pTarget, int newIndex, out bool cancel)
         {
+            cancel = false;
             if ((m_BeforeLegendEntryAppendDelegate != null))
             {
                 m_BeforeLegendEntryAppendDelegate(pLegendEntry, pTarget, newIndex, out cancel);
@@ -691,8 +692,9 @@ namespace PView
             }
         }
         
-        public void BeforeLegendEntryMove(PView.LegendEntry pLegendEntry, PView.LegendEntries pTarget, int newIndex, ref bool cancel)
+        public void BeforeLegendEntryMove(PView.LegendEntry pLegendEntry, PView.LegendEntries pTarget, int newIndex, out bool cancel)
         {
+            cancel = false;
             if ((m_BeforeLegendEntryMoveDelegate != null))
             {
                 m_BeforeLegendEntryMoveDelegate(pLegendEntry, pTarget, newIndex, out cancel);
@@ -707,8 +709,9 @@ namespace PView
             }
         }
         
-        public void BeforeLegendEntryRemove(PView.LegendEntry pLegendEntry, ref bool cancel)
+        public void BeforeLegendEntryRemove(PView.LegendEntry pLegendEntry, out bool cancel)
         {
+            cancel = false;
             if ((m_BeforeLegendEntryRemoveDelegate != null))
             {
                 m_BeforeLegendEntryRemoveDelegate(pLegendEntry, out cancel);
@@ -723,8 +726,9 @@ namespace PView
             }
         }
         
-        public void BeforeLegendEntryChange(PView.LegendEntry pLegendEntry, short changed, ref bool cancel)
+        public void BeforeLegendEntryChange(PView.LegendEntry pLegendEntry, short changed, out bool cancel)
         {
+            cancel = false;
             if ((m_BeforeLegendEntryChangeDelegate != null))
             {
                 m_BeforeLegendEntryChangeDelegate(pLegendEntry, changed, out cancel);
@@ -739,8 +743,9 @@ namespace PView
             }
         }
         
-        public void BeforeLegendChange(short changed, ref bool cancel)
+        public void BeforeLegendChange(short changed, out bool cancel)
         {
+            cancel = false;
             if ((m_BeforeLegendChangeDelegate != null))
             {
                 m_BeforeLegendChangeDelegate(changed, out cancel);

@@ -9,6 +9,7 @@ namespace PView
     [ComImport, Guid("27D11EC1-C876-11CF-AF3A-08003601DC84"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible)]
     public interface _DGMDisplayedObjects : IEnumerable
     {
+        int Count { get; }
         [DispId(1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void SetDisplayColor([In] int displayColor);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(2)] [return: MarshalAs(UnmanagedType.IDispatch)]

@@ -9,6 +9,8 @@ namespace PView
     [ComImport, Guid("45BC1730-92F0-11CF-BED2-08003601E3E7"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible)]
     public interface _DGMLegendEntries : IEnumerable
     {
+        int Count { get; }
+        LegendEntry this[object index] { get; }
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60020002)]
         void Append([In, MarshalAs(UnmanagedType.IDispatch)] object LegendEntry, [Optional, MarshalAs(UnmanagedType.Struct), In] object BeforeIndex, [MarshalAs(UnmanagedType.Struct), Optional, In] object AfterIndex);
         [DispId(0x60020003), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]

@@ -7,6 +7,12 @@ namespace PView
     [TypeLibType((System.Int16) 4304), Guid("A11A41D3-2689-449C-941F-D6751B4538FC"), ComImport]
     public interface _DGMLegendEntry
     {
+        string GeometryFieldName { get; set; }
+        GRecordset InputRecordset { get; set; }
+        object Style { get; set; }
+        bool Locatable { get; set; }
+        DisplayModeConstants DisplayMode { get; set; }
+        object PropertySet { get; }
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6002001f)]
         void GetDisplayScaleRange(out double Minimum, out double Maximum);
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020020)]

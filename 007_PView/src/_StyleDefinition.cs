@@ -9,6 +9,8 @@ namespace PView
     [GuidAttribute("09713455-9D72-11D5-9283-0000E22B9EF0")]
     public interface _StyleDefinition
     {
+        StyleDefinitions StyleDefinitions { get; }
+        StyleProperties StyleProperties { get; }
         
         [DispIdAttribute(7)]
         [return: MarshalAs(UnmanagedType.Interface)]

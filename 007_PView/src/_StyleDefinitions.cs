@@ -11,6 +11,7 @@ namespace PView
     [GuidAttribute("09713450-9D72-11D5-9283-0000E22B9EF0")]
     public interface _StyleDefinitions : System.Collections.IEnumerable
     {
+        StyleDefinition this[object index] { get; }
         
         [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         [DispIdAttribute(-4)]

@@ -11,6 +11,7 @@ namespace PView
     [GuidAttribute("0971344F-9D72-11D5-9283-0000E22B9EF0")]
     public interface _StyleProperties : System.Collections.IEnumerable
     {
+        StyleProperty this[object index] { get; }
         
         [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         [DispIdAttribute(-4)]

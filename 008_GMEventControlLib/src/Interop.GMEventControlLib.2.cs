@@ -14,6 +14,9 @@ namespace GMEventControlLib
     [ComImportAttribute()]
     public class EventControlClass : _DGMEventControl, EventControl, _DGMEventControlEvents_Event
     {
+        [DispIdAttribute(1)]
+        public virtual extern int HesitationTime { get; set; }
+
         /// <summary>
         /// Remove the view from the event server.
         /// </summary>
@@ -301,6 +304,9 @@ namespace GMEventControlLib
     [ComImportAttribute()]
     public interface _DGMEventControl
     {
+        [DispIdAttribute(1)]
+        int HesitationTime { get; set; }
+
         
         /// <summary>
         /// Remove the view from the event server.

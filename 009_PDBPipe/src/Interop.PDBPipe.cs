@@ -17,6 +17,10 @@ namespace PDBPipe
     public class CustomDataPipeClass : DGMCustomDataPipe, CustomDataPipe
     {
         
+        public virtual extern GFields GFields { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        public virtual extern GRecordset OutputRecordset { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
         [DispId(0x4)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern GField CreateField([In, Optional, MarshalAs(UnmanagedType.Struct)] object Name, [In, Optional, MarshalAs(UnmanagedType.Struct)] object Type, [In, Optional, MarshalAs(UnmanagedType.Struct)] object Size);
@@ -310,6 +314,10 @@ namespace PDBPipe
     [Guid("09713384-9D72-11D5-9283-0000E22B9EF0")]
     public interface DGMCustomDataPipe
     {
+        
+        GFields GFields { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        GRecordset OutputRecordset { [return: MarshalAs(UnmanagedType.Interface)] get; }
         
         [DispId(4)]
         [return: MarshalAs(UnmanagedType.Interface)]
