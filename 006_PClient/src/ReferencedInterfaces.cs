@@ -6,6 +6,7 @@ namespace PClient
     public interface SpatialFilter { }
     public interface GDOServerRegEntry : DGDOServerRegEntry { }
 
+    [CoClass(typeof(GMPropertyStandIn))]
     public interface GMProperty
     {
         string Name { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }

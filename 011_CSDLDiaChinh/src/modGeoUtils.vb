@@ -5,16 +5,7 @@ Imports Microsoft.Win32
 Imports VB = Microsoft.VisualBasic
 
 Imports System.Runtime.InteropServices
-Imports DAO = DAO
 Imports AdvGeoMath
-Imports PBasic = PBasic
-Imports PClient = PClient
-Imports PPipe = PPipe
-Imports PView = PView
-Imports PDBPipe = PDBPipe
-Imports MicroStationDGN = MicroStationDGN
-Imports MapviewLib = MapviewLib
-Imports GDO = GDO
 Imports Topology
 
 Module modGeoUtils
@@ -1038,8 +1029,8 @@ Module modGeoUtils
   Public Function Get_InMemRecordset(ByVal objGeometry As Object) As GDO.GRecordset
     Try
       Dim objCusDataPip As New PDBPipe.CustomDataPipe
-      Dim objGFld As PDBPipe.GField
-      Dim ObjRS As PDBPipe.GRecordset
+      Dim objGFld As GDO.GField
+      Dim ObjRS As GDO.GRecordset
 
 
       objGFld = objCusDataPip.CreateField()
@@ -1079,10 +1070,10 @@ Module modGeoUtils
   ''' records read so far are returned.
   ''' </summary>
   Public Function Get_InMem_PointsRec(ByVal CoodrsFile As String) As GDO.GRecordset
-    Dim ObjRS As PDBPipe.GRecordset = Nothing
+    Dim ObjRS As GDO.GRecordset = Nothing
     Try
       Dim objCusDataPip As New PDBPipe.CustomDataPipe
-      Dim objGFld As PDBPipe.GField
+      Dim objGFld As GDO.GField
 
 
       objGFld = objCusDataPip.CreateField()
