@@ -1,0 +1,15 @@
+Public Class StartTests
+    <Fact>
+    Public Sub MainWindowWithNoDatabaseLeavesOnlyTheFileMenu()
+        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
+        WatchMessages()
+        Using f As New frmMapWindow
+            f.Show()
+            Pump()
+            Assert.True(f.mnuFile.Enabled)
+            Assert.False(f.mnuView.Enabled Or f.mnuEdit.Enabled Or f.mnuHoSo.Enabled Or f.ToolBar01.Enabled)
+            Assert.False(f.MapView1.Visible)
+            Assert.Empty(Messages)
+        End Using
+    End Sub
+End Class
