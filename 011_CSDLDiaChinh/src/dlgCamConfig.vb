@@ -110,6 +110,8 @@ Public Class dlgCamConfig
         Registry.SetValue("HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\", "Camera_Device", cmbCamera.SelectedIndex)
         Registry.SetValue("HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\", "Camera_ImageSize", cmbImgSize.SelectedIndex)
         Registry.SetValue("HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\", "Camera_Rotation", cmbGocXoay.SelectedIndex)
+        ' Mono closes a modal form as soon as DialogResult is set, raising FormClosing first.
+        RemoveHandler FormClosing, AddressOf FormClosing_Handler
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

@@ -100,7 +100,10 @@ Partial Public Class frmCamera
             'Xoay file ảnh
             NewBMP.RotateFlip(CType(KieuXoay, System.Drawing.RotateFlipType))
 
-            NewBMP.Save(NextImage_FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+            ' Through a stream: Mono's GDI+ takes the path as given (no MONO_IOMAP).
+            Using ImageStream As New IO.FileStream(NextImage_FileName, IO.FileMode.Create)
+                NewBMP.Save(ImageStream, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
             lblThongBao.Visible = False
             RaiseEvent CaptureEnd(Me, NextImage_FileName)
         Catch ex As Exception

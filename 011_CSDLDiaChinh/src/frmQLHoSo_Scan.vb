@@ -100,7 +100,9 @@ Public Class frmQLHoSo_Scan
                 ' row i. The view handlers and the prev/next buttons depend on this. A null
                 ' GOC_XOAY is read as 0.
                 cmbDSFiles.Items.Add(New clsImageFileItem(ArrFileInfo(DSFILE_COL.TenFile), ArrFileInfo(DSFILE_COL.FullPath), CInt(ArrFileInfo(DSFILE_COL.GocXoay))))
-                gridDSFile.Rows.Add(ArrFileInfo)
+                ' Filled before it is added: Mono enters the first row's cell (CellEnter) while adding it.
+                Dim FileRow As New DataGridViewRow : FileRow.CreateCells(gridDSFile, ArrFileInfo)
+                gridDSFile.Rows.Add(FileRow)
                 RS.MoveNext()
                 i = i + 1
             Loop
@@ -174,7 +176,7 @@ EndFnct:
         FilePath = CStr(ImageItem.FullPath)
         If FilePath.StartsWith(".\") Then FilePath = DBFolder & FilePath.Substring(2)
         objfrmImage.ShowImage(FilePath, CInt(ImageItem.GocXoay))
-        gridDSFile.Rows(cmbDSFiles.SelectedIndex).Selected = True
+        gridDSFile.CurrentCell = gridDSFile.Rows(cmbDSFiles.SelectedIndex).Cells(DSFILE_COL.TenFile)
     End Sub
 #End Region
 

@@ -1030,7 +1030,7 @@ Module modDatabase
         Return S
     End Function
 
-    Public Function VN2Date(ByVal S As String) As Date
+    Public Function VN2Date(ByVal S As String) As Object
         Dim SArr() As String
         SArr = S.Split("/")
         If (UBound(SArr) = 2) Then
@@ -1045,7 +1045,7 @@ Module modDatabase
                     End If
                 End If
                 ' The input is DD/MM/YYYY and is reordered to MM/DD/YYYY. A bad date, or input
-                ' without exactly three parts, gives the default Date.
+                ' without exactly three parts, gives Nothing.
                 Return CDate(SArr(1) & "/" & SArr(0) & "/" & SArr(2))    'MM/DD/YYYY
             Catch
                 Return Nothing
