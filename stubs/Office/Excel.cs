@@ -30,14 +30,16 @@ namespace Office
                 tabs = new TabControl { Dock = DockStyle.Fill };
                 window = new Form { Text = "Excel", Width = 900, Height = 600 };
                 window.Controls.Add(tabs);
-                window.FormClosed += (s, e) => { Application.Idle -= Sync; window = null; };
-                Application.Idle += Sync;
+                var timer = new Timer { Interval = 100 };
+                timer.Tick += Sync;
+                window.FormClosed += (s, e) => { timer.Dispose(); window = null; };
+                timer.Start();
                 Dirty = true;
                 window.Show();
             }
         }
 
-        // Brings the window up to date once the program is idle.
+        // Brings the window up to date (on the window's timer).
         void Sync(object sender, EventArgs e)
         {
             if (!Dirty) return;
