@@ -22,7 +22,8 @@ Public Class frmXuat_GCN
                    "CHƯƠNG TRÌNH VẪN TIẾP TỤC HOẠT ĐỘNG BÌNH THƯỜNG", MsgBoxStyle.Information)
         End Try
 
-        ' Runs after success or error, so the disabled form always closes.
+        ' Runs after success or error, so the disabled form always closes (Mono ignores Close on a disabled form).
+        Enabled = True
         Close()
     End Sub
 
