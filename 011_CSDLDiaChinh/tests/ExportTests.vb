@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports PBasic
 
 ''' <summary>
-''' Excel export (J26), the certificates (J28), the parcel plan extract (J29) as design files and the map export (J30), and the rules they
-''' rest on: the area in words, the filling of a sheet's fields, the extract settings and the vertex labels.
+''' Excel export (J26), the certificates (J28) and the parcel plan extract (J29) as design files, the map export (J30),
+''' and the rules they rest on: the area in words, the filling of a sheet's fields, the extract settings, vertex labels.
 ''' </summary>
 Public Class ExportTests
     ''' <summary>
@@ -137,7 +137,7 @@ Public Class ExportTests
         Assert.Equal({"points=0,0,0 20,0,0 20,30,0 0,30,0 0,0,0"}, Elements(DGNFile, "Shape", 10).Select(Function(l) l.Split(vbTab)(5)))
         Dim T = Texts(DGNFile)
         Assert.Contains(UNICODEtoTCVN3("Thửa đất số: 12 - Tờ bản đồ số: 5"), T)
-        ' Vertices from the top east corner round to the east: labelled on the plan and in the table.
+        ' Vertices numbered from the highest corner towards its eastern neighbour: marked on the plan, listed in the table.
         Assert.Equal({"0,0,0", "0,30,0", "20,0,0", "20,30,0"}, Elements(DGNFile, "Ellipse", 11).Select(Function(l) l.Split(vbTab)(5).Substring(7)).OrderBy(Function(s) s))
         Assert.True({"1 - 2", "30.00", "2 - 3", "20.00", "3 - 4", "4 - 1"}.All(Function(s) T.Contains(s)))
         ' Neighbours by number (of another sheet: with its sheet), the road's name and the road zone's area in the parcel.
