@@ -550,5 +550,7 @@ Public Class frmChuSD
             txtCMND.Mask = "000-000-000"
         Else : txtCMND.Mask = ""
         End If
+        ' Mono's Mask setter resets TextMaskFormat; Text must still exclude prompts and literals.
+        txtCMND.TextMaskFormat = MaskFormat.ExcludePromptAndLiterals
     End Sub
 End Class
