@@ -95,6 +95,52 @@ Public Class DatabaseTests
         objDAO_DB.Close()
     End Sub
     <Fact>
+    Public Sub ConnectDBRefusesADatabaseWithoutAValidKeyAndMissingOrWrongFiles()
+        Dim DBFile = NewDatabase("INSERT INTO HS_THUADAT (SO_BDDC, SO_THUA) VALUES (-1, -1);")
+        Dim Folder = Path.GetDirectoryName(DBFile)
+        File.WriteAllText(Path.Combine(Folder, "Xa_1.ABK"), "")
+        File.WriteAllText(Path.Combine(Folder, "Sai.FENRIMEX"), "không phải CSDL")
+        InitializeValues()
+        WatchMessages()
+        Assert.Equal(-1, ConnectDB(DBFile))
+        Assert.Equal({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}, Directory.GetDirectories(Folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+        Assert.Equal({"Xa_1.ABK"}, Directory.GetFiles(Path.Combine(Folder, "BAK_UP")).Select(Function(x) Path.GetFileName(x)))
+        Assert.Equal(1L, Scalar(DBFile, "SELECT count(*) FROM HS_THUADAT"))
+        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Khong.FENRIMEX")))
+        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Sai.FENRIMEX")))
+        Assert.Equal(Enumerable.Repeat("File CSDL sai cấu trúc.", 3), Messages)
+        Assert.False(File.Exists(Path.Combine(Folder, "Khong.FENRIMEX")))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingBacksUpAndAfterThirtyChangesCompactsAndKeepsTheTenNewest()
+        Dim DBFile = NewDatabase("WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 31) INSERT INTO LOG_BIEN_DONG (ID_THUABD, NOI_DUNG) SELECT i, 'sửa' FROM n;" &
+            "INSERT INTO LO_GIOI_VG (Geometry) VALUES (zeroblob(1000000)); DELETE FROM LO_GIOI_VG;")
+        Dim BakUp = Path.Combine(Path.GetDirectoryName(DBFile), "BAK_UP")
+        Directory.CreateDirectory(BakUp)
+        For i = 1 To 11
+            File.WriteAllText(Path.Combine(BakUp, "Xa_2020010100" & i.ToString("00") & ".ABK"), "")
+            File.SetLastWriteTime(Path.Combine(BakUp, "Xa_2020010100" & i.ToString("00") & ".ABK"), #1/1/2020#.AddDays(i))
+        Next
+        Dim Size = New FileInfo(DBFile).Length
+        OpenBehindCheck(DBFile)
+        CloseDB()
+        Assert.True(New FileInfo(DBFile).Length < Size - 900000)
+        Dim Kept = Directory.GetFiles(BakUp).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToList()
+        Assert.Equal(10, Kept.Count)
+        Assert.Equal({"Xa_202001010004.ABK", "Xa_202001010011.ABK", "Xa_LastBK.ABK"}, {Kept(0), Kept(7), Kept(9)})
+        Assert.Matches("^Xa_" & Now.ToString("yyyyMMdd") & "\d{6}\.ABK$", Kept(8))
+        Using Zip As New Compression.GZipStream(File.OpenRead(Path.Combine(BakUp, "Xa_LastBK.ABK")), Compression.CompressionMode.Decompress), Copy = File.Create(DBFile & ".copy")
+            Zip.CopyTo(Copy)
+        End Using
+        Assert.Equal("Database auto back-up", Scalar(DBFile & ".copy", "SELECT NOI_DUNG FROM LOG_BIEN_DONG WHERE ID_THUABD=0"))
+        OpenBehindCheck(DBFile)
+        CloseDB()
+        Assert.Equal(1L, Scalar(DBFile, "SELECT count(*) FROM LOG_BIEN_DONG WHERE ID_THUABD=0"))
+        Assert.Equal(10, Directory.GetFiles(BakUp).Length)
+    End Sub
+
+    <Fact>
     Public Sub ThongKeCountsParcelsPerSheetWithTheTotalAndCopiesTheTable()
         OpenBehindCheck(NewDatabase("INSERT INTO RANH_THUA_Vg (LANDTYPE, SO_BDDC, SO_THUA, ID_HS_THUADAT) VALUES " &
             "(0, 2, 7, 1), (0, 2, 3, NULL), (0, 1, 5, 0), (1, 1, 9, NULL), (0, 1, 2, NULL);"))
