@@ -180,6 +180,11 @@ Partial Public Class frmMapWindow
         CloseDB()
     End Sub
 
+    ' Mono validates every box on closing (Windows only the active one), so each hidden number box would warn.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
     Private Sub Number_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDistance.Validating, txtSoThua01.Validating, txtSoTo01.Validating, txtSoThua02.Validating, txtSoTo02.Validating, txtSoThuaGop.Validating, txtSotoGop.Validating
         Dim checkNum As Integer
         ' A value passes when it is a number >= 0. And binds tighter than Or, so a blank value

@@ -94,6 +94,63 @@ Public Class DatabaseTests
         Assert.Equal("written", Scalar(DBFile, "SELECT group_concat(NOI_DUNG) FROM LOG_BIEN_DONG"))
         objDAO_DB.Close()
     End Sub
+    ''' <summary>The main window as the start leaves it behind the licence check: map loaded, menus enabled.</summary>
+    Private Shared Function MainWindow(ByVal DBFile As String) As frmMapWindow
+        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
+        WatchMessages()
+        MainWindow = New frmMapWindow
+        MainWindow.Show()
+        OpenBehindCheck(DBFile)
+        For Each Name In {"LoadMapData", "ActiveFunctions"}
+            GetType(frmMapWindow).InvokeMember(Name, Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, MainWindow, {True})
+        Next
+    End Function
+
+    <Fact>
+    Public Sub StartAndChangeFileRefuseADatabaseWithoutAValidKey()
+        Dim DBFile = NewDatabase(), Other = NewDatabase()
+        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", DBFile)
+        WatchMessages()
+        Using f As New frmMapWindow
+            f.Show()
+            Pump()
+            Assert.Equal({"File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu."}, Messages)
+            Assert.False(f.mnuView.Enabled Or f.mnuEdit.Enabled Or f.mnuHoSo.Enabled Or f.MapView1.Visible)
+            OnFileDialog(Other)
+            f.mnuDBChange.PerformClick()
+            Assert.Equal(4, Messages.Count)
+            Assert.Equal(Messages.Take(2), Messages.Skip(2))
+            Assert.False(f.mnuView.Enabled Or f.mnuEdit.Enabled Or f.mnuHoSo.Enabled Or f.MapView1.Visible)
+            Assert.True({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}.All(Function(x) Directory.Exists(Path.Combine(Path.GetDirectoryName(Other), x))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FileShownIsThePathOfTheOpenDatabaseAndIsCopied()
+        Dim DBFile = NewDatabase()
+        Using f = MainWindow(DBFile)
+            f.mnuDBFileShow.PerformClick()
+            Assert.Equal({DBFile & vbCrLf & "(Đường dẫn đã được copy vào clipboard)"}, Messages)
+            Assert.Equal(DBFile, Clipboard.GetText())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BackupWritesTheGzipTheUserNamesAndReportsIt()
+        Dim DBFile = NewDatabase("INSERT INTO HS_NHAN_KHAU (HoTen) VALUES ('Nguyễn Văn An');")
+        Dim Gz = Path.Combine(Path.GetDirectoryName(DBFile), "Du phong.gz")
+        Using f = MainWindow(DBFile)
+            OnFileDialog(Gz)
+            f.mnuBackupDB.PerformClick()
+            Assert.Equal({"File dữ liệu đã được lưu thành công.", "File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu."}, Messages)
+            Assert.False(f.mnuView.Enabled)
+        End Using
+        Using Zip As New Compression.GZipStream(File.OpenRead(Gz), Compression.CompressionMode.Decompress), Copy As New MemoryStream
+            Zip.CopyTo(Copy)
+            Assert.Equal(File.ReadAllBytes(DBFile), Copy.ToArray())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ConnectDBRefusesADatabaseWithoutAValidKeyAndMissingOrWrongFiles()
         Dim DBFile = NewDatabase("INSERT INTO HS_THUADAT (SO_BDDC, SO_THUA) VALUES (-1, -1);")
@@ -123,8 +180,8 @@ Public Class DatabaseTests
             File.SetLastWriteTime(Path.Combine(BakUp, "Xa_2020010100" & i.ToString("00") & ".ABK"), #1/1/2020#.AddDays(i))
         Next
         Dim Size = New FileInfo(DBFile).Length
-        OpenBehindCheck(DBFile)
-        CloseDB()
+        MainWindow(DBFile).mnuMainExit.PerformClick()
+        Assert.Equal({"Bạn muốn thoát chương trình?"}, Messages)
         Assert.True(New FileInfo(DBFile).Length < Size - 900000)
         Dim Kept = Directory.GetFiles(BakUp).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToList()
         Assert.Equal(10, Kept.Count)

@@ -85,4 +85,16 @@ Public Module TestHelpers
         DBKey = "behind-the-licence-check-in-tests"
         RDBKey = DBKey
     End Sub
+
+    ''' <summary>Answers the next file dialog the program shows: types the file name and presses Open/Save.</summary>
+    Public Sub OnFileDialog(ByVal FileName As String)
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim DialogForm = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+        Dialogs.Add(New KeyValuePair(Of Type, Action(Of Form))(DialogForm,
+            Sub(f)
+                Dim Dlg = DialogForm.GetField("owner", Flags).GetValue(f)
+                CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(Dlg), ComboBox).Text = FileName
+                CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(Dlg), Button).PerformClick()
+            End Sub))
+    End Sub
 End Module
