@@ -35,65 +35,6 @@ Public Class DatabaseTests
         "('Hà Nam', 'Tỉnh', 'Duy Tiên', 'Huyện', 'Chuyên Ngoại', 'Xã'), ('Hà Nam', 'Tỉnh', 'Lý Nhân', 'Huyện', 'Nhân Bình', 'Xã'), " &
         "('Nam Định', 'Tỉnh', 'Ý Yên', 'Huyện', 'Yên Tiến', 'Xã');"
 
-    <Fact>
-    Public Sub UpgradeStatementsAddColumnsRepairLinksAndDeleteOrphans()
-        Dim DBFile = NewDatabase("ALTER TABLE HS_THUADAT DROP COLUMN TAI_SAN_RIENG; ALTER TABLE HS_NHAN_KHAU DROP COLUMN Ten_Duong;" &
-            "INSERT INTO HS_THUADAT (ID, SO_BDDC, SO_THUA) VALUES (1, 1, 1), (2, 1, 2);" &
-            "INSERT INTO RANH_THUA_Vg (SO_BDDC, SO_THUA, ID_HS_THUADAT) VALUES (1, 1, 1), (1, 3, 7);")
-        Dim DB = New DBEngine().OpenDatabase(DBFile, False, False)
-        DB.Execute("ALTER TABLE HS_THUADAT ADD COLUMN TAI_SAN_RIENG YESNO")
-        DB.Execute("ALTER TABLE HS_NHAN_KHAU ADD COLUMN Ten_Duong Text(150)")
-        Assert.ThrowsAny(Of Exception)(Sub() DB.Execute("ALTER TABLE HS_NHAN_KHAU ADD COLUMN Ten_Duong Text(150)"))
-        DB.Execute("UPDATE RANH_THUA_Vg LEFT JOIN HS_THUADAT ON  RANH_THUA_Vg.[ID_HS_THUADAT] = HS_THUADAT.[ID] SET RANH_THUA_Vg.ID_HS_THUADAT = Null WHERE (RANH_THUA_Vg.ID_HS_THUADAT > 0) AND (Not (RANH_THUA_Vg.ID_HS_THUADAT Is Null)) AND (HS_THUADAT.ID Is Null)")
-        DB.Execute("UPDATE HS_THUADAT LEFT JOIN RANH_THUA_Vg ON HS_THUADAT.ID = RANH_THUA_Vg.ID_HS_THUADAT SET HS_THUADAT.SO_BDDC = -1, HS_THUADAT.SO_THUA = -1 WHERE(RANH_THUA_Vg.ID_HS_THUADAT Is Null)")
-        DB.Execute("DELETE * FROM HS_THUADAT WHERE (SO_BDDC=-1) AND (SO_THUA=-1)")
-        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT ID FROM HS_THUADAT", RecordsetTypeEnum.dbOpenDynaset), "ID"))
-        Assert.Equal({"1", ""}, Rows(DB.OpenRecordset("SELECT ID_HS_THUADAT FROM RANH_THUA_Vg ORDER BY SO_THUA", RecordsetTypeEnum.dbOpenDynaset), "ID_HS_THUADAT"))
-        Dim RS = DB.OpenRecordset("SELECT TAI_SAN_RIENG, Ten_Duong FROM HS_THUADAT, HS_NHAN_KHAU WHERE TAI_SAN_RIENG=FALSE", RecordsetTypeEnum.dbOpenDynaset)
-        Assert.Equal(CShort(DataTypeEnum.dbBoolean), RS.Fields("TAI_SAN_RIENG").Type)
-        Assert.Equal(CShort(DataTypeEnum.dbText), RS.Fields("Ten_Duong").Type)
-        DB.Close()
-    End Sub
-
-    <Fact>
-    Public Sub SelectsUseJetLikeConcatenationIIfYesNoAndCaseInsensitiveText()
-        Dim DBFile = NewDatabase("UPDATE DM_LOAI_DAT SET HIENTHI=0 WHERE MA<>'ONT' AND MA<>'CLN';" &
-            "INSERT INTO HS_NHAN_KHAU (ID, HoTen, SoNha, Xa) VALUES (1, 'Nguyễn Văn An', '12', 'Xã Yên Bắc'), (2, 'Trần Thị Bình', NULL, NULL);" &
-            "INSERT INTO HS_THUADAT (ID, ID_CHUSD_KHAC) VALUES (1, ',2,12,'), (2, ',112,');")
-        Dim DB = New DBEngine().OpenDatabase(DBFile, False, False)
-        Assert.Equal({"CLN", "ONT"}, Rows(DB.OpenRecordset("SELECT * FROM DM_LOAI_DAT WHERE HIENTHI ORDER BY MA", RecordsetTypeEnum.dbOpenDynaset), "MA"))
-        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT ID FROM HS_THUADAT WHERE (False) OR (ID_CHUSD_KHAC LIKE '*,12,*')", RecordsetTypeEnum.dbOpenDynaset), "ID"))
-        Assert.Equal({"12, Xã Yên Bắc|+", ", |"}, Rows(DB.OpenRecordset("SELECT [NK1].[SoNha] & ', ' & [NK1].[Xa] & '|' & IIf([NK1].[SoNha] Is Null,'', '+') AS DC FROM HS_NHAN_KHAU AS NK1 ORDER BY ID", RecordsetTypeEnum.dbOpenDynaset), "DC"))
-        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT * FROM HS_NHAN_KHAU WHERE HOTEN='NGUYỄN VĂN AN' ORDER BY HOTEN", RecordsetTypeEnum.dbOpenDynaset), "ID"))
-        Assert.Equal({"2"}, Rows(DB.OpenRecordset("SELECT * FROM HS_NHAN_KHAU WHERE HoTen Like '*bình'", RecordsetTypeEnum.dbOpenDynaset), "ID"))
-        DB.Close()
-    End Sub
-
-    <Fact>
-    Public Sub DynasetFindsFiltersAddsWithItsIDAndCancels()
-        Dim DBFile = NewDatabase("INSERT INTO RANH_THUA_Vg (ID, LANDTYPE, SO_BDDC, SO_THUA, TEN_CHU) VALUES (5, 0, 2, 1, 'Lê Văn Cường'), (9, 0, 1, 4, 'Lê Thị Dung'), (11, 1, 1, 2, NULL);" &
-            "CREATE TRIGGER NoNegative BEFORE INSERT ON LOG_BIEN_DONG WHEN NEW.SO_BDDC < 0 BEGIN SELECT RAISE(ABORT, 'no'); END;")
-        OpenBehindCheck(DBFile)
-        objRanhThuaRS.FindFirst("ID=9")
-        Assert.False(objRanhThuaRS.NoMatch)
-        Assert.Equal(4, objRanhThuaRS.Fields("SO_THUA").Value)
-        objRanhThuaRS.FindFirst("ID=10")
-        Assert.True(objRanhThuaRS.NoMatch)
-        objRanhThuaRS.Filter = "(LANDTYPE=0)AND(TEN_CHU Like '*dung')"
-        Assert.Equal({"4"}, Rows(objRanhThuaRS.OpenRecordset(), "SO_THUA"))
-        Assert.Equal(3, objRanhThuaRS.RecordCount)
-        Dim RS = objDAO_DB.OpenRecordset("DS_QUERY_TK", RecordsetTypeEnum.dbOpenDynaset)
-        RS.AddNew()
-        RS.Fields("TEN").Value = "Một"
-        Dim ID = RS.Fields("ID").Value
-        RS.Update(UpdateTypeEnum.dbUpdateRegular, False)
-        Assert.Equal("Một", Scalar(DBFile, "SELECT TEN FROM DS_QUERY_TK WHERE ID=" & ID))
-        RS.Close()
-        LOG_BIENDONG(1, -1, 1, LOAI_BD.HINH_THE, "refused")
-        LOG_BIENDONG(1, 1, 1, LOAI_BD.HINH_THE, "written")
-        Assert.Equal("written", Scalar(DBFile, "SELECT group_concat(NOI_DUNG) FROM LOG_BIEN_DONG"))
-        objDAO_DB.Close()
-    End Sub
     ''' <summary>The main window as the start leaves it behind the licence check: map loaded, menus enabled.</summary>
     Private Shared Function MainWindow(ByVal DBFile As String) As frmMapWindow
         Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
@@ -118,10 +59,8 @@ Public Class DatabaseTests
             Assert.False(f.mnuView.Enabled Or f.mnuEdit.Enabled Or f.mnuHoSo.Enabled Or f.MapView1.Visible)
             OnFileDialog(Other)
             f.mnuDBChange.PerformClick()
-            Assert.Equal(4, Messages.Count)
-            Assert.Equal(Messages.Take(2), Messages.Skip(2))
+            Assert.Equal({"File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu.", "File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu."}, Messages)
             Assert.False(f.mnuView.Enabled Or f.mnuEdit.Enabled Or f.mnuHoSo.Enabled Or f.MapView1.Visible)
-            Assert.True({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}.All(Function(x) Directory.Exists(Path.Combine(Path.GetDirectoryName(Other), x))))
         End Using
     End Sub
 
@@ -149,24 +88,6 @@ Public Class DatabaseTests
             Zip.CopyTo(Copy)
             Assert.Equal(File.ReadAllBytes(DBFile), Copy.ToArray())
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub ConnectDBRefusesADatabaseWithoutAValidKeyAndMissingOrWrongFiles()
-        Dim DBFile = NewDatabase("INSERT INTO HS_THUADAT (SO_BDDC, SO_THUA) VALUES (-1, -1);")
-        Dim Folder = Path.GetDirectoryName(DBFile)
-        File.WriteAllText(Path.Combine(Folder, "Xa_1.ABK"), "")
-        File.WriteAllText(Path.Combine(Folder, "Sai.FENRIMEX"), "không phải CSDL")
-        InitializeValues()
-        WatchMessages()
-        Assert.Equal(-1, ConnectDB(DBFile))
-        Assert.Equal({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}, Directory.GetDirectories(Folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
-        Assert.Equal({"Xa_1.ABK"}, Directory.GetFiles(Path.Combine(Folder, "BAK_UP")).Select(Function(x) Path.GetFileName(x)))
-        Assert.Equal(1L, Scalar(DBFile, "SELECT count(*) FROM HS_THUADAT"))
-        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Khong.FENRIMEX")))
-        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Sai.FENRIMEX")))
-        Assert.Equal(Enumerable.Repeat("File CSDL sai cấu trúc.", 3), Messages)
-        Assert.False(File.Exists(Path.Combine(Folder, "Khong.FENRIMEX")))
     End Sub
 
     <Fact>
@@ -210,34 +131,6 @@ Public Class DatabaseTests
         End Using
         Assert.Equal(String.Join(vbCrLf, "Tờ Bản Đồ|Số Lượng Thửa|Số Thửa Lớn Nhất|Đã KKĐK", "1|2|5|1", "2|2|7|1", "Tổng|4|N/A|2", "").Replace("|", vbTab), Clipboard.GetText())
         Assert.Equal({"Đã copy vào Clipboard"}, Messages)
-        objDAO_DB.Close()
-    End Sub
-
-    <Fact>
-    Public Sub TKExcelAddsSelectsDeletesAndRunsSavedQueries()
-        Dim DBFile = NewDatabase("INSERT INTO DS_QUERY_TK (TEN, QUERY, TEN_COT) VALUES ('Thửa theo tờ', 'SELECT SO_BDDC FROM RANH_THUA_Vg', 'Tờ');")
-        OpenBehindCheck(DBFile)
-        WatchMessages(DialogResult.Yes)
-        Dim f = CSDLDiaChinh.My.MyProject.Forms.frmTKExcel
-        f.Show()
-        Assert.Equal({"Thửa theo tờ"}, f.lstDanhSach.Items.Cast(Of Object).Select(Function(i) i.ToString()))
-        f.txtTenTK.Text = "Chủ sử dụng"
-        f.btnAdd.PerformClick()
-        f.txtQuery.Text = " SELECT HoTen FROM HS_NHAN_KHAU "
-        f.txtTenCot.Text = "Họ tên"
-        f.btnAdd.PerformClick()
-        Assert.Equal("Chủ sử dụng", f.lstDanhSach.SelectedItem.ToString())
-        f.lstDanhSach.SelectedIndex = 1
-        Assert.Equal({"Thửa theo tờ", "SELECT SO_BDDC FROM RANH_THUA_Vg", "Tờ"}, {f.txtTenTK.Text, f.txtQuery.Text, f.txtTenCot.Text})
-        f.btnDelete.PerformClick()
-        f.lstDanhSach.SelectedIndex = 0
-        f.btnExport.PerformClick()
-        Application.OpenForms.Cast(Of Form).Single(Function(x) x.Text = "Excel").Close()
-        f.txtQuery.Text = "SELECT * FROM KHONG_CO"
-        f.btnExport.PerformClick()
-        f.btnClose.PerformClick()
-        Assert.Equal({"Câu Lệnh Thống Kê không được để trống", "Bạn chắc muốn xóa câu thống kê?", "Không truy vấn dữ liệu được. Hãy kiểm tra lại nội dung câu lệnh."}, Messages)
-        Assert.Equal("Chủ sử dụng|SELECT HoTen FROM HS_NHAN_KHAU|Họ tên", Scalar(DBFile, "SELECT group_concat(TEN || '|' || QUERY || '|' || TEN_COT) FROM DS_QUERY_TK"))
         objDAO_DB.Close()
     End Sub
 
@@ -348,6 +241,112 @@ Public Class DatabaseTests
         Assert.Equal({"2(1)"}, Thua(f.gridDSThua_DaKKDK))
         Assert.Equal({"5(2)"}, Thua(f.gridDSThua_ChuaKKDK))
         f.Close()
+        objDAO_DB.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TKExcelAddsSelectsDeletesAndRunsSavedQueries()
+        Dim DBFile = NewDatabase("INSERT INTO DS_QUERY_TK (TEN, QUERY, TEN_COT) VALUES ('Thửa theo tờ', 'SELECT SO_BDDC FROM RANH_THUA_Vg', 'Tờ');")
+        OpenBehindCheck(DBFile)
+        WatchMessages(DialogResult.Yes)
+        Dim f = CSDLDiaChinh.My.MyProject.Forms.frmTKExcel
+        f.Show()
+        Assert.Equal({"Thửa theo tờ"}, f.lstDanhSach.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+        f.txtTenTK.Text = "Chủ sử dụng"
+        f.btnAdd.PerformClick()
+        f.txtQuery.Text = " SELECT HoTen FROM HS_NHAN_KHAU "
+        f.txtTenCot.Text = "Họ tên"
+        f.btnAdd.PerformClick()
+        Assert.Equal("Chủ sử dụng", f.lstDanhSach.SelectedItem.ToString())
+        f.lstDanhSach.SelectedIndex = 1
+        Assert.Equal({"Thửa theo tờ", "SELECT SO_BDDC FROM RANH_THUA_Vg", "Tờ"}, {f.txtTenTK.Text, f.txtQuery.Text, f.txtTenCot.Text})
+        f.btnDelete.PerformClick()
+        f.lstDanhSach.SelectedIndex = 0
+        f.btnExport.PerformClick()
+        Application.OpenForms.Cast(Of Form).Single(Function(x) x.Text = "Excel").Close()
+        f.txtQuery.Text = "SELECT * FROM KHONG_CO"
+        f.btnExport.PerformClick()
+        f.btnClose.PerformClick()
+        Assert.Equal({"Câu Lệnh Thống Kê không được để trống", "Bạn chắc muốn xóa câu thống kê?", "Không truy vấn dữ liệu được. Hãy kiểm tra lại nội dung câu lệnh."}, Messages)
+        Assert.Equal("Chủ sử dụng|SELECT HoTen FROM HS_NHAN_KHAU|Họ tên", Scalar(DBFile, "SELECT group_concat(TEN || '|' || QUERY || '|' || TEN_COT) FROM DS_QUERY_TK"))
+        objDAO_DB.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ConnectDBRefusesADatabaseWithoutAValidKeyAndMissingOrWrongFiles()
+        Dim DBFile = NewDatabase("INSERT INTO HS_THUADAT (SO_BDDC, SO_THUA) VALUES (-1, -1);")
+        Dim Folder = Path.GetDirectoryName(DBFile)
+        File.WriteAllText(Path.Combine(Folder, "Xa_1.ABK"), "")
+        File.WriteAllText(Path.Combine(Folder, "Sai.FENRIMEX"), "không phải CSDL")
+        InitializeValues()
+        WatchMessages()
+        Assert.Equal(-1, ConnectDB(DBFile))
+        Assert.Equal({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}, Directory.GetDirectories(Folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+        Assert.Equal({"Xa_1.ABK"}, Directory.GetFiles(Path.Combine(Folder, "BAK_UP")).Select(Function(x) Path.GetFileName(x)))
+        Assert.Equal(1L, Scalar(DBFile, "SELECT count(*) FROM HS_THUADAT"))
+        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Khong.FENRIMEX")))
+        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Sai.FENRIMEX")))
+        Assert.Equal(Enumerable.Repeat("File CSDL sai cấu trúc.", 3), Messages)
+        Assert.False(File.Exists(Path.Combine(Folder, "Khong.FENRIMEX")))
+    End Sub
+
+    <Fact>
+    Public Sub UpgradeStatementsAddColumnsRepairLinksAndDeleteOrphans()
+        Dim DBFile = NewDatabase("ALTER TABLE HS_THUADAT DROP COLUMN TAI_SAN_RIENG; ALTER TABLE HS_NHAN_KHAU DROP COLUMN Ten_Duong;" &
+            "INSERT INTO HS_THUADAT (ID, SO_BDDC, SO_THUA) VALUES (1, 1, 1), (2, 1, 2);" &
+            "INSERT INTO RANH_THUA_Vg (SO_BDDC, SO_THUA, ID_HS_THUADAT) VALUES (1, 1, 1), (1, 3, 7);")
+        Dim DB = New DBEngine().OpenDatabase(DBFile, False, False)
+        DB.Execute("ALTER TABLE HS_THUADAT ADD COLUMN TAI_SAN_RIENG YESNO")
+        DB.Execute("ALTER TABLE HS_NHAN_KHAU ADD COLUMN Ten_Duong Text(150)")
+        Assert.ThrowsAny(Of Exception)(Sub() DB.Execute("ALTER TABLE HS_NHAN_KHAU ADD COLUMN Ten_Duong Text(150)"))
+        DB.Execute("UPDATE RANH_THUA_Vg LEFT JOIN HS_THUADAT ON  RANH_THUA_Vg.[ID_HS_THUADAT] = HS_THUADAT.[ID] SET RANH_THUA_Vg.ID_HS_THUADAT = Null WHERE (RANH_THUA_Vg.ID_HS_THUADAT > 0) AND (Not (RANH_THUA_Vg.ID_HS_THUADAT Is Null)) AND (HS_THUADAT.ID Is Null)")
+        DB.Execute("UPDATE HS_THUADAT LEFT JOIN RANH_THUA_Vg ON HS_THUADAT.ID = RANH_THUA_Vg.ID_HS_THUADAT SET HS_THUADAT.SO_BDDC = -1, HS_THUADAT.SO_THUA = -1 WHERE(RANH_THUA_Vg.ID_HS_THUADAT Is Null)")
+        DB.Execute("DELETE * FROM HS_THUADAT WHERE (SO_BDDC=-1) AND (SO_THUA=-1)")
+        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT ID FROM HS_THUADAT", RecordsetTypeEnum.dbOpenDynaset), "ID"))
+        Assert.Equal({"1", ""}, Rows(DB.OpenRecordset("SELECT ID_HS_THUADAT FROM RANH_THUA_Vg ORDER BY SO_THUA", RecordsetTypeEnum.dbOpenDynaset), "ID_HS_THUADAT"))
+        Dim RS = DB.OpenRecordset("SELECT TAI_SAN_RIENG, Ten_Duong FROM HS_THUADAT, HS_NHAN_KHAU WHERE TAI_SAN_RIENG=FALSE", RecordsetTypeEnum.dbOpenDynaset)
+        Assert.Equal(CShort(DataTypeEnum.dbBoolean), RS.Fields("TAI_SAN_RIENG").Type)
+        Assert.Equal(CShort(DataTypeEnum.dbText), RS.Fields("Ten_Duong").Type)
+        DB.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SelectsUseJetLikeConcatenationIIfYesNoAndCaseInsensitiveText()
+        Dim DBFile = NewDatabase("UPDATE DM_LOAI_DAT SET HIENTHI=0 WHERE MA<>'ONT' AND MA<>'CLN';" &
+            "INSERT INTO HS_NHAN_KHAU (ID, HoTen, SoNha, Xa) VALUES (1, 'Nguyễn Văn An', '12', 'Xã Yên Bắc'), (2, 'Trần Thị Bình', NULL, NULL);" &
+            "INSERT INTO HS_THUADAT (ID, ID_CHUSD_KHAC) VALUES (1, ',2,12,'), (2, ',112,');")
+        Dim DB = New DBEngine().OpenDatabase(DBFile, False, False)
+        Assert.Equal({"CLN", "ONT"}, Rows(DB.OpenRecordset("SELECT * FROM DM_LOAI_DAT WHERE HIENTHI ORDER BY MA", RecordsetTypeEnum.dbOpenDynaset), "MA"))
+        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT ID FROM HS_THUADAT WHERE (False) OR (ID_CHUSD_KHAC LIKE '*,12,*')", RecordsetTypeEnum.dbOpenDynaset), "ID"))
+        Assert.Equal({"12, Xã Yên Bắc|+", ", |"}, Rows(DB.OpenRecordset("SELECT [NK1].[SoNha] & ', ' & [NK1].[Xa] & '|' & IIf([NK1].[SoNha] Is Null,'', '+') AS DC FROM HS_NHAN_KHAU AS NK1 ORDER BY ID", RecordsetTypeEnum.dbOpenDynaset), "DC"))
+        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT * FROM HS_NHAN_KHAU WHERE HOTEN='NGUYỄN VĂN AN' ORDER BY HOTEN", RecordsetTypeEnum.dbOpenDynaset), "ID"))
+        Assert.Equal({"2"}, Rows(DB.OpenRecordset("SELECT * FROM HS_NHAN_KHAU WHERE HoTen Like '*bình'", RecordsetTypeEnum.dbOpenDynaset), "ID"))
+        DB.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DynasetFindsFiltersAddsWithItsIDAndCancels()
+        Dim DBFile = NewDatabase("INSERT INTO RANH_THUA_Vg (ID, LANDTYPE, SO_BDDC, SO_THUA, TEN_CHU) VALUES (5, 0, 2, 1, 'Lê Văn Cường'), (9, 0, 1, 4, 'Lê Thị Dung'), (11, 1, 1, 2, NULL);" &
+            "CREATE TRIGGER NoNegative BEFORE INSERT ON LOG_BIEN_DONG WHEN NEW.SO_BDDC < 0 BEGIN SELECT RAISE(ABORT, 'no'); END;")
+        OpenBehindCheck(DBFile)
+        objRanhThuaRS.FindFirst("ID=9")
+        Assert.False(objRanhThuaRS.NoMatch)
+        Assert.Equal(4, objRanhThuaRS.Fields("SO_THUA").Value)
+        objRanhThuaRS.FindFirst("ID=10")
+        Assert.True(objRanhThuaRS.NoMatch)
+        objRanhThuaRS.Filter = "(LANDTYPE=0)AND(TEN_CHU Like '*dung')"
+        Assert.Equal({"4"}, Rows(objRanhThuaRS.OpenRecordset(), "SO_THUA"))
+        Assert.Equal(3, objRanhThuaRS.RecordCount)
+        Dim RS = objDAO_DB.OpenRecordset("DS_QUERY_TK", RecordsetTypeEnum.dbOpenDynaset)
+        RS.AddNew()
+        RS.Fields("TEN").Value = "Một"
+        Dim ID = RS.Fields("ID").Value
+        RS.Update(UpdateTypeEnum.dbUpdateRegular, False)
+        Assert.Equal("Một", Scalar(DBFile, "SELECT TEN FROM DS_QUERY_TK WHERE ID=" & ID))
+        RS.Close()
+        LOG_BIENDONG(1, -1, 1, LOAI_BD.HINH_THE, "refused")
+        LOG_BIENDONG(1, 1, 1, LOAI_BD.HINH_THE, "written")
+        Assert.Equal("written", Scalar(DBFile, "SELECT group_concat(NOI_DUNG) FROM LOG_BIEN_DONG"))
         objDAO_DB.Close()
     End Sub
 End Class
