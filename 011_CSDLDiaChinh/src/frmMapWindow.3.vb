@@ -351,7 +351,8 @@ Partial Public Class frmMapWindow
 
             Select Case SplitType
                 Case 0
-                    Dim lLoop As PBasic.PolylineGeometry = objSeamLine_DisplaySvc.GetGeometry(1)
+                    ' The seam is a polygon when splitting by area, so it is read late-bound.
+                    Dim lLoop As Object = objSeamLine_DisplaySvc.GetGeometry(1)
                     ' Points are 1-based, so this passes the last seam point. The guard skips an
                     ' empty seam line.
                     If lLoop.Points.Count > 0 Then objSeamLine_DisplaySvc.DynamicPoint(lLoop.Points.Item(lLoop.Points.Count))

@@ -19,7 +19,7 @@ Partial Public Class frmMapWindow
     Dim OUT_Node As Integer
     Dim I As Integer
     Dim itsPolyline As PBasic.LineGeometry
-    Dim objPolyLine As PBasic.PolylineGeometry
+    Dim objPolyLine As Object ' the seam is a polygon when splitting by area
     Dim ObjSnapLayer As Integer
     Dim itsPoint As PBasic.point
     Dim DirectAngle As Double

@@ -361,5 +361,78 @@ Partial Public Class frmMapWindow
             ExceptionHandler(ex, False)
         End Try
     End Sub
+    ''' <summary>
+    ''' Saves the split: the original parcel's row takes result 01 and a new row result 02, each with
+    ''' its typed numbers and map area. A result whose "Giữ thông tin từ thửa gốc" box is cleared
+    ''' keeps only the original's land type.
+    ''' </summary>
+    Private Sub btnChiaThuaOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChiaThuaOK.Click
+        Dim SoTo01, SoThua01, SoTo02, SoThua02, LandType, i As Integer
+        Try
+            If Not Doc_SoToThua(txtSoTo01, txtSoThua01, SoTo01, SoThua01) OrElse Not Doc_SoToThua(txtSoTo02, txtSoThua02, SoTo02, SoThua02) Then Exit Sub
+            objRanhThuaRS.FindFirst("ID=" & OUT_TDGoc_ID.ToString)
+            LandType = FVal(objRanhThuaRS.Fields("LANDTYPE"), 0)
+            ' Row 01 keeps the original's ID, so the original is left out of both checks; the two
+            ' results may share only temporary (0) numbers.
+            If Trung_ToThua(SoTo01, SoThua01, OUT_TDGoc_ID.ToString, LandType) Or Trung_ToThua(SoTo02, SoThua02, OUT_TDGoc_ID.ToString, LandType) _
+               Or (SoTo01 = SoTo02 And SoThua01 = SoThua02 And SoTo01 > 0 And SoThua01 > 0) Then
+                MsgBox("Số tờ, số thửa bị trùng. Bạn cần xác định lại." & vbCrLf & "Bạn có thể chọn giá trị 0 cho các thửa tạm.", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            LOG_BIENDONG(OUT_TDGoc_ID, OUT_TDGoc_SoTo, OUT_TDGoc_SoThua, LOAI_BD.HINH_THE, "Chia thửa " & OUT_TDGoc_SoThua & "(" & OUT_TDGoc_SoTo & ") thành " & _
+                         SoThua01 & "(" & SoTo01 & "), " & SoThua02 & "(" & SoTo02 & ")")
+            Dim TDGoc(objRanhThuaRS.Fields.Count - 1) As Object
+            For i = 0 To UBound(TDGoc)
+                TDGoc(i) = objRanhThuaRS.Fields(i).Value
+            Next
+            objRanhThuaRS.Edit()
+            Ghi_ThuaDat(TDGoc, chkCopyInfo01.Checked, OUT_TD01_Geo, SoTo01, SoThua01)
+            objRanhThuaRS.AddNew()
+            Ghi_ThuaDat(TDGoc, chkCopyInfo02.Checked, OUT_TD02_Geo, SoTo02, SoThua02)
+            CapNhat_ChuLanCan(OUT_TD01_Geo)
+            CapNhat_ChuLanCan(OUT_TD02_Geo)
+            EM_ClearValue()
+            ReloadMapData(True)
+        Catch ex As Exception
+            ExceptionHandler(ex, False)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills the row that objRanhThuaRS has in Edit or AddNew and saves it: the original's values
+    ''' (all of them with KeepInfo, else only the land type; none when TDGoc is Nothing), then the
+    ''' geometry, the numbers and the map area.
+    ''' </summary>
+    Private Sub Ghi_ThuaDat(ByVal TDGoc() As Object, ByVal KeepInfo As Boolean, ByVal objGeometry As Object, ByVal SoTo As Integer, ByVal SoThua As Integer)
+        Dim objGeoBlob As Object = Nothing
+        If TDGoc IsNot Nothing Then
+            For i As Integer = 0 To UBound(TDGoc)
+                Select Case objRanhThuaRS.Fields(i).Name
+                    Case "ID"
+                    Case "LANDTYPE" : objRanhThuaRS.Fields(i).Value = TDGoc(i)
+                    Case Else : objRanhThuaRS.Fields(i).Value = IIf(KeepInfo, TDGoc(i), DBNull.Value)
+                End Select
+            Next
+        End If
+        objStorage_Service.GeometryToStorage(objGeometry, objGeoBlob)
+        objRanhThuaRS.Fields(TD_GEOMETRY_FN).Value = objGeoBlob
+        objRanhThuaRS.Fields("SO_BDDC").Value = SoTo
+        objRanhThuaRS.Fields("SO_THUA").Value = SoThua
+        objRanhThuaRS.Fields("DIEN_TICH_BD").Value = GeometryArea(objGeometry)
+        objRanhThuaRS.Update()
+    End Sub
+    ''' <summary>
+    ''' Reads the sheet and parcel numbers typed for a new parcel; False, with the message, unless
+    ''' both are whole numbers from 0 (0 marks a temporary parcel).
+    ''' </summary>
+    Private Function Doc_SoToThua(ByVal txtSoTo As TextBox, ByVal txtSoThua As TextBox, ByRef SoTo As Integer, ByRef SoThua As Integer) As Boolean
+        Try
+            SoTo = CInt(txtSoTo.Text)
+            SoThua = CInt(txtSoThua.Text)
+            If SoTo >= 0 And SoThua >= 0 Then Return True
+        Catch
+        End Try
+        MsgBox("Kiểm tra lại giá trị của Số tờ, Số thửa.", MsgBoxStyle.Critical)
+        Return False
+    End Function
 
 End Class

@@ -96,7 +96,7 @@ Partial Public Class frmMapWindow
             Next
             OUT_TDGOP_Geometry = GetMergeredGeometry(Geos)
             If OUT_TDGOP_Geometry Is Nothing Then
-                MsgBox("Các thửa đất được chọn không liền kề nhau, không thể gộp.", MsgBoxStyle.Exclamation)
+                MsgBox("Bạn phải chọn các thửa đất liền kề trước (dùng phím Ctrl)", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             OUT_TDGOP_Area = GeometryArea(OUT_TDGOP_Geometry)
@@ -161,6 +161,53 @@ Partial Public Class frmMapWindow
             objTDCon_DisplaySvc = Nothing
 
 
+        Catch ex As Exception
+            ExceptionHandler(ex, False)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' The parcel chosen here is the one whose information the merged parcel keeps; its numbers
+    ''' become the merged parcel's, which the user may retype.
+    ''' </summary>
+    Private Sub cmbGopThua_DS_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbGopThua_DS.SelectedIndexChanged
+        If cmbGopThua_DS.SelectedIndex < 0 Then Exit Sub
+        With CType(cmbGopThua_DS.SelectedItem, clsThuaData)
+            txtSotoGop.Text = .SoTo.ToString
+            txtSoThuaGop.Text = .SoThua.ToString
+        End With
+    End Sub
+    ''' <summary>
+    ''' Saves the merge: the chosen parcel keeps its row and information and takes the merged
+    ''' geometry, the typed numbers and the total area; the other merged parcels are removed.
+    ''' </summary>
+    Private Sub btnGopThua_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGopThua_OK.Click
+        Dim SoTo, SoThua As Integer
+        Dim IDs As String = "", DSThua As String = ""
+        Try
+            If Not Doc_SoToThua(txtSotoGop, txtSoThuaGop, SoTo, SoThua) Then Exit Sub
+            Dim ThuaGiu As clsThuaData = cmbGopThua_DS.SelectedItem
+            For Each Thua As clsThuaData In cmbGopThua_DS.Items
+                IDs &= "," & Thua.ID.ToString
+                DSThua &= ", " & Thua.SoThua.ToString & "(" & Thua.SoTo.ToString & ")"
+            Next
+            objRanhThuaRS.FindFirst("ID=" & ThuaGiu.ID.ToString)
+            ' The merged parcels are left out of the check, since they all give way to the result.
+            If Trung_ToThua(SoTo, SoThua, IDs.Substring(1), FVal(objRanhThuaRS.Fields("LANDTYPE"), 0)) Then
+                MsgBox("Số tờ, số thửa bị trùng. Bạn cần xác định lại." & vbCrLf & "Bạn có thể chọn giá trị 0 cho các thửa tạm.", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            LOG_BIENDONG(ThuaGiu.ID, SoTo, SoThua, LOAI_BD.HINH_THE, "Gộp thửa " & DSThua.Substring(2) & " thành thửa " & SoThua & "(" & SoTo & ")")
+            objRanhThuaRS.Edit()
+            Ghi_ThuaDat(Nothing, True, OUT_TDGOP_Geometry, SoTo, SoThua)
+            For Each Thua As clsThuaData In cmbGopThua_DS.Items
+                If Thua.ID <> ThuaGiu.ID Then
+                    objRanhThuaRS.FindFirst("ID=" & Thua.ID.ToString)
+                    objRanhThuaRS.Delete()
+                End If
+            Next
+            CapNhat_ChuLanCan(OUT_TDGOP_Geometry)
+            GopThua_Exit()
+            ReloadMapData(True)
         Catch ex As Exception
             ExceptionHandler(ex, False)
         End Try

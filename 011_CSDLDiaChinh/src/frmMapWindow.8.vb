@@ -361,6 +361,53 @@ Partial Public Class frmMapWindow
     End Sub
 
 #Region " FORM DOI LOAI THUA "
+    Private Sub mnuDoiLoaiThua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDoiLoaiThua.Click
+        If MapFunct = 0 Then
+            If MapView1.MapViewSelectedObjects.Count() > 0 Then
+                lblDoiLT_GC.Text = "Đổi " & MapView1.MapViewSelectedObjects.Count().ToString & " thửa đất đang chọn sang loại:"
+                MapFunct = MAPFUNC_CHANGETYPE
+                grpDoiLoaiThua.Visible = True
+            Else
+                MsgBox("Bạn phải chọn trước các thửa đất cần đổi loại", MsgBoxStyle.Exclamation)
+            End If
+        Else
+            MsgBox("Bạn cần thoát khỏi chức năng hiện tại trước.", MsgBoxStyle.Exclamation)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Gives every selected object the LANDTYPE of the chosen list entry (its index: 0 parcel, 1 road,
+    ''' 2 watercourse). Nothing changes if one of them would then share its sheet and parcel numbers.
+    ''' </summary>
+    Private Sub btnDoiLT_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDoiLT_OK.Click
+        Dim i As Integer
+        Dim LoaiMoi As Integer = cmbDoiLT_DSLoai.SelectedIndex
+        Dim IDs As New List(Of Integer)
+        Try
+            For i = 1 To MapView1.MapViewSelectedObjects.Count
+                IDs.Add(MapView1.MapViewSelectedObjects.Item(i).Recordset.GFields("ID").Value)
+                objRanhThuaRS.FindFirst("ID=" & IDs(i - 1).ToString)
+                If Trung_ToThua(FVal(objRanhThuaRS.Fields("SO_BDDC"), 0), FVal(objRanhThuaRS.Fields("SO_THUA"), 0), IDs(i - 1).ToString, LoaiMoi) Then
+                    MsgBox("Số tờ, số thửa bị trùng. Bạn cần xác định lại." & vbCrLf & "Bạn có thể chọn giá trị 0 cho các thửa tạm.", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
+            Next
+            For Each ID As Integer In IDs
+                objRanhThuaRS.FindFirst("ID=" & ID.ToString)
+                LOG_BIENDONG(ID, FVal(objRanhThuaRS.Fields("SO_BDDC"), 0), FVal(objRanhThuaRS.Fields("SO_THUA"), 0), LOAI_BD.CHUYEN_LOP, "Đổi loại thửa sang " & cmbDoiLT_DSLoai.Text)
+                objRanhThuaRS.Edit()
+                objRanhThuaRS.Fields("LANDTYPE").Value = LoaiMoi
+                objRanhThuaRS.Update()
+                ' Only parcels count as neighbours, so the touching parcels' owner lists change too.
+                CapNhat_ChuLanCan(objRanhThuaRS.Fields(TD_GEOMETRY_FN).Value, False)
+            Next
+            btnDoiLT_Cancel_Click(sender, e)
+            ReloadMapData(True)
+        Catch ex As Exception
+            ExceptionHandler(ex, False)
+        End Try
+    End Sub
+
     Private Sub btnDoiLT_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDoiLT_Cancel.Click
         grpDoiLoaiThua.Visible = False
         ' Cancelling this panel ends the current function so other commands are allowed again.
