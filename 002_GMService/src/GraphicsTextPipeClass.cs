@@ -5,7 +5,7 @@ namespace GMService
     using  PDBPipe;
     using System.Runtime.CompilerServices;
 
-    [CoClass(typeof(GraphicsTextPipeClass)), Guid("7438932A-A25F-11D1-B8AA-00609738317A")]
+    [CoClass(typeof(GraphicsTextPipeStandIn)), Guid("7438932A-A25F-11D1-B8AA-00609738317A")]
     public interface GraphicsTextPipe : _GraphicsTextPipe
     {
     }

@@ -2,7 +2,7 @@ namespace PCSS
 {
     using System.Runtime.InteropServices;
 
-    [ComImport, Guid("535f6210-2996-11ce-9bc7-08003622ff01"), CoClass(typeof(CoordSystemsMgrClass))]
+    [ComImport, Guid("535f6210-2996-11ce-9bc7-08003622ff01"), CoClass(typeof(CoordSystemsMgrStandIn))]
     public interface CoordSystemsMgr : DGMCoordSystemsMgr { }
 
     [ComImport, Guid("75692B94-F328-11D0-BC0C-080036EA3003"), CoClass(typeof(LeastSquaresClass))]

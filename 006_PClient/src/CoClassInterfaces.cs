@@ -35,13 +35,13 @@ namespace PClient
     [ComImport, Guid("24BD4000-F12A-11CF-AC01-08003601B769"), CoClass(typeof(GeometryEditServiceClass))]
     public interface GeometryEditService : _DGMGeometryEditService { }
 
-    [ComImport, Guid("7CB5DE80-C629-11CF-ABF4-08003601B769"), CoClass(typeof(GeometryStorageServiceClass))]
+    [ComImport, Guid("7CB5DE80-C629-11CF-ABF4-08003601B769"), CoClass(typeof(GeometryStorageServiceStandIn))]
     public interface GeometryStorageService : DGMGeometryStorageService { }
 
     [ComImport, Guid("118B50E5-4489-11D0-A1C9-08003601D502"), CoClass(typeof(MeasurementDisplayClass))]
     public interface MeasurementDisplay : IGMMeasurementDisplay2 { }
 
-    [ComImport, Guid("9140B681-D411-11CF-A1A0-08003601D502"), CoClass(typeof(MeasurementServiceClass))]
+    [ComImport, Guid("9140B681-D411-11CF-A1A0-08003601D502"), CoClass(typeof(MeasurementServiceStandIn))]
     public interface MeasurementService : DGMMeasurementService2 { }
 
     [ComImport, Guid("7EAFFB71-35E3-11D0-A1C4-08003601D502"), CoClass(typeof(SpatialFiltersClass))]
@@ -65,7 +65,7 @@ namespace PClient
     [ComImport, Guid("e921ba1e-2e62-11d0-826f-080036fe2802"), CoClass(typeof(BrowseFolderDialogClass))]
     public interface BrowseFolderDialog : _DGMBrowseFolderDialog { }
 
-    [ComImport, Guid("437fa320-dacb-11cf-a1a2-08003601d502"), CoClass(typeof(ConnectionClass))]
+    [ComImport, Guid("437fa320-dacb-11cf-a1a2-08003601d502"), CoClass(typeof(ConnectionStandIn))]
     public interface Connection : DGMConnection, DGMConnectionEvents_Event { }
 
     [ComImport, Guid("CBB3F470-BFA8-11cf-BB92-080036B51902"), CoClass(typeof(ClipboardServiceClass))]

@@ -62,7 +62,7 @@ namespace PDBPipe
     [ComImport, Guid("B3AE0CDA-1AA5-4DC4-AA95-B9881806516A"), CoClass(typeof(ValueListFilterWrapperClass))]
     public interface ValueListFilterWrapper : IGMCustomPipeWrapper { }
 
-    [ComImport, Guid("09713385-9D72-11D5-9283-0000E22B9EF0"), CoClass(typeof(CustomDataPipeClass))]
+    [ComImport, Guid("09713385-9D72-11D5-9283-0000E22B9EF0"), CoClass(typeof(CustomDataPipeStandIn))]
     public interface CustomDataPipe : DGMCustomDataPipe { }
 
     [ComImport, Guid("1D534CF0-10C3-11D4-8084-006008A495B4"), CoClass(typeof(CustomFieldsPipeClass))]

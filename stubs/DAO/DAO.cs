@@ -5,6 +5,8 @@ using System.IO;
 using System.Linq;
 using Mono.Data.Sqlite;
 
+[assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Interop.PDBPipe")]
+
 namespace DAO
 {
     public enum RecordsetTypeEnum { dbOpenDynaset = 2, dbDynaset = 2 }
