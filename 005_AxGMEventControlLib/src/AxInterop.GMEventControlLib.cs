@@ -59,7 +59,7 @@ namespace AxGMEventControlLib {
     [DesignTimeVisibleAttribute(true)]
     [DefaultEvent("LostFocusEvent")]
     [ClsidAttribute("{2635e9fc-96c9-11cf-8638-08003601b01f}")]
-    public class AxEventControl : AxHost {
+    public class AxEventControl : AxHostStandIn.AxHost {
         
         // making sure the object is inited with the correct clsid
         public AxEventControl() : 
@@ -71,7 +71,7 @@ namespace AxGMEventControlLib {
         
         private AxEventControlEventMulticaster eventMulticaster;
         
-        private AxHost.ConnectionPointCookie cookie;
+        private ConnectionPointCookie cookie;
         
         [DispId(1)]
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
@@ -426,7 +426,7 @@ namespace AxGMEventControlLib {
         protected override void CreateSink() {
             try {
                 this.eventMulticaster = new AxEventControlEventMulticaster(this);
-                this.cookie = new AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(GMEventControlLib._DGMEventControlEvents));
+                this.cookie = new ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(GMEventControlLib._DGMEventControlEvents));
             }
             catch (System.Exception ) {
             }

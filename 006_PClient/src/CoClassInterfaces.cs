@@ -14,7 +14,7 @@ namespace PClient
     [ComImport, Guid("C0E80690-C8C2-11D1-A256-0060973831CE"), CoClass(typeof(GeometryConstructionServiceClass))]
     public interface GeometryConstructionService : DGMGeometryConstructionService { }
 
-    [ComImport, Guid("298F2F50-E1AD-11CF-ABFE-08003601B769"), CoClass(typeof(GeometryDigitizeServiceClass))]
+    [ComImport, Guid("298F2F50-E1AD-11CF-ABFE-08003601B769"), CoClass(typeof(GeometryDigitizeServiceStandIn))]
     public interface GeometryDigitizeService : _DGMGeometryDigitizeService { }
 
     [ComImport, Guid("0971342B-9D72-11D5-9283-0000E22B9EF0"), CoClass(typeof(GMCollectionClass))]
@@ -32,7 +32,7 @@ namespace PClient
     [ComImport, Guid("69060C30-C183-11D0-96E2-006097382A0D"), CoClass(typeof(GMPropertiesClass))]
     public interface GMProperties : IGMProperties, ExtendedPropertySetEvents_Event { }
 
-    [ComImport, Guid("24BD4000-F12A-11CF-AC01-08003601B769"), CoClass(typeof(GeometryEditServiceClass))]
+    [ComImport, Guid("24BD4000-F12A-11CF-AC01-08003601B769"), CoClass(typeof(GeometryEditServiceStandIn))]
     public interface GeometryEditService : _DGMGeometryEditService { }
 
     [ComImport, Guid("7CB5DE80-C629-11CF-ABF4-08003601B769"), CoClass(typeof(GeometryStorageServiceClass))]
@@ -50,7 +50,7 @@ namespace PClient
     [ComImport, Guid("37DA93B1-8BFD-11CF-B970-08003601BCB7"), CoClass(typeof(StatisticsServiceClass))]
     public interface StatisticsService : _DGMStatisticsService { }
 
-    [ComImport, Guid("3BACB624-206C-11D1-B880-00609738317A"), CoClass(typeof(SnapServiceClass))]
+    [ComImport, Guid("3BACB624-206C-11D1-B880-00609738317A"), CoClass(typeof(SnapServiceStandIn))]
     public interface SnapService : DGMSnapService { }
 
     [ComImport, Guid("42F40EB0-F531-11CF-A1AB-08003601D502"), CoClass(typeof(ServerTransServiceClass))]

@@ -41,13 +41,13 @@ namespace PView
     [ComImport, Guid("3FD99C48-1D62-11D0-99B7-08003601E42C"), CoClass(typeof(HandleStyleClass))]
     public interface HandleStyle : _DGMHandleStyle { }
 
-    [ComImport, Guid("C78A2622-9165-11CF-BED2-08003601E3E7"), CoClass(typeof(LegendClass))]
+    [ComImport, Guid("C78A2622-9165-11CF-BED2-08003601E3E7"), CoClass(typeof(LegendStandIn))]
     public interface Legend : _DGMLegend, _ILegendEvents_Event { }
 
     [ComImport, Guid("0E5F5491-A537-11CF-BEEF-08003601E3E7"), CoClass(typeof(LegendEntriesClass))]
     public interface LegendEntries : _DGMLegendEntries, IGMLegendEntryEvents_Event { }
 
-    [ComImport, Guid("4A0CA36B-16A4-456A-97D4-F5782E2C0281"), CoClass(typeof(LegendEntryClass))]
+    [ComImport, Guid("4A0CA36B-16A4-456A-97D4-F5782E2C0281"), CoClass(typeof(LegendEntryStandIn))]
     public interface LegendEntry : _DGMLegendEntry { }
 
     [ComImport, Guid("097134DD-9D72-11D5-9283-0000E22B9EF0"), CoClass(typeof(AnimationPropertiesClass))]

@@ -244,7 +244,7 @@ namespace PView
         gmgroSequenceUnitModeProportionalToWidth = 2,
     }
     [ComImport]
-    [CoClass(typeof(StyleServiceClass))]
+    [CoClass(typeof(StyleServiceStandIn))]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [Guid("586E5E29-9F69-4521-9139-6789F041438F")]
     public interface StyleService : IStyleService

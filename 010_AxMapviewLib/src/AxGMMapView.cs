@@ -7,17 +7,17 @@ namespace AxMapviewLib {
     [DefaultEvent("BeforeSetCursor")]
     [System.Windows.Forms.AxHost.ClsidAttribute("{47e3fd0d-88a2-11cf-a17b-08003606e802}")]
     [DesignTimeVisible(true)]
-    public class AxGMMapView : System.Windows.Forms.AxHost {
+    public class AxGMMapView : AxHostStandIn.AxHost {
         private MapviewLib._DMapview ocx;
         private AxGMMapViewEventMulticaster eventMulticaster;
-        private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+        private AxHostStandIn.AxHost.ConnectionPointCookie cookie;
         
         
         private _DMapviewEvents_BeforeSetCursorEventHandler OnBeforeSetCursorEvent;
         
         public AxGMMapView() : 
                 base("47e3fd0d-88a2-11cf-a17b-08003606e802") {
-            this.SetAboutBoxDelegate(new System.Windows.Forms.AxHost.AboutBoxDelegate(this.AboutBox));
+            this.SetAboutBoxDelegate(new AboutBoxDelegate(this.AboutBox));
         }
         
         [DispId(1)]
@@ -706,7 +706,7 @@ namespace AxMapviewLib {
         protected override void CreateSink() {
             try {
                 this.eventMulticaster = new AxGMMapViewEventMulticaster(this);
-                this.cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(MapviewLib._DMapviewEvents));
+                this.cookie = new AxHostStandIn.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(MapviewLib._DMapviewEvents));
             }
             catch (System.Exception) {
             }

@@ -153,13 +153,17 @@ namespace PBasic
     public interface EventServer { }
     public class EventServerClass : EventServer { }
 
-    // Locating needs the map view; the map stand-in supplies it.
+    // The map view stand-in locates (the objects within PixelTolerance pixels of the point geometry).
     [CoClass(typeof(SmartLocateServiceClass))]
     public interface SmartLocateService { int FenceMode { get; set; } int PixelTolerance { get; set; } void Locate(object geometry, object mapView, object locatedObjects); }
     public class SmartLocateServiceClass : SmartLocateService
     {
         public int FenceMode { get; set; }
         public int PixelTolerance { get; set; }
-        public void Locate(object geometry, object mapView, object locatedObjects) => throw new NotImplementedException();
+        public void Locate(object geometry, object mapView, object locatedObjects) => ((IMapViewStandIn)mapView).Locate(((PointGeometry)geometry).Origin, PixelTolerance, locatedObjects);
     }
+
+    // Between the map stand-in's parts: the map view locates, and draws the graphics of the edit and digitize services naming it.
+    public interface IMapViewStandIn { void Locate(point at, int pixelTolerance, object locatedObjects); void Redraw(IMapGraphics source); }
+    public interface IMapGraphics { object MapView { get; } IEnumerable<KeyValuePair<object, object>> Graphics { get; } }
 }
