@@ -28,7 +28,7 @@ namespace GMEventControlLib
             view.MouseUp += (s, e) => Mouse(sink.MouseUp, e, e.Button);
             view.MouseDoubleClick += (s, e) => Mouse(sink.DblClick, e, e.Button);
             view.MouseWheel += (s, e) => Mouse((m, b, k, wx, wy, wz, x, y, z) => sink.WheelRotate(m, k, e.Delta, wx, wy, wz, x, y, z), e, e.Button);
-            view.KeyDown += (s, e) => sink.KeyDown(NewMapviewDispatch, e.KeyValue, Shift(e.Modifiers));
+            view.KeyDown += (s, e) => sink.KeyDown(NewMapviewDispatch, (int)e.KeyCode, Shift(e.Modifiers));
             return 0;
         }
 

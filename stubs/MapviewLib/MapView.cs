@@ -179,8 +179,10 @@ namespace MapviewLib
             switch (geometry)
             {
                 case TextPointGeometry t:
-                    var sf = new StringFormat { Alignment = StringAlignment.Center, LineAlignment = StringAlignment.Center };
-                    g.DrawString(t.Text, look.Font, look.TextBrush, P(t.Origin), sf);
+                    var at = P(t.Origin);
+                    var size = g.MeasureString(t.Text, look.Font);
+                    var sf = new StringFormat { Alignment = StringAlignment.Center };
+                    g.DrawString(t.Text, look.Font, look.TextBrush, new RectangleF(at.X - size.Width / 2, at.Y - size.Height / 2, size.Width, size.Height), sf);
                     break;
                 case PointGeometry p:
                     var c = P(p.Origin);
