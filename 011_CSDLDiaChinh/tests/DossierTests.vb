@@ -3,9 +3,10 @@ Imports System.Drawing
 Imports Microsoft.Win32
 
 Public Class DossierTests
-    ' Parcel 12 on sheet 3 (on the map, no dossier yet), its field area and one known owner.
-    Private Const Parcel As String =
-        "INSERT INTO RANH_THUA_Vg (LANDTYPE, SO_BDDC, SO_THUA, DIEN_TICH_BD, MUC_DICH_SD, XU_DONG, TEN_CHU) VALUES (0, 3, 12, 250, 'LUC', 'Đồng Trên', 'Nguyễn Văn An');" &
+    ' Parcel 12 on sheet 3 (on the map, no dossier yet) beside parcel 13, its field area and one known owner.
+    Private Shared ReadOnly Parcel As String =
+        "INSERT INTO RANH_THUA_Vg (Geometry, LANDTYPE, SO_BDDC, SO_THUA, DIEN_TICH_BD, MUC_DICH_SD, XU_DONG, TEN_CHU) VALUES " &
+        "(" & Square(0) & ", 0, 3, 12, 250, 'LUC', 'Đồng Trên', 'Nguyễn Văn An'), (" & Square(10) & ", 0, 3, 13, 100, 'LUC', 'Đồng Trên', 'Phạm Văn Dũng');" &
         "INSERT INTO DS_XUDONG (TEN) VALUES ('Đồng Trên');" &
         "INSERT INTO HS_NHAN_KHAU (HoTen, GioiTinh, NgaySinh, CMND, Xa) VALUES ('Trần Thị Bình', 'Nữ', '1962', '987654321', 'Xã Hòa An');"
     ' A scanned dossier MA01 of parcel 12(3) with two pages.
@@ -14,6 +15,15 @@ Public Class DossierTests
         "INSERT INTO HS_FILE_SCAN (MA_HO_SO, FILE_NAME, FULL_PATH, LOAI_GIAY_TO, BAN, TRANG) VALUES " &
         "('MA01', 'P1', '.\HS_SCAN\MA01\P1.jpg', '01_DKKDK', 1, 1), ('MA01', 'P2', '.\HS_SCAN\MA01\P2.jpg', '01_DKKDK', 1, 2);"
     Private Const CamKey As String = "HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\"
+
+    ' A 10 x 10 m parcel with its west side at X, as a geometry blob literal.
+    Private Shared Function Square(ByVal X As Double) As String
+        Dim p As New PBasic.PolygonGeometry, XY = {X, 0, X + 10, 0, X + 10, 10, X, 10, X, 0}
+        For i = 0 To 8 Step 2
+            p.Points.Add(New PBasic.point With {.X = XY(i), .Y = XY(i + 1)})
+        Next
+        Return "X'" & BitConverter.ToString(PBasic.GeometryBlob.ToBytes(p)).Replace("-", "") & "'"
+    End Function
 
     ' The database opened behind the licence check, with the commune names ConnectDB reads from DB_REF_INFO.
     Private Shared Function Open(ByVal ExtraSql As String) As String
@@ -68,7 +78,7 @@ Public Class DossierTests
 
     ' Fills what the official dossier needs beyond the map's values: an owner, the term and the origin.
     Private Shared Sub FillDossier(ByVal f As frmHoSoTD)
-        AddOwner(f, "Nguyễn Văn An")
+        AddOwner(f, "Lê Văn Cường")
         SetTerm(f, "2045")
         f.cmbNguonGoc01.SelectedIndex = 0
     End Sub
@@ -87,10 +97,13 @@ Public Class DossierTests
         Dim HS_ID = Value("SELECT ID_HS_THUADAT FROM RANH_THUA_Vg WHERE SO_THUA=12")
         Assert.Equal("31/12/2045", Value("SELECT THOI_HAN_01 FROM HS_THUADAT WHERE ID=" & HS_ID))
         Assert.Equal("Cập nhật HS-KKĐK-GỐC cho thửa 12(3)", Value("SELECT NOI_DUNG FROM LOG_BIEN_DONG"))
+        ' The new owner is the parcel's on the map, and its neighbour's.
+        Assert.Equal("Lê Văn Cường", Value("SELECT TEN_CHU FROM RANH_THUA_Vg WHERE SO_THUA=12"))
+        Assert.Equal("Lê Văn Cường,", Value("SELECT TEN_CHU_LAN_CAN FROM RANH_THUA_Vg WHERE SO_THUA=13"))
         Assert.Empty(Messages)
         Using f = OpenDossier(3, 12)
             Assert.Equal("Thửa đất đã được KKĐK, Bạn có thể cập nhật thông tin hoặc xóa hồ sơ KKĐK", f.lblStatus.Text)
-            Assert.Equal("Nguyễn Văn An", f.gridDSChuSD.Rows(0).Cells(2).Value)
+            Assert.Equal("Lê Văn Cường", f.gridDSChuSD.Rows(0).Cells(2).Value)
             Assert.Equal("31/12/2045", f.txtThoiHan01.Text)
             Assert.Equal("Đồng Trên", f.cmbXuDong.Text)
             Assert.StartsWith("LUC", f.cmbLoaiDat01.Text)
@@ -110,10 +123,10 @@ Public Class DossierTests
             Assert.Equal("Hồ sơ đã được xóa thành công", f.lblStatus.Text)
         End Using
         Assert.Equal({"Bạn có chắc xóa Hồ Sơ KKĐK hiện tại?"}, Messages)
-        Assert.IsType(Of DBNull)(Value("SELECT ID_HS_THUADAT FROM RANH_THUA_Vg"))
+        Assert.IsType(Of DBNull)(Value("SELECT ID_HS_THUADAT FROM RANH_THUA_Vg WHERE SO_THUA=12"))
         Using f = OpenDossier(3, 12)
             Assert.Equal("Thửa đất chưa được KKĐK. Nhưng đã có thông tin. Bạn có thể cập nhật thông tin", f.lblStatus.Text)
-            Assert.Equal("Nguyễn Văn An", f.gridDSChuSD.Rows(0).Cells(2).Value)
+            Assert.Equal("Lê Văn Cường", f.gridDSChuSD.Rows(0).Cells(2).Value)
             Assert.True(f.btnTMPUpdate.Enabled And Not f.btnDelete.Enabled)
         End Using
     End Sub
@@ -136,7 +149,7 @@ Public Class DossierTests
             f.btnTMPUpdate.PerformClick()
         End Using
         Assert.Null(Value("SELECT ID FROM HS_THUADAT"))
-        Assert.NotNull(Value("SELECT ID_HS_THUADAT_TAM FROM RANH_THUA_Vg"))
+        Assert.NotNull(Value("SELECT ID_HS_THUADAT_TAM FROM RANH_THUA_Vg WHERE SO_THUA=12"))
     End Sub
 
     <Fact>
@@ -162,7 +175,7 @@ Public Class DossierTests
             FillDossier(f)
             f.gridDSChuSD.CurrentCell = f.gridDSChuSD.Item(2, 1)
             f.btnChuSD_UP.PerformClick()
-            Assert.Equal({"1 Nguyễn Văn An", "2 Trần Thị Bình"}, f.gridDSChuSD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value))
+            Assert.Equal({"1 Lê Văn Cường", "2 Trần Thị Bình"}, f.gridDSChuSD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value))
             PickOwner(f, "Trần Thị Bình")
             Assert.Equal({"Chủ sử dụng đã có trong bảng danh sách."}, Messages)
             f.btnUpdate.PerformClick()
@@ -196,7 +209,7 @@ Public Class DossierTests
             FillDossier(f)
             f.mnuInCapMoi.PerformClick()
             Dim Doc = File.ReadAllText(Path.Combine(Folder, "Don_KKDK", "Thua_(003)_0012.doc"))
-            Assert.Contains("Hộ Ông: NGUYỄN VĂN AN", Doc)
+            Assert.Contains("Hộ Ông: LÊ VĂN CƯỜNG", Doc)
             Assert.Contains("Chủ sử dụng 02: (KHÔNG CÓ)", Doc)
             Assert.Contains("Thửa số: 12    Tờ bản đồ số: 3", Doc)
             Assert.Contains("Địa chỉ: Đồng Trên, Xã Hòa An, Huyện Phú Tân, Tỉnh An Giang", Doc)
@@ -206,7 +219,7 @@ Public Class DossierTests
             Assert.Contains("AB 123456", File.ReadAllText(Path.Combine(Folder, "Don_KKDK", "Thua_(003)_0012.doc")))
             f.mnuInBienDong.PerformClick()
             Doc = File.ReadAllText(Path.Combine(Folder, "Don_KKDK", "DonBD_(003)_0012.doc"))
-            Assert.Contains("Hộ Ông: Nguyễn Văn An", Doc)
+            Assert.Contains("Hộ Ông: Lê Văn Cường", Doc)
             Assert.Contains("AB 123456", Doc)
             File.Delete(Path.Combine(Folder, "Config", "Template", "Don_Bien_Dong_Trang01.dot"))
             f.mnuInBienDong.PerformClick()
