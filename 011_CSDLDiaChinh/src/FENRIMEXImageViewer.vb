@@ -32,6 +32,13 @@ Namespace FENRIMEXProjects
         Public Property GifFPS As Double
         Public Property MenuColor As Color
         Public Property MenuPanelColor As Color
+            Get
+                Return pnMenu.BackColor
+            End Get
+            Set(ByVal value As Color)
+                pnMenu.BackColor = value
+            End Set
+        End Property
         Public Property NavigationPanelColor As Color
         Public Property NavigationTextColor As Color
         Public Property OpenButton As Boolean
@@ -46,10 +53,12 @@ Namespace FENRIMEXProjects
         Public Sub New()
             pnMenu.Dock = DockStyle.Top
             pnMenu.Height = 30
-            For Each Cmd As String In New String() {"Xoay trái", "Xoay phải", "+", "-"}
+            ' Turn left, turn right, zoom in, zoom out: small buttons, leaving the rest of the bar to the host form.
+            For Each Cmd As String In New String() {"↺", "↻", "+", "-"}
                 Dim btn As New Button
                 btn.Text = Cmd
                 btn.AutoSize = True
+                btn.AutoSizeMode = AutoSizeMode.GrowAndShrink
                 AddHandler btn.Click, AddressOf MenuButton_Click
                 pnMenu.Controls.Add(btn)
             Next
