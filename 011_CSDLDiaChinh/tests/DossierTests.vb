@@ -178,10 +178,43 @@ Public Class DossierTests
             Assert.Equal({"1 Lê Văn Cường", "2 Trần Thị Bình"}, f.gridDSChuSD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value))
             PickOwner(f, "Trần Thị Bình")
             Assert.Equal({"Chủ sử dụng đã có trong bảng danh sách."}, Messages)
+            OnDialog(Of frmChuSD)(Sub(d)
+                                      d.txtDienThoai.Text = "0909"
+                                      d.btnUpdate.PerformClick()
+                                  End Sub)
+            f.gridDSChuSD.CurrentCell = f.gridDSChuSD.Item(2, 1)
+            f.btnChuSD_Update.PerformClick()
+            AddOwner(f, "Đỗ Văn Em")
+            f.gridDSChuSD.CurrentCell = f.gridDSChuSD.Item(2, 2)
+            f.btnChuSD_Del.PerformClick()
+            Assert.Equal({"1 Lê Văn Cường ", "2 Trần Thị Bình 0909"}, f.gridDSChuSD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value))
             f.btnUpdate.PerformClick()
         End Using
         Assert.Equal(2, CInt(Value("SELECT ID_CHUSD_01 FROM HS_THUADAT")))
         Assert.Equal(1, CInt(Value("SELECT ID_CHUSD_02 FROM HS_THUADAT")))
+    End Sub
+
+    <Fact>
+    Public Sub SecondLandUseTakesTheRestOfTheArea()
+        Open(Parcel)
+        Using f = OpenDossier(3, 12)
+            FillDossier(f)
+            f.cmbLoaiDat01.SelectedIndex = f.cmbLoaiDat01.FindString("ONT")
+            Assert.True(f.grpMDSD02.Visible)
+            Assert.Equal("Lâu dài", f.txtThoiHan01.Text)
+            f.cmbLoaiDat02.SelectedIndex = f.cmbLoaiDat02.FindString("CLN")
+            f.txtDienTich01.Text = "150"
+            Call_(f, "txtDienTich_Leave", f.txtDienTich01, EventArgs.Empty)
+            Assert.Equal("100.0", f.txtDienTich02.Text)
+            f.chkVuotHD.Checked = True
+            f.txtDienTich03.Text = "20"
+            Call_(f, "txtDienTich_Leave", f.txtDienTich03, EventArgs.Empty)
+            Assert.Equal("80.0", f.txtDienTich02.Text)
+            f.txtThoiHan02.Text = "Lâu dài"
+            f.btnUpdate.PerformClick()
+        End Using
+        Assert.Equal("ONT+CLN", Value("SELECT MUC_DICH_SD FROM RANH_THUA_Vg WHERE SO_THUA=12"))
+        Assert.Equal("150 80 20 CNQ-KTT", Value("SELECT DIEN_TICH_01 & ' ' & DIEN_TICH_02 & ' ' & DIEN_TICH_03 & ' ' & NGUON_GOC_02 FROM HS_THUADAT"))
     End Sub
 
     <Fact>
@@ -313,18 +346,22 @@ Public Class DossierTests
             NewScanDossier(f, "HS002")
             Assert.True(Directory.Exists(Path.Combine(Folder, "HS_SCAN", "HS002")))
             f.btnScan.PerformClick()
+            f.btnBanSo.PerformClick()
             f.btnScan.PerformClick()
             f.btnScan.PerformClick()
             f.mnuDeletePage.PerformClick()
-            Assert.Equal(3, f.numTrang.Value)
+            Assert.Equal("01_DKKDK_B02_T02", f.txtFileName.Text)
         End Using
-        Assert.Equal({"01_DKKDK_B01_T01.jpg", "01_DKKDK_B01_T02.jpg"}, Directory.GetFiles(Path.Combine(Folder, "HS_SCAN", "HS002")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
-        Using f As New frmQLHoSo_Scan
-            f.Show()
-            f.TimHoSo(3, 12)
-            Assert.Equal("HS002", f.Ma_Ho_So)
-            Assert.Equal({".\HS_SCAN\HS002\01_DKKDK_B01_T01.jpg 1 1", ".\HS_SCAN\HS002\01_DKKDK_B01_T02.jpg 1 2"},
-                         f.gridDSFile.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(6).Value & " " & r.Cells(3).Value & " " & r.Cells(4).Value))
+        Assert.Equal({"01_DKKDK_B01_T01.jpg", "01_DKKDK_B02_T01.jpg"}, Directory.GetFiles(Path.Combine(Folder, "HS_SCAN", "HS002")).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
+        ' The parcel's dossier form lists it; "HS lưu" finds it with its pages.
+        Using f = OpenDossier(3, 12)
+            Assert.Equal({"HS002"}, f.cmbMaHSScan.Items.Cast(Of String))
+            f.cmbMaHSScan.Text = "HS002"
+            f.btnXemHSScan.PerformClick()
+            Dim q = Application.OpenForms.OfType(Of frmQLHoSo_Scan).Single()
+            Assert.Equal("HS002", q.Ma_Ho_So)
+            Assert.Equal({".\HS_SCAN\HS002\01_DKKDK_B01_T01.jpg 1 1", ".\HS_SCAN\HS002\01_DKKDK_B02_T01.jpg 2 1"},
+                         q.gridDSFile.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(6).Value & " " & r.Cells(3).Value & " " & r.Cells(4).Value))
         End Using
         Assert.Empty(Messages)
     End Sub
