@@ -26,7 +26,9 @@ Public Module TestHelpers
 
     Private Sub Watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watcher.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" Then
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                ' A box answered before its modal loop began stays open: it is closed with its answer kept.
+                If f.DialogResult <> DialogResult.None Then f.Close() : Exit Sub
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
                 Exit Sub
