@@ -17,29 +17,9 @@ Public Class DataTests
             "INSERT INTO THUY_GIOI_VG (Geometry) VALUES (" & Sql(Box(25, 0, 35, 10)) & ");"
     End Function
 
-    Private Shared Function Poly(ByVal ParamArray XY() As Double) As PolygonGeometry
-        Dim p As New PolygonGeometry
-        For i = 0 To XY.Length - 1 Step 2
-            Dim pt As New PBasic.point
-            pt.X = XY(i) : pt.Y = XY(i + 1)
-            p.Points.Add(pt)
-        Next
-        Return p
-    End Function
-
-    Private Shared Function Box(ByVal X1 As Double, ByVal Y1 As Double, ByVal X2 As Double, ByVal Y2 As Double) As PolygonGeometry
-        Return Poly(X1, Y1, X2, Y1, X2, Y2, X1, Y2, X1, Y1)
-    End Function
-
-    Private Shared Function Sql(ByVal Geometry As Object) As String
-        Return "X'" & BitConverter.ToString(GeometryBlob.ToBytes(Geometry)).Replace("-", "") & "'"
-    End Function
-
     ''' <summary>A column of the parcel with this number, read through DAO.</summary>
     Private Shared Function Cell(ByVal Column As String, ByVal SoThua As Integer) As Object
-        Dim rs = objDAO_DB.OpenRecordset("SELECT " & Column & " FROM RANH_THUA_Vg WHERE SO_THUA=" & SoThua)
-        Cell = rs.Fields(0).Value
-        rs.Close()
+        Return Value("SELECT " & Column & " FROM RANH_THUA_Vg WHERE SO_THUA=" & SoThua)
     End Function
 
     Private Shared Function Column(ByVal Name As String, ByVal ParamArray SoThua() As Integer) As Object()
@@ -99,10 +79,7 @@ Public Class DataTests
         frm.ShowDialog()
         Assert.Equal("Binh Moi", Cell("TEN_CHU", 2))
         Assert.Equal(New Object() {"Binh Moi,", "An,Cuong,", "Binh Moi,"}, Column("TEN_CHU_LAN_CAN", 1, 2, 3))
-        Dim Log = objDAO_DB.OpenRecordset("SELECT * FROM LOG_BIEN_DONG")
-        Assert.Equal(New Object() {Cell("ID", 2), 1, 2, CShort(LOAI_BD.THUOC_TINH), "Thay đổi thuộc tính TEN_CHU, "},
-                     New Object() {Log.Fields("ID_THUABD").Value, Log.Fields("SO_BDDC").Value, Log.Fields("SO_THUA").Value, Log.Fields("LOAI_BD").Value, Log.Fields("NOI_DUNG").Value})
-        Assert.Equal(1, Log.RecordCount)
+        Assert.Equal({Cell("ID", 2) & "|1|2|" & LOAI_BD.THUOC_TINH & "|Thay đổi thuộc tính TEN_CHU, "}, Rows("SELECT ID_THUABD, SO_BDDC, SO_THUA, LOAI_BD, NOI_DUNG FROM LOG_BIEN_DONG"))
         Assert.Empty(Messages)
     End Sub
 
@@ -123,7 +100,7 @@ Public Class DataTests
         frm.ShowDialog()
         Assert.Equal("Số tờ, số thửa bị trùng. Bạn cần xác định lại." & vbCrLf & "Bạn có thể chọn giá trị 0 cho các thửa tạm.", Messages.Single())
         Assert.Equal("Binh", Cell("TEN_CHU", 2))
-        Assert.Equal(0, objDAO_DB.OpenRecordset("SELECT * FROM LOG_BIEN_DONG").RecordCount)
+        Assert.Empty(Rows("SELECT * FROM LOG_BIEN_DONG"))
     End Sub
 
     <Fact>

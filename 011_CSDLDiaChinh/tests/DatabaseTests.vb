@@ -6,46 +6,19 @@ Imports DAO
 ''' </summary>
 Public Class DatabaseTests
 
-    Private Shared Function Scalar(ByVal DBFile As String, ByVal Sql As String) As Object
-        Using cn = DBEngine.Connect(DBFile), cmd = cn.CreateCommand()
-            cmd.CommandText = Sql
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Function Rows(ByVal RS As Recordset, ByVal Field As String) As List(Of String)
-        Rows = New List(Of String)
-        Do Until RS.EOF
-            Rows.Add(CStr(FVal(RS.Fields(Field))))
-            RS.MoveNext()
-        Loop
-        RS.Close()
-    End Function
-
     Private Shared Function Items(ByVal List As ComboBox) As IEnumerable(Of String)
         Return List.Items.Cast(Of Object).Select(Function(i) i.ToString())
     End Function
 
     ''' <summary>Enter pressed in a search box of the owner form.</summary>
     Private Shared Sub PressEnter(ByVal f As frmChuSD, ByVal Box As Control)
-        f.GetType().GetMethod("txtCMND_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Box, New KeyEventArgs(Keys.Enter)})
+        Run(f, "txtCMND_KeyDown", Box, New KeyEventArgs(Keys.Enter))
     End Sub
 
-    Private Const DiaDanh As String = "INSERT INTO DM_VIETNAM_XA VALUES ('Hà Nam', 'Tỉnh', 'Duy Tiên', 'Huyện', 'Yên Bắc', 'Xã'), " &
+    Private Const DiaDanh As String = "UPDATE DB_REF_INFO SET VALUE=CASE REFNAME WHEN 'XA' THEN 'Xã Yên Bắc' WHEN 'HUYEN' THEN 'Huyện Duy Tiên' WHEN 'TINH' THEN 'Tỉnh Hà Nam' ELSE VALUE END;" &
+        "INSERT INTO DM_VIETNAM_XA VALUES ('Hà Nam', 'Tỉnh', 'Duy Tiên', 'Huyện', 'Yên Bắc', 'Xã'), " &
         "('Hà Nam', 'Tỉnh', 'Duy Tiên', 'Huyện', 'Chuyên Ngoại', 'Xã'), ('Hà Nam', 'Tỉnh', 'Lý Nhân', 'Huyện', 'Nhân Bình', 'Xã'), " &
         "('Nam Định', 'Tỉnh', 'Ý Yên', 'Huyện', 'Yên Tiến', 'Xã');"
-
-    ''' <summary>The main window as the start leaves it behind the licence check: map loaded, menus enabled.</summary>
-    Private Shared Function MainWindow(ByVal DBFile As String) As frmMapWindow
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
-        WatchMessages()
-        MainWindow = New frmMapWindow
-        MainWindow.Show()
-        OpenBehindCheck(DBFile)
-        For Each Name In {"LoadMapData", "ActiveFunctions"}
-            GetType(frmMapWindow).InvokeMember(Name, Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, MainWindow, {True})
-        Next
-    End Function
 
     <Fact>
     Public Sub StartAndChangeFileRefuseADatabaseWithoutAValidKey()
@@ -67,7 +40,7 @@ Public Class DatabaseTests
     <Fact>
     Public Sub FileShownIsThePathOfTheOpenDatabaseAndIsCopied()
         Dim DBFile = NewDatabase()
-        Using f = MainWindow(DBFile)
+        Using f = OpenMap(DBFile)
             f.mnuDBFileShow.PerformClick()
             Assert.Equal({DBFile & vbCrLf & "(Đường dẫn đã được copy vào clipboard)"}, Messages)
             Assert.Equal(DBFile, Clipboard.GetText())
@@ -78,7 +51,7 @@ Public Class DatabaseTests
     Public Sub BackupWritesTheGzipTheUserNamesAndReportsIt()
         Dim DBFile = NewDatabase("INSERT INTO HS_NHAN_KHAU (HoTen) VALUES ('Nguyễn Văn An');")
         Dim Gz = Path.Combine(Path.GetDirectoryName(DBFile), "Du phong.gz")
-        Using f = MainWindow(DBFile)
+        Using f = OpenMap(DBFile)
             OnFileDialog(Gz)
             f.mnuBackupDB.PerformClick()
             Assert.Equal({"File dữ liệu đã được lưu thành công.", "File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu."}, Messages)
@@ -101,7 +74,7 @@ Public Class DatabaseTests
             File.SetLastWriteTime(Path.Combine(BakUp, "Xa_2020010100" & i.ToString("00") & ".ABK"), #1/1/2020#.AddDays(i))
         Next
         Dim Size = New FileInfo(DBFile).Length
-        MainWindow(DBFile).mnuMainExit.PerformClick()
+        OpenMap(DBFile).mnuMainExit.PerformClick()
         Assert.Equal({"Bạn muốn thoát chương trình?"}, Messages)
         Assert.True(New FileInfo(DBFile).Length < Size - 900000)
         Dim Kept = Directory.GetFiles(BakUp).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToList()
@@ -111,10 +84,10 @@ Public Class DatabaseTests
         Using Zip As New Compression.GZipStream(File.OpenRead(Path.Combine(BakUp, "Xa_LastBK.ABK")), Compression.CompressionMode.Decompress), Copy = File.Create(DBFile & ".copy")
             Zip.CopyTo(Copy)
         End Using
-        Assert.Equal("Database auto back-up", Scalar(DBFile & ".copy", "SELECT NOI_DUNG FROM LOG_BIEN_DONG WHERE ID_THUABD=0"))
+        Assert.Equal("Database auto back-up", Value("SELECT NOI_DUNG FROM LOG_BIEN_DONG WHERE ID_THUABD=0", New DBEngine().OpenDatabase(DBFile & ".copy")))
         OpenBehindCheck(DBFile)
         CloseDB()
-        Assert.Equal(1L, Scalar(DBFile, "SELECT count(*) FROM LOG_BIEN_DONG WHERE ID_THUABD=0"))
+        Assert.Equal(1, Value("SELECT count(*) FROM LOG_BIEN_DONG WHERE ID_THUABD=0", New DBEngine().OpenDatabase(DBFile)))
         Assert.Equal(10, Directory.GetFiles(BakUp).Length)
     End Sub
 
@@ -136,9 +109,7 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub ChuSDAddsFindsUpdatesAndDeletesAnOwner()
-        Dim DBFile = NewDatabase(DiaDanh)
-        OpenBehindCheck(DBFile)
-        dbTenTinh = "Tỉnh Hà Nam" : dbTenHuyen = "Huyện Duy Tiên" : dbTenXa = "Xã Yên Bắc"
+        OpenBehindCheck(NewDatabase(DiaDanh))
         WatchMessages()
         Dim f As New frmChuSD
         f.Show()
@@ -155,7 +126,7 @@ Public Class DatabaseTests
         f.txtCMND.Text = "123456789"
         f.btnAdd.PerformClick()
         Dim ID = f.CHU_ID
-        Assert.Equal("Nguyễn Văn An|123456789|Tỉnh Hà Nam|Huyện Lý Nhân|Xã Nhân Bình", Scalar(DBFile, "SELECT HoTen||'|'||CMND||'|'||Tinh||'|'||Huyen||'|'||Xa FROM HS_NHAN_KHAU WHERE ID=" & ID))
+        Assert.Equal({"Nguyễn Văn An|123456789|Tỉnh Hà Nam|Huyện Lý Nhân|Xã Nhân Bình"}, Rows("SELECT HoTen, CMND, Tinh, Huyen, Xa FROM HS_NHAN_KHAU WHERE ID=" & ID))
 
         f = New frmChuSD
         f.Show()
@@ -168,16 +139,16 @@ Public Class DatabaseTests
         Assert.Equal("Thông tin tra cứu (1 chủ)", f.grpTraCuu.Text)
         f.txtDienThoai.Text = "0912 345 678"
         f.btnUpdate.PerformClick()
-        Assert.Equal("0912 345 678", Scalar(DBFile, "SELECT DienThoai FROM HS_NHAN_KHAU WHERE ID=" & ID))
+        Assert.Equal("0912 345 678", Value("SELECT DienThoai FROM HS_NHAN_KHAU WHERE ID=" & ID))
 
-        Scalar(DBFile, "INSERT INTO HS_THUADAT_TAM (SO_BDDC, SO_THUA, ID_CHUSD_KHAC) VALUES (3, 8, '," & ID & ",')")
+        objDAO_DB.Execute("INSERT INTO HS_THUADAT_TAM (SO_BDDC, SO_THUA, ID_CHUSD_KHAC) VALUES (3, 8, '," & ID & ",')")
         f = New frmChuSD With {.CHU_ID = ID}
         f.Show()
         f.btnDelete.PerformClick()
-        Assert.Equal(1L, Scalar(DBFile, "SELECT count(*) FROM HS_NHAN_KHAU"))
-        Scalar(DBFile, "DELETE FROM HS_THUADAT_TAM")
+        Assert.Equal(1, Value("SELECT count(*) FROM HS_NHAN_KHAU"))
+        objDAO_DB.Execute("DELETE FROM HS_THUADAT_TAM")
         f.btnDelete.PerformClick()
-        Assert.Equal(0L, Scalar(DBFile, "SELECT count(*) FROM HS_NHAN_KHAU"))
+        Assert.Equal(0, Value("SELECT count(*) FROM HS_NHAN_KHAU"))
         f.Close()
         Assert.Equal({"Đang có HS-KKĐK liên quan đến chủ sử dụng này." & vbCrLf & "Nên không thể xóa chủ sử dụng khỏi CSDL." & vbCrLf &
             "Các thửa có HS-Gốc:" & vbCrLf & vbCrLf & "Các thửa có HS-Tạm:" & vbCrLf & "8(3), ", "Đã xóa chủ sử dụng khỏi CSDL"}, Messages)
@@ -186,9 +157,7 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub ChuSDChecksNamesCMNDPlacesAndDuplicates()
-        Dim DBFile = NewDatabase(DiaDanh & "INSERT INTO HS_NHAN_KHAU (HoTen, CMND) VALUES ('Nguyễn Văn An', '123456789'), ('Trần Bình', '');")
-        OpenBehindCheck(DBFile)
-        dbTenTinh = "Tỉnh Hà Nam" : dbTenHuyen = "Huyện Duy Tiên" : dbTenXa = "Xã Yên Bắc"
+        OpenBehindCheck(NewDatabase(DiaDanh & "INSERT INTO HS_NHAN_KHAU (HoTen, CMND) VALUES ('Nguyễn Văn An', '123456789'), ('Trần Bình', '');"))
         WatchMessages(DialogResult.OK, DialogResult.OK, DialogResult.No, DialogResult.Yes)
         Dim f As New frmChuSD
         f.Show()
@@ -208,7 +177,7 @@ Public Class DatabaseTests
         f.txt_HoTen.Text = "Trần Bình"
         f.txtCMND.Text = ""
         f.btnAdd.PerformClick()
-        Assert.Equal(3L, Scalar(DBFile, "SELECT count(*) FROM HS_NHAN_KHAU"))
+        Assert.Equal(3, Value("SELECT count(*) FROM HS_NHAN_KHAU"))
         Assert.Equal({"Tên chủ không được để trống.", "Tên Chủ cùng Số CMND đã tồn tại trong CSDL!" & vbCrLf & "Bạn nên chọn hoặc cập nhật thay vì thêm mới.",
             "Số CMND đã tồn tại trong CSDL!" & vbCrLf & "Với 1 tên chủ sau: " & vbCrLf & " - Nguyễn Văn An" & vbCrLf & "Bạn xác định chấp nhận bổ sung chủ trùng CMND khác chủ?",
             "Chủ ""Trần Bình"" (không có CMND) đã tồn tại trong CSDL!" & vbCrLf & "Bạn chấp nhận bổ sung THÊM CHỦ này như CHỦ KHÁC BIỆT với chủ đã tồn tại?"}, Messages)
@@ -246,8 +215,7 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub TKExcelAddsSelectsDeletesAndRunsSavedQueries()
-        Dim DBFile = NewDatabase("INSERT INTO DS_QUERY_TK (TEN, QUERY, TEN_COT) VALUES ('Thửa theo tờ', 'SELECT SO_BDDC FROM RANH_THUA_Vg', 'Tờ');")
-        OpenBehindCheck(DBFile)
+        OpenBehindCheck(NewDatabase("INSERT INTO DS_QUERY_TK (TEN, QUERY, TEN_COT) VALUES ('Thửa theo tờ', 'SELECT SO_BDDC FROM RANH_THUA_Vg', 'Tờ');"))
         WatchMessages(DialogResult.Yes)
         Dim f = CSDLDiaChinh.My.MyProject.Forms.frmTKExcel
         f.Show()
@@ -268,7 +236,7 @@ Public Class DatabaseTests
         f.btnExport.PerformClick()
         f.btnClose.PerformClick()
         Assert.Equal({"Câu Lệnh Thống Kê không được để trống", "Bạn chắc muốn xóa câu thống kê?", "Không truy vấn dữ liệu được. Hãy kiểm tra lại nội dung câu lệnh."}, Messages)
-        Assert.Equal("Chủ sử dụng|SELECT HoTen FROM HS_NHAN_KHAU|Họ tên", Scalar(DBFile, "SELECT group_concat(TEN || '|' || QUERY || '|' || TEN_COT) FROM DS_QUERY_TK"))
+        Assert.Equal({"Chủ sử dụng|SELECT HoTen FROM HS_NHAN_KHAU|Họ tên"}, Rows("SELECT TEN, QUERY, TEN_COT FROM DS_QUERY_TK"))
         objDAO_DB.Close()
     End Sub
 
@@ -283,7 +251,7 @@ Public Class DatabaseTests
         Assert.Equal(-1, ConnectDB(DBFile))
         Assert.Equal({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}, Directory.GetDirectories(Folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
         Assert.Equal({"Xa_1.ABK"}, Directory.GetFiles(Path.Combine(Folder, "BAK_UP")).Select(Function(x) Path.GetFileName(x)))
-        Assert.Equal(1L, Scalar(DBFile, "SELECT count(*) FROM HS_THUADAT"))
+        Assert.Equal(1, Value("SELECT count(*) FROM HS_THUADAT", New DBEngine().OpenDatabase(DBFile)))
         Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Khong.FENRIMEX")))
         Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Sai.FENRIMEX")))
         Assert.Equal(Enumerable.Repeat("File CSDL sai cấu trúc.", 3), Messages)
@@ -302,8 +270,8 @@ Public Class DatabaseTests
         DB.Execute("UPDATE RANH_THUA_Vg LEFT JOIN HS_THUADAT ON  RANH_THUA_Vg.[ID_HS_THUADAT] = HS_THUADAT.[ID] SET RANH_THUA_Vg.ID_HS_THUADAT = Null WHERE (RANH_THUA_Vg.ID_HS_THUADAT > 0) AND (Not (RANH_THUA_Vg.ID_HS_THUADAT Is Null)) AND (HS_THUADAT.ID Is Null)")
         DB.Execute("UPDATE HS_THUADAT LEFT JOIN RANH_THUA_Vg ON HS_THUADAT.ID = RANH_THUA_Vg.ID_HS_THUADAT SET HS_THUADAT.SO_BDDC = -1, HS_THUADAT.SO_THUA = -1 WHERE(RANH_THUA_Vg.ID_HS_THUADAT Is Null)")
         DB.Execute("DELETE * FROM HS_THUADAT WHERE (SO_BDDC=-1) AND (SO_THUA=-1)")
-        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT ID FROM HS_THUADAT", RecordsetTypeEnum.dbOpenDynaset), "ID"))
-        Assert.Equal({"1", ""}, Rows(DB.OpenRecordset("SELECT ID_HS_THUADAT FROM RANH_THUA_Vg ORDER BY SO_THUA", RecordsetTypeEnum.dbOpenDynaset), "ID_HS_THUADAT"))
+        Assert.Equal({"1"}, Rows("SELECT ID FROM HS_THUADAT", DB))
+        Assert.Equal({"1", ""}, Rows("SELECT ID_HS_THUADAT FROM RANH_THUA_Vg ORDER BY SO_THUA", DB))
         Dim RS = DB.OpenRecordset("SELECT TAI_SAN_RIENG, Ten_Duong FROM HS_THUADAT, HS_NHAN_KHAU WHERE TAI_SAN_RIENG=FALSE", RecordsetTypeEnum.dbOpenDynaset)
         Assert.Equal(CShort(DataTypeEnum.dbBoolean), RS.Fields("TAI_SAN_RIENG").Type)
         Assert.Equal(CShort(DataTypeEnum.dbText), RS.Fields("Ten_Duong").Type)
@@ -316,37 +284,37 @@ Public Class DatabaseTests
             "INSERT INTO HS_NHAN_KHAU (ID, HoTen, SoNha, Xa) VALUES (1, 'Nguyễn Văn An', '12', 'Xã Yên Bắc'), (2, 'Trần Thị Bình', NULL, NULL);" &
             "INSERT INTO HS_THUADAT (ID, ID_CHUSD_KHAC) VALUES (1, ',2,12,'), (2, ',112,');")
         Dim DB = New DBEngine().OpenDatabase(DBFile, False, False)
-        Assert.Equal({"CLN", "ONT"}, Rows(DB.OpenRecordset("SELECT * FROM DM_LOAI_DAT WHERE HIENTHI ORDER BY MA", RecordsetTypeEnum.dbOpenDynaset), "MA"))
-        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT ID FROM HS_THUADAT WHERE (False) OR (ID_CHUSD_KHAC LIKE '*,12,*')", RecordsetTypeEnum.dbOpenDynaset), "ID"))
-        Assert.Equal({"12, Xã Yên Bắc|+", ", |"}, Rows(DB.OpenRecordset("SELECT [NK1].[SoNha] & ', ' & [NK1].[Xa] & '|' & IIf([NK1].[SoNha] Is Null,'', '+') AS DC FROM HS_NHAN_KHAU AS NK1 ORDER BY ID", RecordsetTypeEnum.dbOpenDynaset), "DC"))
-        Assert.Equal({"1"}, Rows(DB.OpenRecordset("SELECT * FROM HS_NHAN_KHAU WHERE HOTEN='NGUYỄN VĂN AN' ORDER BY HOTEN", RecordsetTypeEnum.dbOpenDynaset), "ID"))
-        Assert.Equal({"2"}, Rows(DB.OpenRecordset("SELECT * FROM HS_NHAN_KHAU WHERE HoTen Like '*bình'", RecordsetTypeEnum.dbOpenDynaset), "ID"))
+        Assert.Equal({"CLN", "ONT"}, Rows("SELECT MA FROM DM_LOAI_DAT WHERE HIENTHI ORDER BY MA", DB))
+        Assert.Equal({"1"}, Rows("SELECT ID FROM HS_THUADAT WHERE (False) OR (ID_CHUSD_KHAC LIKE '*,12,*')", DB))
+        Assert.Equal({"12, Xã Yên Bắc|+", ", |"}, Rows("SELECT [NK1].[SoNha] & ', ' & [NK1].[Xa] & '|' & IIf([NK1].[SoNha] Is Null,'', '+') AS DC FROM HS_NHAN_KHAU AS NK1 ORDER BY ID", DB))
+        Assert.Equal({"1"}, Rows("SELECT ID FROM HS_NHAN_KHAU WHERE HOTEN='NGUYỄN VĂN AN' ORDER BY HOTEN", DB))
+        Assert.Equal({"2"}, Rows("SELECT ID FROM HS_NHAN_KHAU WHERE HoTen Like '*bình'", DB))
         DB.Close()
     End Sub
 
     <Fact>
     Public Sub DynasetFindsFiltersAddsWithItsIDAndCancels()
-        Dim DBFile = NewDatabase("INSERT INTO RANH_THUA_Vg (ID, LANDTYPE, SO_BDDC, SO_THUA, TEN_CHU) VALUES (5, 0, 2, 1, 'Lê Văn Cường'), (9, 0, 1, 4, 'Lê Thị Dung'), (11, 1, 1, 2, NULL);" &
-            "CREATE TRIGGER NoNegative BEFORE INSERT ON LOG_BIEN_DONG WHEN NEW.SO_BDDC < 0 BEGIN SELECT RAISE(ABORT, 'no'); END;")
-        OpenBehindCheck(DBFile)
+        OpenBehindCheck(NewDatabase("INSERT INTO RANH_THUA_Vg (ID, LANDTYPE, SO_BDDC, SO_THUA, TEN_CHU) VALUES (5, 0, 2, 1, 'Lê Văn Cường'), (9, 0, 1, 4, 'Lê Thị Dung'), (11, 1, 1, 2, NULL);" &
+            "CREATE TRIGGER NoNegative BEFORE INSERT ON LOG_BIEN_DONG WHEN NEW.SO_BDDC < 0 BEGIN SELECT RAISE(ABORT, 'no'); END;"))
         objRanhThuaRS.FindFirst("ID=9")
         Assert.False(objRanhThuaRS.NoMatch)
         Assert.Equal(4, objRanhThuaRS.Fields("SO_THUA").Value)
         objRanhThuaRS.FindFirst("ID=10")
         Assert.True(objRanhThuaRS.NoMatch)
         objRanhThuaRS.Filter = "(LANDTYPE=0)AND(TEN_CHU Like '*dung')"
-        Assert.Equal({"4"}, Rows(objRanhThuaRS.OpenRecordset(), "SO_THUA"))
+        Dim Found = objRanhThuaRS.OpenRecordset()
+        Assert.Equal(New Object() {1, 4}, {Found.RecordCount, Found.Fields("SO_THUA").Value})
         Assert.Equal(3, objRanhThuaRS.RecordCount)
         Dim RS = objDAO_DB.OpenRecordset("DS_QUERY_TK", RecordsetTypeEnum.dbOpenDynaset)
         RS.AddNew()
         RS.Fields("TEN").Value = "Một"
         Dim ID = RS.Fields("ID").Value
         RS.Update(UpdateTypeEnum.dbUpdateRegular, False)
-        Assert.Equal("Một", Scalar(DBFile, "SELECT TEN FROM DS_QUERY_TK WHERE ID=" & ID))
+        Assert.Equal("Một", Value("SELECT TEN FROM DS_QUERY_TK WHERE ID=" & ID))
         RS.Close()
         LOG_BIENDONG(1, -1, 1, LOAI_BD.HINH_THE, "refused")
         LOG_BIENDONG(1, 1, 1, LOAI_BD.HINH_THE, "written")
-        Assert.Equal("written", Scalar(DBFile, "SELECT group_concat(NOI_DUNG) FROM LOG_BIEN_DONG"))
+        Assert.Equal({"written"}, Rows("SELECT NOI_DUNG FROM LOG_BIEN_DONG"))
         objDAO_DB.Close()
     End Sub
 End Class

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Drawing
 Imports Microsoft.Win32
 
@@ -6,7 +5,7 @@ Public Class DossierTests
     ' Parcel 12 on sheet 3 (on the map, no dossier yet) beside parcel 13, its field area and one known owner.
     Private Shared ReadOnly Parcel As String =
         "INSERT INTO RANH_THUA_Vg (Geometry, LANDTYPE, SO_BDDC, SO_THUA, DIEN_TICH_BD, MUC_DICH_SD, XU_DONG, TEN_CHU) VALUES " &
-        "(" & Square(0) & ", 0, 3, 12, 250, 'LUC', 'Đồng Trên', 'Nguyễn Văn An'), (" & Square(10) & ", 0, 3, 13, 100, 'LUC', 'Đồng Trên', 'Phạm Văn Dũng');" &
+        "(" & Sql(Box(0, 0, 10, 10)) & ", 0, 3, 12, 250, 'LUC', 'Đồng Trên', 'Nguyễn Văn An'), (" & Sql(Box(10, 0, 20, 10)) & ", 0, 3, 13, 100, 'LUC', 'Đồng Trên', 'Phạm Văn Dũng');" &
         "INSERT INTO DS_XUDONG (TEN) VALUES ('Đồng Trên');" &
         "INSERT INTO HS_NHAN_KHAU (HoTen, GioiTinh, NgaySinh, CMND, Xa) VALUES ('Trần Thị Bình', 'Nữ', '1962', '987654321', 'Xã Hòa An');"
     ' A scanned dossier MA01 of parcel 12(3) with two pages.
@@ -16,33 +15,13 @@ Public Class DossierTests
         "('MA01', 'P1', '.\HS_SCAN\MA01\P1.jpg', '01_DKKDK', 1, 1), ('MA01', 'P2', '.\HS_SCAN\MA01\P2.jpg', '01_DKKDK', 1, 2);"
     Private Const CamKey As String = "HKEY_CURRENT_USER\Software\FENRIMEXGeomatic\DangKyDatDai\"
 
-    ' A 10 x 10 m parcel with its west side at X, as a geometry blob literal.
-    Private Shared Function Square(ByVal X As Double) As String
-        Dim p As New PBasic.PolygonGeometry, XY = {X, 0, X + 10, 0, X + 10, 10, X, 10, X, 0}
-        For i = 0 To 8 Step 2
-            p.Points.Add(New PBasic.point With {.X = XY(i), .Y = XY(i + 1)})
-        Next
-        Return "X'" & BitConverter.ToString(PBasic.GeometryBlob.ToBytes(p)).Replace("-", "") & "'"
-    End Function
-
-    ' The database opened behind the licence check, with the commune names ConnectDB reads from DB_REF_INFO.
+    ' The database of Xã Hòa An opened behind the licence check.
     Private Shared Function Open(ByVal ExtraSql As String) As String
-        Dim DBFile = NewDatabase(ExtraSql)
+        Dim DBFile = NewDatabase("UPDATE DB_REF_INFO SET VALUE=CASE REFNAME WHEN 'XA' THEN 'Xã Hòa An' WHEN 'HUYEN' THEN 'Huyện Phú Tân' WHEN 'TINH' THEN 'Tỉnh An Giang' ELSE VALUE END;" & ExtraSql)
         OpenBehindCheck(DBFile)
-        dbTenXa = "Xã Hòa An" : dbTenHuyen = "Huyện Phú Tân" : dbTenTinh = "Tỉnh An Giang"
         Registry.SetValue("HKEY_CURRENT_USER\Software\TorlaZo\DangKyDatDai\", "Use_Camera_Scanner", False)
         WatchMessages()
         Return Path.GetDirectoryName(DBFile)
-    End Function
-
-    Private Shared Function Value(ByVal Sql As String) As Object
-        Dim RS = objDAO_DB.OpenRecordset(Sql, DAO.RecordsetTypeEnum.dbOpenDynaset)
-        Value = If(RS.EOF, Nothing, RS.Fields(0).Value)
-        RS.Close()
-    End Function
-
-    Private Shared Function Call_(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
-        Return Target.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, Args)
     End Function
 
     Private Shared Function OpenDossier(ByVal SoTo As Integer, ByVal SoThua As Integer) As frmHoSoTD
@@ -65,7 +44,7 @@ Public Class DossierTests
     Private Shared Sub PickOwner(ByVal f As frmHoSoTD, ByVal Name As String)
         OnDialog(Of frmChuSD)(Sub(d)
                                   d.txt_HoTen.Text = Name
-                                  Call_(d, "txtCMND_KeyDown", d.txt_HoTen, New KeyEventArgs(Keys.Enter))
+                                  Run(d, "txtCMND_KeyDown", d.txt_HoTen, New KeyEventArgs(Keys.Enter))
                                   d.btnSelect.PerformClick()
                               End Sub)
         f.btnChuSD_Add.PerformClick()
@@ -73,7 +52,7 @@ Public Class DossierTests
 
     Private Shared Sub SetTerm(ByVal f As frmHoSoTD, ByVal Term As String)
         f.txtThoiHan01.Text = Term
-        Call_(f, "txtThoiHan_Leave", f.txtThoiHan01, EventArgs.Empty)
+        Run(f, "txtThoiHan_Leave", f.txtThoiHan01, EventArgs.Empty)
     End Sub
 
     ' Fills what the official dossier needs beyond the map's values: an owner, the term and the origin.
@@ -204,11 +183,11 @@ Public Class DossierTests
             Assert.Equal("Lâu dài", f.txtThoiHan01.Text)
             f.cmbLoaiDat02.SelectedIndex = f.cmbLoaiDat02.FindString("CLN")
             f.txtDienTich01.Text = "150"
-            Call_(f, "txtDienTich_Leave", f.txtDienTich01, EventArgs.Empty)
+            Run(f, "txtDienTich_Leave", f.txtDienTich01, EventArgs.Empty)
             Assert.Equal("100.0", f.txtDienTich02.Text)
             f.chkVuotHD.Checked = True
             f.txtDienTich03.Text = "20"
-            Call_(f, "txtDienTich_Leave", f.txtDienTich03, EventArgs.Empty)
+            Run(f, "txtDienTich_Leave", f.txtDienTich03, EventArgs.Empty)
             Assert.Equal("80.0", f.txtDienTich02.Text)
             f.txtThoiHan02.Text = "Lâu dài"
             f.btnUpdate.PerformClick()
@@ -331,7 +310,7 @@ Public Class DossierTests
     Private Shared Sub NewScanDossier(ByVal f As frmScan_HoSo, ByVal Code As String)
         OnDialog(Of frmScan_DSThua)(Sub(d)
                                         d.txtSoToThua.Text = "12 3"
-                                        Call_(d, "txtSoToThua_KeyDown", d.txtSoToThua, New KeyEventArgs(Keys.Enter))
+                                        Run(d, "txtSoToThua_KeyDown", d.txtSoToThua, New KeyEventArgs(Keys.Enter))
                                         d.Close()
                                     End Sub)
         f.txtMaHS.Text = Code

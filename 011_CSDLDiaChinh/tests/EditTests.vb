@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports PBasic
 
 ''' <summary>
@@ -6,52 +5,13 @@ Imports PBasic
 ''' square parcels of sheet 1: A (0..10) and B (10..20) side by side, C apart at 40..50.
 ''' </summary>
 Public Class EditTests
-    Private Shared Function Square(ByVal X As Double) As String
-        Dim p As New PolygonGeometryClass
-        For Each c As Double() In {New Double() {0, 0}, New Double() {10, 0}, New Double() {10, 10}, New Double() {0, 10}, New Double() {0, 0}}
-            p.Points.Add(New pointClass With {.X = X + c(0), .Y = c(1)})
-        Next
-        Return "X'" & BitConverter.ToString(GeometryBlob.ToBytes(p)).Replace("-", "") & "'"
-    End Function
-
     Private Shared ReadOnly Data As String =
         "INSERT INTO RANH_THUA_Vg (Geometry, LANDTYPE, SO_BDDC, SO_THUA, TEN_CHU, TEN_CHU_LAN_CAN, MUC_DICH_SD, DIEN_TICH_BD) VALUES " &
-        "(" & Square(0) & ", 0, 1, 1, 'An', 'Bình,', 'ONT', 100), (" & Square(10) & ", 0, 1, 2, 'Bình', 'An,', 'CLN', 100), (" & Square(40) & ", 0, 1, 3, 'Cúc', NULL, 'LUC', 100);"
+        "(" & Sql(Box(0, 0, 10, 10)) & ", 0, 1, 1, 'An', 'Bình,', 'ONT', 100), (" & Sql(Box(10, 0, 20, 10)) & ", 0, 1, 2, 'Bình', 'An,', 'CLN', 100), (" & Sql(Box(40, 0, 50, 10)) & ", 0, 1, 3, 'Cúc', NULL, 'LUC', 100);"
 
-    ''' <summary>The main window behind the licence check with the map loaded, as the start leaves it.</summary>
     Private Shared Function OpenMap() As frmMapWindow
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
-        WatchMessages()
-        Dim f As New frmMapWindow
-        f.Show()
-        OpenBehindCheck(NewDatabase(Data))
-        Run(f, "LoadMapData", True)
-        Run(f, "ActiveFunctions", True)
-        Pump(100)
-        Return f
+        Return TestHelpers.OpenMap(NewDatabase(Data))
     End Function
-
-    Private Shared Sub Run(ByVal f As frmMapWindow, ByVal Name As String, ParamArray Args() As Object)
-        GetType(frmMapWindow).InvokeMember(Name, BindingFlags.InvokeMethod Or BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, f, Args)
-    End Sub
-
-    Private Shared Function MapFunct(ByVal f As frmMapWindow) As Integer
-        Return GetType(frmMapWindow).GetField("MapFunct", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-    End Function
-
-    ''' <summary>The event control's sink, which raises its events on the main window.</summary>
-    Private Shared Function Sink(ByVal f As frmMapWindow) As Object
-        Dim Ocx = GetType(AxHostStandIn.AxHost).GetField("ocx", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.EventControl1)
-        Return Ocx.GetType().GetField("sink", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ocx)
-    End Function
-
-    ''' <summary>A click (down and up) at a world point; Key 2 is Ctrl, Button 2 the right button.</summary>
-    Private Shared Sub Click(ByVal f As frmMapWindow, ByVal X As Double, ByVal Y As Double, Optional ByVal Button As Integer = 1, Optional ByVal Key As Integer = 0)
-        Dim wx, wy As Integer
-        f.MapView1.WorldToWindow(X, Y, 0, wx, wy)
-        Sink(f).MouseDown(f.MapView1.Dispatch, Button, Key, CDbl(wx), CDbl(wy), 0.0, X, Y, 0.0)
-        Sink(f).MouseUp(f.MapView1.Dispatch, Button, Key, CDbl(wx), CDbl(wy), 0.0, X, Y, 0.0)
-    End Sub
 
     Private Shared Sub Typed(ByVal f As frmMapWindow, ByVal Text As String)
         f.txtDistance.Text = Text
@@ -62,21 +22,6 @@ Public Class EditTests
         f.txtToaDoX.Text = X : f.txtToaDoY.Text = Y
         f.btnCT_ThemDinhXY.PerformClick()
     End Sub
-
-    ''' <summary>Each row's values joined by "|".</summary>
-    Private Shared Function Rows(ByVal Sql As String) As String()
-        Dim rs = objDAO_DB.OpenRecordset(Sql), r As New List(Of String)
-        Do While Not rs.EOF
-            r.Add(String.Join("|", Enumerable.Range(0, rs.Fields.Count).Select(Function(i) Convert.ToString(rs.Fields(i).Value))))
-            rs.MoveNext()
-        Loop
-        rs.Close()
-        Return r.ToArray()
-    End Function
-
-    Private Shared Function Entry(ByVal f As frmMapWindow, ByVal Title As String) As PView.LegendEntryStandIn
-        Return f.MapView1.Legend.LegendEntries.Item(Title)
-    End Function
 
     Private Shared Function Areas(ByVal f As frmMapWindow) As String()
         Return {f.grpThuaDat01.Text, f.grpThuaDat02.Text}
@@ -103,7 +48,7 @@ Public Class EditTests
             Assert.Equal({"1|0|Chia thửa 1(1) thành 1(1), 4(1)"}, Rows(Logs))
             Assert.Equal(4, Entry(f, "Ranh Thửa").Geometries.Count)
             Assert.False(f.grpNhapSoThua.Visible)
-            Assert.Equal(0, MapFunct(f))
+            Assert.Equal(0, CInt(Field(f, "MapFunct")))
             Assert.Empty(Messages)
         End Using
     End Sub
@@ -124,7 +69,7 @@ Public Class EditTests
             Assert.Equal({"2|0|Gộp thửa 1(1), 2(1) thành thửa 2(1)"}, Rows(Logs))
             Assert.Equal(2, Entry(f, "Ranh Thửa").Geometries.Count)
             Assert.False(f.GrpBoxGopThua.Visible)
-            Assert.Equal(0, MapFunct(f))
+            Assert.Equal(0, CInt(Field(f, "MapFunct")))
         End Using
     End Sub
 
@@ -143,7 +88,7 @@ Public Class EditTests
             Assert.Equal({"1|2|Đổi loại thửa sang Đường giao thông"}, Rows(Logs))
             Assert.Equal(2, Entry(f, "Những thửa chưa KKĐK").Geometries.Count)
             Assert.False(f.grpDoiLoaiThua.Visible)
-            Assert.Equal(0, MapFunct(f))
+            Assert.Equal(0, CInt(Field(f, "MapFunct")))
             ' With nothing selected the panel does not open.
             f.mnuDoiLoaiThua.PerformClick()
             Assert.Equal({"Bạn phải chọn trước các thửa đất cần đổi loại"}, Messages)
@@ -240,7 +185,7 @@ Public Class EditTests
             Assert.True(f.grpChiaThua.Visible)
             f.btnChiaThua_Cancel.PerformClick()
             Assert.False(f.grpChiaThua.Visible)
-            Assert.Equal(0, MapFunct(f))
+            Assert.Equal(0, CInt(Field(f, "MapFunct")))
             Assert.Equal(3, Rows(Parcels).Length)
             Assert.Empty(Rows(Logs))
         End Using
@@ -275,7 +220,7 @@ Public Class EditTests
             Click(f, 45, 5, 1, 2)
             f.mnuGopThua.PerformClick()
             Assert.False(f.GrpBoxGopThua.Visible)
-            Assert.Equal(0, MapFunct(f))
+            Assert.Equal(0, CInt(Field(f, "MapFunct")))
             Click(f, 15, 5, 1, 2)
             f.mnuGopThua.PerformClick()
             Assert.Equal(Enumerable.Repeat("Bạn phải chọn các thửa đất liền kề trước (dùng phím Ctrl)", 3), Messages)

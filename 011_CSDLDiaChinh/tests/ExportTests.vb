@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports PBasic
 
 ''' <summary>
@@ -7,50 +6,20 @@ Imports PBasic
 ''' </summary>
 Public Class ExportTests
     ''' <summary>
-    ''' Sheet 5: parcel 12 (An, 20 x 30 m) with parcel 13 (Bình) east of it, parcel 7 of sheet 4 north of it, a road
-    ''' along its south side and a road zone 3 m into it; An's dossier is marked for the certificate export.
+    ''' A database of xã Tân Phú with the DGN_Files folder that the connect makes. Sheet 5: parcel 12 (An, 20 x 30 m) with
+    ''' parcel 13 (Bình) east of it, parcel 7 of sheet 4 north of it, a road along its south side and a road zone 3 m into
+    ''' it; An's dossier is marked for the certificate export.
     ''' </summary>
     Private Shared Function Layout() As String
-        Return "INSERT INTO RANH_THUA_Vg (ID, Geometry, LANDTYPE, SO_BDDC, SO_THUA, TEN_CHU, MUC_DICH_SD, DIEN_TICH_BD) VALUES " &
+        Layout = NewDatabase("UPDATE DB_REF_INFO SET VALUE=CASE REFNAME WHEN 'XA' THEN 'xã Tân Phú' WHEN 'HUYEN' THEN 'huyện Đức Hòa' WHEN 'TINH' THEN 'tỉnh Long An' ELSE VALUE END;" &
+            "INSERT INTO RANH_THUA_Vg (ID, Geometry, LANDTYPE, SO_BDDC, SO_THUA, TEN_CHU, MUC_DICH_SD, DIEN_TICH_BD) VALUES " &
             "(1, " & Sql(Box(0, 0, 20, 30)) & ", 0, 5, 12, 'Nguyễn Văn An', 'ONT', 600), (2, " & Sql(Box(20, 0, 40, 30)) & ", 0, 5, 13, 'Trần Thị Bình', 'CLN', 600), " &
             "(3, " & Sql(Box(0, 30, 20, 50)) & ", 0, 4, 7, 'Lê Cường', 'LUC', 400), (4, " & Sql(Box(-20, -6, 60, 0)) & ", 1, 5, 90, 'Đường liên xã', 'DGT', 480);" &
             "INSERT INTO LO_GIOI_VG (Geometry) VALUES (" & Sql(Box(-20, -9, 60, 3)) & ");" &
             "INSERT INTO HS_NHAN_KHAU (ID, HoTen, GioiTinh, NgaySinh, CMND, SoNha, Xa, Huyen, Tinh) VALUES (1, 'Nguyễn Văn An', 'Nam', '1970', '012345678', 'Ấp 3', 'xã Tân Phú', 'huyện Đức Hòa', 'tỉnh Long An');" &
             "INSERT INTO HS_THUADAT (SO_BDDC, SO_THUA, Tong_DT, MDSD_01, DIEN_TICH_01, THOI_HAN_01, NGUON_GOC_01, ID_CHUSD_01, SH_HO_GD, MA_VACH, COMMAND_NOTE) " &
-            "VALUES (5, 12, 600, 'ONT', 600, 'Lâu dài', 'CNQ-KTT', 1, -1, 'HS-0012', 'YC_XUAT_GCN'), (5, 13, 600, 'CLN', 600, '2063', 'NCN', NULL, 0, 'HS-0013', NULL);"
-    End Function
-
-    ''' <summary>Opens the layout behind the licence check, with the DGN_Files folder that the connect makes.</summary>
-    Private Shared Sub OpenWithLayout()
-        OpenBehindCheck(NewDatabase(Layout()))
-        Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(DataBase_FileName), "DGN_Files"))
-    End Sub
-
-    ''' <summary>The main window behind the licence check with the layout's map loaded, as the start leaves it.</summary>
-    Private Shared Function OpenMap() As frmMapWindow
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
-        Dim f As New frmMapWindow
-        f.Show()
-        OpenWithLayout()
-        Run(f, "LoadMapData", True)
-        Run(f, "ActiveFunctions", True)
-        Return f
-    End Function
-
-    Private Shared Function Run(ByVal f As frmMapWindow, ByVal Name As String, ParamArray Args() As Object) As Object
-        Return GetType(frmMapWindow).InvokeMember(Name, BindingFlags.InvokeMethod Or BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, f, Args)
-    End Function
-
-    Private Shared Function Box(ByVal X1 As Double, ByVal Y1 As Double, ByVal X2 As Double, ByVal Y2 As Double) As PolygonGeometry
-        Dim p As New PolygonGeometry
-        For Each xy In {(X1, Y1), (X2, Y1), (X2, Y2), (X1, Y2), (X1, Y1)}
-            p.Points.Add(New PBasic.pointClass With {.X = xy.Item1, .Y = xy.Item2})
-        Next
-        Return p
-    End Function
-
-    Private Shared Function Sql(ByVal Geometry As Object) As String
-        Return "X'" & BitConverter.ToString(GeometryBlob.ToBytes(Geometry)).Replace("-", "") & "'"
+            "VALUES (5, 12, 600, 'ONT', 600, 'Lâu dài', 'CNQ-KTT', 1, -1, 'HS-0012', 'YC_XUAT_GCN'), (5, 13, 600, 'CLN', 600, '2063', 'NCN', NULL, 0, 'HS-0013', NULL);")
+        Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(Layout), "DGN_Files"))
     End Function
 
     ''' <summary>The design file's listing lines of this type (Text, Shape, Line, Ellipse) and level.</summary>
@@ -92,8 +61,7 @@ Public Class ExportTests
     <Fact>
     Public Sub BatchCertificateExportWritesTheMarkedDossiersAndMarksThemExported()
         WatchMessages()
-        OpenWithLayout()
-        dbTenXa = "xã Tân Phú" : dbTenHuyen = "huyện Đức Hòa" : dbTenTinh = "tỉnh Long An"
+        OpenBehindCheck(Layout())
         Using f As New frmXuat_GCN
             f.Show()
             f.btnXuatGCN.PerformClick()
@@ -108,19 +76,14 @@ Public Class ExportTests
         Assert.Single(Elements(DGNFile, "Shape", 10))
         Assert.Contains("13", T)
         Assert.Contains("20.00", T)
-        Dim rs = objDAO_DB.OpenRecordset("SELECT SO_THUA, DA_XUAT FROM XUAT_GCN")
-        Assert.Equal(12, CInt(rs.Fields(0).Value))
-        Assert.True(CBool(rs.Fields(1).Value))
-        rs.MoveNext()
-        Assert.True(rs.EOF)
+        Assert.Equal({"12|True"}, Rows("SELECT SO_THUA, DA_XUAT FROM XUAT_GCN"))
         Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(DGNFile), "GCN_(005)_0013.dgn")))
         Assert.Equal({"Đã xuất 1 GCN vào thư mục " & Path.GetDirectoryName(DGNFile)}, Messages)
     End Sub
 
     <Fact>
     Public Sub ParcelPlanOfTheFoundParcelListsItsVerticesNeighboursRoadAndZone()
-        WatchMessages()
-        Using f = OpenMap()
+        Using f = OpenMap(Layout())
             f.txtSoToSrch.Text = "5" : f.txtSoThuaSrch.Text = "12"
             Run(f, "txtSoTo_KeyDown", f.txtSoToSrch, New KeyEventArgs(Keys.Enter))
             Dim Asked As String = ""
@@ -148,8 +111,7 @@ Public Class ExportTests
 
     <Fact>
     Public Sub MapExportToDesignFileIsNotAvailableYet()
-        WatchMessages()
-        Using f = OpenMap()
+        Using f = OpenMap(Layout())
             f.mnuOutDGN.PerformClick()
         End Using
         Assert.Equal({"Tính năng đang thực hiện"}, Messages)
@@ -167,7 +129,7 @@ Public Class ExportTests
     <Fact>
     Public Sub SheetFieldsAreFilledFormattedAndConvertedAndTheSheetIsPlaced()
         WatchMessages()
-        OpenBehindCheck(NewDatabase(Layout()))
+        OpenBehindCheck(Layout())
         Dim Seed = Path.Combine(Path.GetDirectoryName(DataBase_FileName), "seed.dgn")
         File.WriteAllText(Seed, "Text" & vbTab & "level=2" & vbTab & "style=0" & vbTab & "points=10,20,0" & vbTab & "font=#160" & vbTab & "height=2" & vbTab & "width=2" & vbTab &
                           "text=Thöa {[SO_THUA]} cña {[TEN_CHU]} - {[DIEN_TICH_BD|#,##0.00]} m2 {[KHONG_CO]} {#@TEN_DIA_DANH_HUYEN@#}")

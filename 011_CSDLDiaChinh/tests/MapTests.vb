@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports PBasic
 
 ''' <summary>
@@ -6,24 +5,12 @@ Imports PBasic
 ''' a road and an old-map text layer. Map events are raised as the event control raises them.
 ''' </summary>
 Public Class MapTests
-    Private Shared Function Blob(ByVal g As Object) As String
-        Return "X'" & BitConverter.ToString(GeometryBlob.ToBytes(g)).Replace("-", "") & "'"
-    End Function
-
-    Private Shared Function Rect(ByVal X As Double, ByVal Y As Double, ByVal W As Double, ByVal H As Double) As String
-        Dim p As New PolygonGeometryClass
-        For Each c As Double() In {New Double() {0, 0}, New Double() {W, 0}, New Double() {W, H}, New Double() {0, H}, New Double() {0, 0}}
-            p.Points.Add(New pointClass With {.X = X + c(0), .Y = Y + c(1)})
-        Next
-        Return Blob(p)
-    End Function
-
     Private Shared Function Label(ByVal X As Double, ByVal Y As Double, ByVal Text As String) As String
-        Return Blob(New TextPointGeometryClass With {.Origin = New pointClass With {.X = X, .Y = Y}, .Alignment = 8, .Text = Text})
+        Return Sql(New TextPointGeometryClass With {.Origin = New pointClass With {.X = X, .Y = Y}, .Alignment = 8, .Text = Text})
     End Function
 
     Private Shared Function Parcel(ByVal X As Double, ByVal Y As Double, ByVal Sheet As Integer, ByVal No As Integer, ByVal Owner As String, ByVal Neighbours As String, ByVal LandType As Integer) As String
-        Return String.Format("({0}, {1}, {2}, {3}, '{4}', '{5}', 'ONT', 400, 'MT{2}-{3}'),", Rect(X, Y, 20, 20), LandType, Sheet, No, Owner, Neighbours)
+        Return String.Format("({0}, {1}, {2}, {3}, '{4}', '{5}', 'ONT', 400, 'MT{2}-{3}'),", Sql(Box(X, Y, X + 20, Y + 20)), LandType, Sheet, No, Owner, Neighbours)
     End Function
 
     Private Shared ReadOnly Data As String =
@@ -33,51 +20,11 @@ Public Class MapTests
         Parcel(1040, 2000, 1, 3, "Lê Văn Cúc", "Trần Thị Bình,", 0) &
         Parcel(1000, 2040, 2, 1, "Phạm Văn An", "", 0) &
         Parcel(1020, 2040, 2, 2, "Nguyễn Văn An", "", 0) &
-        String.Format("({0}, 1, 1, 0, '', '', 'DGT', 1200, '');", Rect(1000, 2020, 60, 20)) &
+        String.Format("({0}, 1, 1, 0, '', '', 'DGT', 1200, '');", Sql(Box(1000, 2020, 1060, 2040))) &
         "INSERT INTO SO_THUA_CU_txt (SoTo, SoThua, Geometry) VALUES ('5', '17', " & Label(1010, 2010, "17") & "), ('5', '18', " & Label(1030, 2050, "18") & ");"
 
-    ''' <summary>The main window behind the licence check with the map loaded, as the start leaves it.</summary>
     Private Shared Function OpenMap() As frmMapWindow
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "NhanThua_Def", "[SO_THUA]([SO_BDDC])" & vbLf & "[TEN_CHU]")
-        WatchMessages()
-        Dim f As New frmMapWindow
-        f.Show()
-        OpenBehindCheck(NewDatabase(Data))
-        Run(f, "LoadMapData", True)
-        Run(f, "ActiveFunctions", True)
-        Pump(100)
-        Return f
-    End Function
-
-    Private Shared Function Run(ByVal f As frmMapWindow, ByVal Name As String, ParamArray Args() As Object) As Object
-        Return GetType(frmMapWindow).InvokeMember(Name, BindingFlags.InvokeMethod Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance, Nothing, f, Args)
-    End Function
-
-    Private Shared Function Field(ByVal f As frmMapWindow, ByVal Name As String) As Object
-        Return GetType(frmMapWindow).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-    End Function
-
-    ''' <summary>Raises a mouse event of the event control at a world point, as the map view passes it on.</summary>
-    Private Shared Sub Mouse(ByVal f As frmMapWindow, ByVal EventName As String, ByVal X As Double, ByVal Y As Double, Optional ByVal Button As Integer = 1, Optional ByVal Key As Integer = 0)
-        Dim wx, wy As Integer
-        f.MapView1.WorldToWindow(X, Y, 0, wx, wy)
-        CallByName(Sink(f), EventName, CallType.Method, f.MapView1.Dispatch, Button, Key, CDbl(wx), CDbl(wy), 0.0, X, Y, 0.0)
-    End Sub
-
-    ''' <summary>A left click (down and up) at a world point, with Ctrl when Key is 2.</summary>
-    Private Shared Sub Click(ByVal f As frmMapWindow, ByVal X As Double, ByVal Y As Double, Optional ByVal Button As Integer = 1, Optional ByVal Key As Integer = 0)
-        Mouse(f, "MouseDown", X, Y, Button, Key)
-        Mouse(f, "MouseUp", X, Y, Button, Key)
-    End Sub
-
-    Private Shared Function Sink(ByVal f As frmMapWindow) As Object
-        Dim Ocx = GetType(AxHostStandIn.AxHost).GetField("ocx", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.EventControl1)
-        Return Ocx.GetType().GetField("sink", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ocx)
-    End Function
-
-    Private Shared Function Entry(ByVal f As frmMapWindow, ByVal Title As String) As PView.LegendEntryStandIn
-        Return f.MapView1.Legend.LegendEntries.Item(Title)
+        Return TestHelpers.OpenMap(NewDatabase(Data))
     End Function
 
     Private Shared Function Texts(ByVal e As PView.LegendEntryStandIn) As String()
@@ -222,7 +169,7 @@ Public Class MapTests
     <Fact>
     Public Sub ReloadShowsAParcelAddedMeanwhile()
         Using f = OpenMap()
-            objDAO_DB.Execute("INSERT INTO RANH_THUA_Vg (Geometry, LANDTYPE, SO_BDDC, SO_THUA) VALUES (" & Rect(1060, 2000, 20, 20) & ", 0, 1, 4)")
+            objDAO_DB.Execute("INSERT INTO RANH_THUA_Vg (Geometry, LANDTYPE, SO_BDDC, SO_THUA) VALUES (" & Sql(Box(1060, 2000, 1080, 2020)) & ", 0, 1, 4)")
             f.mnuRefreshDB.PerformClick()
             Assert.Equal(7, Entry(f, "Ranh Thửa").Geometries.Count)
             Assert.Empty(Messages)

@@ -84,6 +84,9 @@ Public Module TestHelpers
             .Name = "CSDL_DatDai"
             .Connect()
         End With
+        dbTenXa = Value("SELECT VALUE FROM DB_REF_INFO WHERE REFNAME='XA'")
+        dbTenHuyen = Value("SELECT VALUE FROM DB_REF_INFO WHERE REFNAME='HUYEN'")
+        dbTenTinh = Value("SELECT VALUE FROM DB_REF_INFO WHERE REFNAME='TINH'")
         DBKey = "behind-the-licence-check-in-tests"
         RDBKey = DBKey
     End Sub
@@ -99,4 +102,79 @@ Public Module TestHelpers
                 CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(Dlg), Button).PerformClick()
             End Sub))
     End Sub
+
+    ''' <summary>The main window behind the licence check with the database's map loaded, as the start leaves it.</summary>
+    Public Function OpenMap(ByVal DBFile As String) As frmMapWindow
+        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
+        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "NhanThua_Def", "[SO_THUA]([SO_BDDC])" & vbLf & "[TEN_CHU]")
+        WatchMessages()
+        OpenMap = New frmMapWindow
+        OpenMap.Show()
+        OpenBehindCheck(DBFile)
+        Run(OpenMap, "LoadMapData", True)
+        Run(OpenMap, "ActiveFunctions", True)
+        Pump(100)
+    End Function
+
+    ''' <summary>Calls a method of the object by name, a private one too.</summary>
+    Public Function Run(ByVal Target As Object, ByVal Name As String, ParamArray Args() As Object) As Object
+        Return Target.GetType().InvokeMember(Name, Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance, Nothing, Target, Args)
+    End Function
+
+    ''' <summary>A private field of the object.</summary>
+    Public Function Field(ByVal Target As Object, ByVal Name As String) As Object
+        Return Target.GetType().GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Target)
+    End Function
+
+    ''' <summary>The event control's sink, which raises its events on the main window.</summary>
+    Public Function Sink(ByVal f As frmMapWindow) As Object
+        Return Field(GetType(AxHostStandIn.AxHost).GetField("ocx", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.EventControl1), "sink")
+    End Function
+
+    ''' <summary>Raises a mouse event of the event control at a world point, as the map view passes it on.</summary>
+    Public Sub Mouse(ByVal f As frmMapWindow, ByVal EventName As String, ByVal X As Double, ByVal Y As Double, Optional ByVal Button As Integer = 1, Optional ByVal Key As Integer = 0)
+        Dim wx, wy As Integer
+        f.MapView1.WorldToWindow(X, Y, 0, wx, wy)
+        CallByName(Sink(f), EventName, CallType.Method, f.MapView1.Dispatch, Button, Key, CDbl(wx), CDbl(wy), 0.0, X, Y, 0.0)
+    End Sub
+
+    ''' <summary>A click (down and up) at a world point; Key 2 is Ctrl, Button 2 the right button.</summary>
+    Public Sub Click(ByVal f As frmMapWindow, ByVal X As Double, ByVal Y As Double, Optional ByVal Button As Integer = 1, Optional ByVal Key As Integer = 0)
+        Mouse(f, "MouseDown", X, Y, Button, Key)
+        Mouse(f, "MouseUp", X, Y, Button, Key)
+    End Sub
+
+    Public Function Entry(ByVal f As frmMapWindow, ByVal Title As String) As PView.LegendEntryStandIn
+        Return f.MapView1.Legend.LegendEntries.Item(Title)
+    End Function
+
+    Public Function Box(ByVal X1 As Double, ByVal Y1 As Double, ByVal X2 As Double, ByVal Y2 As Double) As PBasic.PolygonGeometry
+        Box = New PBasic.PolygonGeometry
+        For Each xy In {(X1, Y1), (X2, Y1), (X2, Y2), (X1, Y2), (X1, Y1)}
+            Box.Points.Add(New PBasic.pointClass With {.X = xy.Item1, .Y = xy.Item2})
+        Next
+    End Function
+
+    ''' <summary>A geometry as a blob literal for SQL.</summary>
+    Public Function Sql(ByVal Geometry As Object) As String
+        Return "X'" & BitConverter.ToString(PBasic.GeometryBlob.ToBytes(Geometry)).Replace("-", "") & "'"
+    End Function
+
+    ''' <summary>The query's first value (Nothing when it gives no row), read through DAO from the program's database or DB.</summary>
+    Public Function Value(ByVal Query As String, Optional ByVal DB As DAO.Database = Nothing) As Object
+        Dim RS = If(DB, objDAO_DB).OpenRecordset(Query)
+        Value = If(RS.EOF, Nothing, RS.Fields(0).Value)
+        RS.Close()
+    End Function
+
+    ''' <summary>The query's rows, each one's values joined by "|".</summary>
+    Public Function Rows(ByVal Query As String, Optional ByVal DB As DAO.Database = Nothing) As String()
+        Dim RS = If(DB, objDAO_DB).OpenRecordset(Query), r As New List(Of String)
+        Do Until RS.EOF
+            r.Add(String.Join("|", Enumerable.Range(0, RS.Fields.Count).Select(Function(i) Convert.ToString(RS.Fields(i).Value))))
+            RS.MoveNext()
+        Loop
+        RS.Close()
+        Return r.ToArray()
+    End Function
 End Module
