@@ -1,8 +1,8 @@
 Imports PBasic
 
 ''' <summary>
-''' The GeoMedia data side: connecting and the coordinate system, Build Database (J31), the neighbours' owner names
-''' after an owner change, the attribute save (J16), and the spatial rules, label template and storage they rest on.
+''' The GeoMedia data side: connecting and the coordinate system, Build Database (J31), the attribute save (J16) with
+''' the neighbours' owner names, and the spatial rules and storage they rest on.
 ''' </summary>
 Public Class DataTests
     ''' <summary>
@@ -71,15 +71,16 @@ Public Class DataTests
         WatchMessages()
         OpenBehindCheck(NewDatabase(Layout()))
         Dim frm As New frmThuocTinhTD
-        frm.objThuaDat_RS = GetGRecoset("SELECT * FROM RANH_THUA_Vg WHERE SO_THUA=2")
+        frm.objThuaDat_RS = GetGRecoset("SELECT * FROM RANH_THUA_Vg WHERE SO_THUA=3")
         OnDialog(Of frmThuocTinhTD)(Sub(f)
-                                        f.DataGridView1.Rows(frmThuocTinhTD.TT_ROWS.TEN_CHU).Cells(frmThuocTinhTD.TT_COLS.USER_VAL).Value = "Binh Moi"
+                                        f.DataGridView1.Rows(frmThuocTinhTD.TT_ROWS.TEN_CHU).Cells(frmThuocTinhTD.TT_COLS.USER_VAL).Value = "Cuong Moi"
                                         f.btnOK.PerformClick()
                                     End Sub)
         frm.ShowDialog()
-        Assert.Equal("Binh Moi", Cell("TEN_CHU", 2))
-        Assert.Equal(New Object() {"Binh Moi,", "An,Cuong,", "Binh Moi,"}, Column("TEN_CHU_LAN_CAN", 1, 2, 3))
-        Assert.Equal({Cell("ID", 2) & "|1|2|" & LOAI_BD.THUOC_TINH & "|Thay đổi thuộc tính TEN_CHU, "}, Rows("SELECT ID_THUABD, SO_BDDC, SO_THUA, LOAI_BD, NOI_DUNG FROM LOG_BIEN_DONG"))
+        Assert.Equal("Cuong Moi", Cell("TEN_CHU", 3))
+        ' The touching parcels' lists are rebuilt, its own too; parcel 1 does not touch it.
+        Assert.Equal(New Object() {DBNull.Value, "An,Cuong Moi,", "Binh,"}, Column("TEN_CHU_LAN_CAN", 1, 2, 3))
+        Assert.Equal({Cell("ID", 3) & "|1|3|" & LOAI_BD.THUOC_TINH & "|Thay đổi thuộc tính TEN_CHU, "}, Rows("SELECT ID_THUABD, SO_BDDC, SO_THUA, LOAI_BD, NOI_DUNG FROM LOG_BIEN_DONG"))
         Assert.Empty(Messages)
     End Sub
 
@@ -101,18 +102,6 @@ Public Class DataTests
         Assert.Equal("Số tờ, số thửa bị trùng. Bạn cần xác định lại." & vbCrLf & "Bạn có thể chọn giá trị 0 cho các thửa tạm.", Messages.Single())
         Assert.Equal("Binh", Cell("TEN_CHU", 2))
         Assert.Empty(Rows("SELECT * FROM LOG_BIEN_DONG"))
-    End Sub
-
-    <Fact>
-    Public Sub OwnerChangeRewritesTheNeighboursOfTheChangedParcel()
-        WatchMessages()
-        OpenBehindCheck(NewDatabase(Layout()))
-        objDAO_DB.Execute("UPDATE RANH_THUA_Vg SET TEN_CHU='Cuong Moi' WHERE SO_THUA=3")
-        CapNhat_ChuLanCan(Geometry(3))
-        Assert.Equal(New Object() {"An,Cuong Moi,", "Binh,"}, Column("TEN_CHU_LAN_CAN", 2, 3))
-        ' Parcel 1 does not touch parcel 3.
-        Assert.True(IsDBNull(Cell("TEN_CHU_LAN_CAN", 1)))
-        Assert.Empty(Messages)
     End Sub
 
     ''' <summary>Parcel 1 (0,0)-(10,10); 2 meets it at a corner; 3 lies 1 cm east of it (and clear of 2); zones around and beside it.</summary>
@@ -140,34 +129,6 @@ Public Class DataTests
         ' A zone holding the whole parcel, and a zone that only shares its west side.
         Assert.Equal(100.0, DTVP_LoGioi(Geometry(1), "THUY_GIOI_VG"))
         Assert.Equal(0.0, DTVP_LoGioi(Geometry(1), "LO_GIOI_VG"))
-        Assert.Empty(Messages)
-    End Sub
-
-    <Fact>
-    Public Sub LabelTemplateIsFilledFromEachParcelAtItsCentreAndFollowsChanges()
-        WatchMessages()
-        OpenBehindCheck(NewDatabase(Layout()))
-        objDAO_DB.Execute("UPDATE RANH_THUA_Vg SET DIEN_TICH_BD=100.5 WHERE SO_THUA=1")
-        ' The pipes of Map_Add_RanhThua_Text with the program's default label template.
-        Dim Pipe As PClient.OriginatingPipe = Nothing, Pipe1 As New PPipe.CenterPointPipe, Pipe2 As New GMService.GraphicsTextPipe
-        objGeoDBConn.CreateOriginatingPipe(Pipe)
-        Pipe.Filter = "(LANDTYPE=0)AND([SO_BDDC] IN (-9,1))" : Pipe.GeometryFieldName = "Geometry" : Pipe.Table = "Ranh_Thua_Vg"
-        Pipe1.InputGeometryFieldName = Pipe.GeometryFieldName : Pipe1.InputRecordset = Pipe.OutputRecordset : Pipe1.OutputGeometryFieldName = "CPGeometry"
-        Pipe2.Alignment = GMService.TextAlignConstants.dgmTextAlign_Centre
-        Pipe2.PointPlacementMode = GMService.TextPlacementModeConstants.dgmTXTTRANSFORM_UseCoordinateAsPivot
-        Pipe2.StringContent = "[SO_THUA]([SO_BDDC])-[MUC_DICH_SD]" & vbLf & "DT: [DIEN_TICH_BD]" & vbLf & "[TEN_CHU]"
-        Pipe2.InputGeometryFieldName = Pipe1.OutputGeometryFieldName : Pipe2.InputRecordset = Pipe1.OutputRecordset : Pipe2.OutputGeometryFieldName = "TextGeometry"
-        Dim Labels = Pipe2.OutputRecordset
-        Dim Label As Object = Nothing
-        objStorage_Service.StorageToGeometry(Labels.GFields("TextGeometry").Value, Label)
-        Assert.Equal("1(1)-ONT" & vbLf & "DT: 100.5" & vbLf & "An", Label.Text)
-        Assert.Equal(New Object() {5.0, 5.0, 8}, New Object() {Label.Origin.X, Label.Origin.Y, Label.Alignment})
-        Assert.Equal(3, Labels.RecordCount)
-
-        objDAO_DB.Execute("UPDATE RANH_THUA_Vg SET TEN_CHU='An Moi' WHERE SO_THUA=1")
-        objGeoDBConn.ReloadDatabase()
-        objStorage_Service.StorageToGeometry(Labels.GFields("TextGeometry").Value, Label)
-        Assert.EndsWith(vbLf & "An Moi", Label.Text)
         Assert.Empty(Messages)
     End Sub
 
@@ -201,23 +162,6 @@ Public Class DataTests
             Assert.Equal(CType(Before, Byte()), CType(After, Byte()))
             Stored.MoveNext()
         Next
-        Assert.Empty(Messages)
-    End Sub
-
-    <Fact>
-    Public Sub SurveyPointsFileGivesOneRecordPerValidLine()
-        WatchMessages()
-        OpenBehindCheck(NewDatabase())
-        Dim PointsFile = Path.Combine(Path.GetDirectoryName(DataBase_FileName), "Diem.txt")
-        File.WriteAllLines(PointsFile, {"M1,587100.5,1234500.25", "dòng hỏng", "M2,abc,1", "M3,587200,1234600"})
-        Dim rs = Get_InMem_PointsRec(PointsFile)
-        Assert.Equal(2, rs.RecordCount)
-        rs.MoveFirst()
-        Dim Pt As Object = Nothing
-        objStorage_Service.GetGeometry(rs.GFields("Geometry"), Pt)
-        Assert.Equal(New Object() {"M1", "PointGeometry", 587100.5, 1234500.25}, New Object() {rs.GFields("TenDiem").Value, Pt.Type, Pt.Origin.X, Pt.Origin.Y})
-        rs.MoveNext()
-        Assert.Equal("M3", rs.GFields("TenDiem").Value)
         Assert.Empty(Messages)
     End Sub
 End Class

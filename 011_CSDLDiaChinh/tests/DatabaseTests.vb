@@ -1,7 +1,7 @@
 Imports DAO
 
 ''' <summary>
-''' The jobs that need only the database (open, backups, statistics, owners, saved queries) through the program's own
+''' The jobs that need only the database (open, backups, statistics, owners, saved queries and their Excel export) through the program's own
 ''' code, and the Jet rules of the DAO replacement they rest on.
 ''' </summary>
 Public Class DatabaseTests
@@ -21,18 +21,26 @@ Public Class DatabaseTests
         "('Nam Định', 'Tỉnh', 'Ý Yên', 'Huyện', 'Yên Tiến', 'Xã');"
 
     <Fact>
-    Public Sub StartAndChangeFileRefuseADatabaseWithoutAValidKey()
-        Dim DBFile = NewDatabase(), Other = NewDatabase()
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", DBFile)
+    Public Sub StartAndChangeFileRefuseAMissingFileADatabaseWithoutAValidKeyAndAWrongFile()
+        Dim DBFile = NewDatabase("INSERT INTO HS_THUADAT (SO_BDDC, SO_THUA) VALUES (-1, -1);"), Folder = Path.GetDirectoryName(DBFile)
+        File.WriteAllText(Path.Combine(Folder, "Xa_1.ABK"), "")
+        File.WriteAllText(Path.Combine(Folder, "Sai.FENRIMEX"), "không phải CSDL")
+        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", Path.Combine(Folder, "Khong.FENRIMEX"))
         WatchMessages()
         Using f As New frmMapWindow
             f.Show()
             Pump()
-            Assert.Equal({"File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu."}, Messages)
+            Assert.False(File.Exists(Path.Combine(Folder, "Khong.FENRIMEX")))
             Assert.False(f.mnuView.Enabled Or f.mnuEdit.Enabled Or f.mnuHoSo.Enabled Or f.MapView1.Visible)
-            OnFileDialog(Other)
+            OnFileDialog(DBFile)
             f.mnuDBChange.PerformClick()
-            Assert.Equal({"File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu.", "File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu."}, Messages)
+            ' The connect makes the folders and moves the backups before the key check; the clean-up waits for it.
+            Assert.Equal({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}, Directory.GetDirectories(Folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+            Assert.Equal({"Xa_1.ABK"}, Directory.GetFiles(Path.Combine(Folder, "BAK_UP")).Select(Function(x) Path.GetFileName(x)))
+            Assert.Equal(1, Value("SELECT count(*) FROM HS_THUADAT", New DBEngine().OpenDatabase(DBFile)))
+            OnFileDialog(Path.Combine(Folder, "Sai.FENRIMEX"))
+            f.mnuDBChange.PerformClick()
+            Assert.Equal(Enumerable.Repeat({"File CSDL sai cấu trúc.", "Không thể kết nối với file dữ liệu."}, 3).SelectMany(Function(x) x), Messages)
             Assert.False(f.mnuView.Enabled Or f.mnuEdit.Enabled Or f.mnuHoSo.Enabled Or f.MapView1.Visible)
         End Using
     End Sub
@@ -214,16 +222,17 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub TKExcelAddsSelectsDeletesAndRunsSavedQueries()
-        OpenBehindCheck(NewDatabase("INSERT INTO DS_QUERY_TK (TEN, QUERY, TEN_COT) VALUES ('Thửa theo tờ', 'SELECT SO_BDDC FROM RANH_THUA_Vg', 'Tờ');"))
+    Public Sub TKExcelAddsSelectsDeletesAndExportsSavedQueries()
+        OpenBehindCheck(NewDatabase("INSERT INTO DS_QUERY_TK (TEN, QUERY, TEN_COT) VALUES ('Thửa theo tờ', 'SELECT SO_BDDC FROM RANH_THUA_Vg', 'Tờ');" &
+                                    "INSERT INTO HS_NHAN_KHAU (HoTen, CMND) VALUES ('Trần Thị Bình', '456'), ('Nguyễn Văn An', '123');"))
         WatchMessages(DialogResult.Yes)
         Dim f = CSDLDiaChinh.My.MyProject.Forms.frmTKExcel
         f.Show()
         Assert.Equal({"Thửa theo tờ"}, f.lstDanhSach.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         f.txtTenTK.Text = "Chủ sử dụng"
         f.btnAdd.PerformClick()
-        f.txtQuery.Text = " SELECT HoTen FROM HS_NHAN_KHAU "
-        f.txtTenCot.Text = "Họ tên"
+        f.txtQuery.Text = " SELECT HoTen, CMND FROM HS_NHAN_KHAU ORDER BY HoTen "
+        f.txtTenCot.Text = "Họ tên,CMND"
         f.btnAdd.PerformClick()
         Assert.Equal("Chủ sử dụng", f.lstDanhSach.SelectedItem.ToString())
         f.lstDanhSach.SelectedIndex = 1
@@ -231,31 +240,19 @@ Public Class DatabaseTests
         f.btnDelete.PerformClick()
         f.lstDanhSach.SelectedIndex = 0
         f.btnExport.PerformClick()
-        Application.OpenForms.Cast(Of Form).Single(Function(x) x.Text = "Excel").Close()
+        Pump()
+        ' The sheet is named after the query and has the column titles above the rows.
+        Dim Excel = Application.OpenForms.Cast(Of Form).Single(Function(x) x.Text = "Excel")
+        Dim Sheet = CType(Excel.Controls(0), TabControl).TabPages.Cast(Of TabPage).Single(), Grid = CType(Sheet.Controls(0), DataGridView)
+        Dim Shown = {Sheet.Text}.Concat(Enumerable.Range(0, Grid.RowCount).Select(Function(r) $"{Grid(0, r).Value}|{Grid(1, r).Value}")).ToArray()
+        Excel.Close()
+        Assert.Equal({"Chủ sử dụng", "Họ tên|CMND", "Nguyễn Văn An|123", "Trần Thị Bình|456"}, Shown)
         f.txtQuery.Text = "SELECT * FROM KHONG_CO"
         f.btnExport.PerformClick()
         f.btnClose.PerformClick()
         Assert.Equal({"Câu Lệnh Thống Kê không được để trống", "Bạn chắc muốn xóa câu thống kê?", "Không truy vấn dữ liệu được. Hãy kiểm tra lại nội dung câu lệnh."}, Messages)
-        Assert.Equal({"Chủ sử dụng|SELECT HoTen FROM HS_NHAN_KHAU|Họ tên"}, Rows("SELECT TEN, QUERY, TEN_COT FROM DS_QUERY_TK"))
+        Assert.Equal({"Chủ sử dụng|SELECT HoTen, CMND FROM HS_NHAN_KHAU ORDER BY HoTen|Họ tên,CMND"}, Rows("SELECT TEN, QUERY, TEN_COT FROM DS_QUERY_TK"))
         objDAO_DB.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ConnectDBRefusesADatabaseWithoutAValidKeyAndMissingOrWrongFiles()
-        Dim DBFile = NewDatabase("INSERT INTO HS_THUADAT (SO_BDDC, SO_THUA) VALUES (-1, -1);")
-        Dim Folder = Path.GetDirectoryName(DBFile)
-        File.WriteAllText(Path.Combine(Folder, "Xa_1.ABK"), "")
-        File.WriteAllText(Path.Combine(Folder, "Sai.FENRIMEX"), "không phải CSDL")
-        InitializeValues()
-        WatchMessages()
-        Assert.Equal(-1, ConnectDB(DBFile))
-        Assert.Equal({"BAK_UP", "DGN_Files", "Don_KKDK", "HS_SCAN"}, Directory.GetDirectories(Folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
-        Assert.Equal({"Xa_1.ABK"}, Directory.GetFiles(Path.Combine(Folder, "BAK_UP")).Select(Function(x) Path.GetFileName(x)))
-        Assert.Equal(1, Value("SELECT count(*) FROM HS_THUADAT", New DBEngine().OpenDatabase(DBFile)))
-        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Khong.FENRIMEX")))
-        Assert.Equal(-1, ConnectDB(Path.Combine(Folder, "Sai.FENRIMEX")))
-        Assert.Equal(Enumerable.Repeat("File CSDL sai cấu trúc.", 3), Messages)
-        Assert.False(File.Exists(Path.Combine(Folder, "Khong.FENRIMEX")))
     End Sub
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports PBasic
 
 ''' <summary>
-''' Excel export (J26), the certificates (J28) and the parcel plan extract (J29) as design files, the map export (J30),
+''' The certificates (J28) and the parcel plan extract (J29) as design files, the map export (J30),
 ''' and the rules they rest on: the area in words, the filling of a sheet's fields, the extract settings, vertex labels.
 ''' </summary>
 Public Class ExportTests
@@ -30,33 +30,6 @@ Public Class ExportTests
     Private Shared Function Texts(ByVal DGNFile As String) As String()
         Return File.ReadAllLines(DGNFile).Where(Function(l) l.StartsWith("Text")).Select(Function(l) l.Substring(l.IndexOf("text=") + 5)).ToArray()
     End Function
-
-    <Fact>
-    Public Sub SavedQueryIsExportedToExcelWithItsRowsAndTitles()
-        WatchMessages()
-        OpenBehindCheck(NewDatabase("INSERT INTO DS_QUERY_TK (TEN, QUERY, TEN_COT) VALUES ('Chủ sử dụng', 'SELECT HoTen, CMND FROM HS_NHAN_KHAU ORDER BY HoTen', 'Họ tên,CMND');" &
-                                    "INSERT INTO HS_NHAN_KHAU (HoTen, CMND) VALUES ('Trần Thị Bình', '456'), ('Nguyễn Văn An', '123');"))
-        OnDialog(Of frmTKExcel)(Sub(f) f.BeginInvoke(New MethodInvoker(Sub()
-                                                                           f.lstDanhSach.SelectedIndex = 0
-                                                                           f.btnExport.PerformClick()
-                                                                           f.txtQuery.Text = "SELECT * FROM KHONG_CO"
-                                                                           f.btnExport.PerformClick()
-                                                                           f.Close()
-                                                                       End Sub)))
-        Using f As New frmTKExcel
-            f.ShowDialog()
-        End Using
-        Pump()
-        Dim Excel = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text = "Excel")
-        Dim Sheet = CType(Excel.Controls(0), TabControl).TabPages.Cast(Of TabPage).Single()
-        Dim Grid = CType(Sheet.Controls(0), DataGridView)
-        Dim Rows = Enumerable.Range(0, Grid.RowCount).Select(Function(r) Grid(0, r).Value & "|" & Grid(1, r).Value).ToArray()
-        Dim Name = Sheet.Text
-        Excel.Close()
-        Assert.Equal("Chủ sử dụng", Name)
-        Assert.Equal({"Họ tên|CMND", "Nguyễn Văn An|123", "Trần Thị Bình|456"}, Rows)
-        Assert.Equal({"Không truy vấn dữ liệu được. Hãy kiểm tra lại nội dung câu lệnh."}, Messages)
-    End Sub
 
     <Fact>
     Public Sub BatchCertificateExportWritesTheMarkedDossiersAndMarksThemExported()

@@ -58,13 +58,19 @@ Public Class MapTests
     Public Sub LabelsOfTheChosenSheetsWithAnEditedTemplate()
         Using f = OpenMap()
             f.mnuHienNhanThua.PerformClick()
-            f.chkLstNhanThua.SetSelected(1, True)
+            f.chkLstNhanThua.SetSelected(0, True)
             f.chkEditDisplayLable.Checked = True
-            f.txtDisplayLableStr.Text = "[SO_THUA]/[SO_BDDC]" & vbCrLf & "[TEN_CHU]"
+            f.txtDisplayLableStr.Text = "[SO_THUA]/[SO_BDDC] DT: [DIEN_TICH_BD]" & vbCrLf & "[TEN_CHU]"
             f.btnNhanThua_OK.PerformClick()
             Assert.False(f.grpNhanThua.Visible)
-            Assert.Equal({"1/2" & vbLf & "Phạm Văn An", "2/2" & vbLf & "Nguyễn Văn An"}, Texts(Entry(f, "Nhãn Thửa")))
-            Assert.Equal("[SO_THUA]/[SO_BDDC]" & vbLf & "[TEN_CHU]", Microsoft.Win32.Registry.GetValue(Params_Reg_Path, "NhanThua_Def", ""))
+            ' Sheet 1's parcels, not its road, each labelled at its centre.
+            Assert.Equal({"1/1 DT: 400" & vbLf & "Nguyễn Văn An", "2/1 DT: 400" & vbLf & "Trần Thị Bình", "3/1 DT: 400" & vbLf & "Lê Văn Cúc"}, Texts(Entry(f, "Nhãn Thửa")))
+            Dim L = Entry(f, "Nhãn Thửa").Geometries.First(Function(g) g.Text.StartsWith("1/1"))
+            Assert.Equal(New Object() {1010.0, 2010.0, 8}, {L.Origin.X, L.Origin.Y, L.Alignment})
+            Assert.Equal("[SO_THUA]/[SO_BDDC] DT: [DIEN_TICH_BD]" & vbLf & "[TEN_CHU]", Microsoft.Win32.Registry.GetValue(Params_Reg_Path, "NhanThua_Def", ""))
+            objDAO_DB.Execute("UPDATE RANH_THUA_Vg SET TEN_CHU='An Moi', DIEN_TICH_BD=100.5 WHERE SO_BDDC=1 AND SO_THUA=1")
+            f.mnuRefreshDB.PerformClick()
+            Assert.Contains("1/1 DT: 100.5" & vbLf & "An Moi", Texts(Entry(f, "Nhãn Thửa")))
         End Using
     End Sub
 
@@ -100,8 +106,11 @@ Public Class MapTests
         Dim TextFile = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
         File.WriteAllLines(TextFile, {"M1,1005,2005", "M2,1025.5,2012", "tên thiếu", "M3,abc,2000", "M4,1,2,3", "M5,1050,2055"})
         Using f = OpenMap()
-            Run(f, "Map_Add_DiemMia", TextFile)
+            OnFileDialog(TextFile)
+            f.mnuFileDiemMia.PerformClick()
             Assert.Equal(3, Entry(f, "Điểm Mia").Geometries.Count)
+            Dim M2 = Entry(f, "Điểm Mia").Geometries(1)
+            Assert.Equal(New Object() {"PointGeometry", 1025.5, 2012.0}, {M2.Type, M2.Origin.X, M2.Origin.Y})
             Assert.Equal({"M1", "M2", "M5"}, Texts(Entry(f, "Tên Điểm Mia")))
             Assert.Equal("Tên Điểm Mia", CType(f.MapView1.Legend.LegendEntries.Item(1), PView.LegendEntryStandIn).Title)
         End Using
