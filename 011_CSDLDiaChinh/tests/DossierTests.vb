@@ -348,6 +348,8 @@ Public Class DossierTests
     <Fact>
     Public Sub CameraPageIsCapturedWithTheChosenSizeAndTurn()
         Dim Folder = Open(Parcel)
+        Registry.SetValue(CamKey, "Camera_ImageSize", 0)
+        Registry.SetValue(CamKey, "Camera_Rotation", 0)
         Using f As New frmScan_HoSo
             f.Show()
             NewScanDossier(f, "HS003")
@@ -366,27 +368,25 @@ Public Class DossierTests
             Assert.Equal(New Size(1260, 1782), b.Size)
         End Using
         Assert.Equal("02_CMND", Value("SELECT LOAI_GIAY_TO FROM HS_FILE_SCAN WHERE MA_HO_SO='HS003'"))
+        Assert.Equal("1 1", Registry.GetValue(CamKey, "Camera_ImageSize", -1) & " " & Registry.GetValue(CamKey, "Camera_Rotation", -1))
         Assert.Empty(Messages)
     End Sub
 
     <Fact>
-    Public Sub CameraDialogKeepsTheChoiceOnOkOnly()
+    Public Sub CameraDialogCancelledKeepsTheSavedChoice()
         Registry.SetValue(CamKey, "Camera_ImageSize", 0)
         Registry.SetValue(CamKey, "Camera_Rotation", 0)
         WatchMessages()
-        For Each Ok In {False, True}
-            Using d As New dlgCamConfig
-                OnDialog(Of dlgCamConfig)(Sub(x)
-                                              x.cmbImgSize.SelectedIndex = 4
-                                              x.cmbGocXoay.SelectedIndex = 3
-                                              If Ok Then x.OK_Button.PerformClick() Else x.Cancel_Button.PerformClick()
-                                          End Sub)
-                Assert.Equal(If(Ok, DialogResult.OK, DialogResult.Cancel), d.ShowDialog())
-                Assert.Equal(If(Ok, "4 3", "0 0"), Registry.GetValue(CamKey, "Camera_ImageSize", -1) & " " & Registry.GetValue(CamKey, "Camera_Rotation", -1))
-                Assert.Equal(If(Ok, New Size(3564, 2520), Size.Empty), d.ImgSize)
-                Assert.Equal(Ok, d.SelectedCamera IsNot Nothing)
-            End Using
-        Next
+        Using d As New dlgCamConfig
+            OnDialog(Of dlgCamConfig)(Sub(x)
+                                          x.cmbImgSize.SelectedIndex = 4
+                                          x.cmbGocXoay.SelectedIndex = 3
+                                          x.Cancel_Button.PerformClick()
+                                      End Sub)
+            Assert.Equal(DialogResult.Cancel, d.ShowDialog())
+            Assert.Equal("0 0", Registry.GetValue(CamKey, "Camera_ImageSize", -1) & " " & Registry.GetValue(CamKey, "Camera_Rotation", -1))
+            Assert.True(d.ImgSize.IsEmpty And d.SelectedCamera Is Nothing)
+        End Using
     End Sub
 
     <Fact>

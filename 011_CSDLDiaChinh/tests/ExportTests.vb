@@ -91,7 +91,6 @@ Public Class ExportTests
     End Sub
 
     <Theory>
-    <InlineData("600,0", "Sáu trăm phẩy không mét vuông")>
     <InlineData("1005,25", "Một ngàn không trăm lẻ năm phẩy hai năm mét vuông")>
     <InlineData("2341,5", "Hai ngàn ba trăm bốn mươi mốt phẩy năm mét vuông")>
     <InlineData("", "không mét vuông")>

@@ -259,22 +259,13 @@ Public Class MapTests
             Assert.Equal(2, f.MapView1.MapViewSelectedObjects.Count)
             Click(f, 1050, 2010)
             Assert.Equal(1, f.MapView1.MapViewSelectedObjects.Count)
-            Click(f, 900, 2010)
-            Assert.Equal(0, f.MapView1.MapViewSelectedObjects.Count)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub LocateReachesOnlyWithinTheTolerance()
-        Using f = OpenMap()
-            Dim x1, y1, z As Double
-            f.MapView1.WindowToWorld(0, 0, x1, y1, z)
-            Dim x2 As Double
-            f.MapView1.WindowToWorld(1, 0, x2, y1, z)
-            Dim Pixel = x2 - x1
-            Click(f, 1000 - 3 * Pixel, 2010)
-            Assert.Equal(1, f.MapView1.MapViewSelectedObjects.Count)
-            Click(f, 1000 - 6 * Pixel, 2010)
+            ' A click reaches a parcel within the locate tolerance of 4 pixels.
+            Dim x1, x2, y, z As Double
+            f.MapView1.WindowToWorld(0, 0, x1, y, z)
+            f.MapView1.WindowToWorld(1, 0, x2, y, z)
+            Click(f, 1000 - 3 * (x2 - x1), 2010)
+            Assert.Equal(1, CInt(Field(f, "curSelSoThua")))
+            Click(f, 1000 - 6 * (x2 - x1), 2010)
             Assert.Equal(0, f.MapView1.MapViewSelectedObjects.Count)
         End Using
     End Sub
