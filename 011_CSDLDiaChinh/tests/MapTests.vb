@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports PBasic
 
 ''' <summary>
@@ -6,24 +5,12 @@ Imports PBasic
 ''' a road and an old-map text layer. Map events are raised as the event control raises them.
 ''' </summary>
 Public Class MapTests
-    Private Shared Function Blob(ByVal g As Object) As String
-        Return "X'" & BitConverter.ToString(GeometryBlob.ToBytes(g)).Replace("-", "") & "'"
-    End Function
-
-    Private Shared Function Rect(ByVal X As Double, ByVal Y As Double, ByVal W As Double, ByVal H As Double) As String
-        Dim p As New PolygonGeometryClass
-        For Each c As Double() In {New Double() {0, 0}, New Double() {W, 0}, New Double() {W, H}, New Double() {0, H}, New Double() {0, 0}}
-            p.Points.Add(New pointClass With {.X = X + c(0), .Y = Y + c(1)})
-        Next
-        Return Blob(p)
-    End Function
-
     Private Shared Function Label(ByVal X As Double, ByVal Y As Double, ByVal Text As String) As String
-        Return Blob(New TextPointGeometryClass With {.Origin = New pointClass With {.X = X, .Y = Y}, .Alignment = 8, .Text = Text})
+        Return Sql(New TextPointGeometryClass With {.Origin = New pointClass With {.X = X, .Y = Y}, .Alignment = 8, .Text = Text})
     End Function
 
     Private Shared Function Parcel(ByVal X As Double, ByVal Y As Double, ByVal Sheet As Integer, ByVal No As Integer, ByVal Owner As String, ByVal Neighbours As String, ByVal LandType As Integer) As String
-        Return String.Format("({0}, {1}, {2}, {3}, '{4}', '{5}', 'ONT', 400, 'MT{2}-{3}'),", Rect(X, Y, 20, 20), LandType, Sheet, No, Owner, Neighbours)
+        Return String.Format("({0}, {1}, {2}, {3}, '{4}', '{5}', 'ONT', 400, 'MT{2}-{3}'),", Sql(Box(X, Y, X + 20, Y + 20)), LandType, Sheet, No, Owner, Neighbours)
     End Function
 
     Private Shared ReadOnly Data As String =
@@ -33,51 +20,11 @@ Public Class MapTests
         Parcel(1040, 2000, 1, 3, "Lê Văn Cúc", "Trần Thị Bình,", 0) &
         Parcel(1000, 2040, 2, 1, "Phạm Văn An", "", 0) &
         Parcel(1020, 2040, 2, 2, "Nguyễn Văn An", "", 0) &
-        String.Format("({0}, 1, 1, 0, '', '', 'DGT', 1200, '');", Rect(1000, 2020, 60, 20)) &
+        String.Format("({0}, 1, 1, 0, '', '', 'DGT', 1200, '');", Sql(Box(1000, 2020, 1060, 2040))) &
         "INSERT INTO SO_THUA_CU_txt (SoTo, SoThua, Geometry) VALUES ('5', '17', " & Label(1010, 2010, "17") & "), ('5', '18', " & Label(1030, 2050, "18") & ");"
 
-    ''' <summary>The main window behind the licence check with the map loaded, as the start leaves it.</summary>
     Private Shared Function OpenMap() As frmMapWindow
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
-        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "NhanThua_Def", "[SO_THUA]([SO_BDDC])" & vbLf & "[TEN_CHU]")
-        WatchMessages()
-        Dim f As New frmMapWindow
-        f.Show()
-        OpenBehindCheck(NewDatabase(Data))
-        Run(f, "LoadMapData", True)
-        Run(f, "ActiveFunctions", True)
-        Pump(100)
-        Return f
-    End Function
-
-    Private Shared Function Run(ByVal f As frmMapWindow, ByVal Name As String, ParamArray Args() As Object) As Object
-        Return GetType(frmMapWindow).InvokeMember(Name, BindingFlags.InvokeMethod Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance, Nothing, f, Args)
-    End Function
-
-    Private Shared Function Field(ByVal f As frmMapWindow, ByVal Name As String) As Object
-        Return GetType(frmMapWindow).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-    End Function
-
-    ''' <summary>Raises a mouse event of the event control at a world point, as the map view passes it on.</summary>
-    Private Shared Sub Mouse(ByVal f As frmMapWindow, ByVal EventName As String, ByVal X As Double, ByVal Y As Double, Optional ByVal Button As Integer = 1, Optional ByVal Key As Integer = 0)
-        Dim wx, wy As Integer
-        f.MapView1.WorldToWindow(X, Y, 0, wx, wy)
-        CallByName(Sink(f), EventName, CallType.Method, f.MapView1.Dispatch, Button, Key, CDbl(wx), CDbl(wy), 0.0, X, Y, 0.0)
-    End Sub
-
-    ''' <summary>A left click (down and up) at a world point, with Ctrl when Key is 2.</summary>
-    Private Shared Sub Click(ByVal f As frmMapWindow, ByVal X As Double, ByVal Y As Double, Optional ByVal Button As Integer = 1, Optional ByVal Key As Integer = 0)
-        Mouse(f, "MouseDown", X, Y, Button, Key)
-        Mouse(f, "MouseUp", X, Y, Button, Key)
-    End Sub
-
-    Private Shared Function Sink(ByVal f As frmMapWindow) As Object
-        Dim Ocx = GetType(AxHostStandIn.AxHost).GetField("ocx", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.EventControl1)
-        Return Ocx.GetType().GetField("sink", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ocx)
-    End Function
-
-    Private Shared Function Entry(ByVal f As frmMapWindow, ByVal Title As String) As PView.LegendEntryStandIn
-        Return f.MapView1.Legend.LegendEntries.Item(Title)
+        Return TestHelpers.OpenMap(NewDatabase(Data))
     End Function
 
     Private Shared Function Texts(ByVal e As PView.LegendEntryStandIn) As String()
@@ -111,13 +58,19 @@ Public Class MapTests
     Public Sub LabelsOfTheChosenSheetsWithAnEditedTemplate()
         Using f = OpenMap()
             f.mnuHienNhanThua.PerformClick()
-            f.chkLstNhanThua.SetSelected(1, True)
+            f.chkLstNhanThua.SetSelected(0, True)
             f.chkEditDisplayLable.Checked = True
-            f.txtDisplayLableStr.Text = "[SO_THUA]/[SO_BDDC]" & vbCrLf & "[TEN_CHU]"
+            f.txtDisplayLableStr.Text = "[SO_THUA]/[SO_BDDC] DT: [DIEN_TICH_BD]" & vbCrLf & "[TEN_CHU]"
             f.btnNhanThua_OK.PerformClick()
             Assert.False(f.grpNhanThua.Visible)
-            Assert.Equal({"1/2" & vbLf & "Phạm Văn An", "2/2" & vbLf & "Nguyễn Văn An"}, Texts(Entry(f, "Nhãn Thửa")))
-            Assert.Equal("[SO_THUA]/[SO_BDDC]" & vbLf & "[TEN_CHU]", Microsoft.Win32.Registry.GetValue(Params_Reg_Path, "NhanThua_Def", ""))
+            ' Sheet 1's parcels, not its road, each labelled at its centre.
+            Assert.Equal({"1/1 DT: 400" & vbLf & "Nguyễn Văn An", "2/1 DT: 400" & vbLf & "Trần Thị Bình", "3/1 DT: 400" & vbLf & "Lê Văn Cúc"}, Texts(Entry(f, "Nhãn Thửa")))
+            Dim L = Entry(f, "Nhãn Thửa").Geometries.First(Function(g) g.Text.StartsWith("1/1"))
+            Assert.Equal(New Object() {1010.0, 2010.0, 8}, {L.Origin.X, L.Origin.Y, L.Alignment})
+            Assert.Equal("[SO_THUA]/[SO_BDDC] DT: [DIEN_TICH_BD]" & vbLf & "[TEN_CHU]", Microsoft.Win32.Registry.GetValue(Params_Reg_Path, "NhanThua_Def", ""))
+            objDAO_DB.Execute("UPDATE RANH_THUA_Vg SET TEN_CHU='An Moi', DIEN_TICH_BD=100.5 WHERE SO_BDDC=1 AND SO_THUA=1")
+            f.mnuRefreshDB.PerformClick()
+            Assert.Contains("1/1 DT: 100.5" & vbLf & "An Moi", Texts(Entry(f, "Nhãn Thửa")))
         End Using
     End Sub
 
@@ -153,8 +106,11 @@ Public Class MapTests
         Dim TextFile = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
         File.WriteAllLines(TextFile, {"M1,1005,2005", "M2,1025.5,2012", "tên thiếu", "M3,abc,2000", "M4,1,2,3", "M5,1050,2055"})
         Using f = OpenMap()
-            Run(f, "Map_Add_DiemMia", TextFile)
+            OnFileDialog(TextFile)
+            f.mnuFileDiemMia.PerformClick()
             Assert.Equal(3, Entry(f, "Điểm Mia").Geometries.Count)
+            Dim M2 = Entry(f, "Điểm Mia").Geometries(1)
+            Assert.Equal(New Object() {"PointGeometry", 1025.5, 2012.0}, {M2.Type, M2.Origin.X, M2.Origin.Y})
             Assert.Equal({"M1", "M2", "M5"}, Texts(Entry(f, "Tên Điểm Mia")))
             Assert.Equal("Tên Điểm Mia", CType(f.MapView1.Legend.LegendEntries.Item(1), PView.LegendEntryStandIn).Title)
         End Using
@@ -222,7 +178,7 @@ Public Class MapTests
     <Fact>
     Public Sub ReloadShowsAParcelAddedMeanwhile()
         Using f = OpenMap()
-            objDAO_DB.Execute("INSERT INTO RANH_THUA_Vg (Geometry, LANDTYPE, SO_BDDC, SO_THUA) VALUES (" & Rect(1060, 2000, 20, 20) & ", 0, 1, 4)")
+            objDAO_DB.Execute("INSERT INTO RANH_THUA_Vg (Geometry, LANDTYPE, SO_BDDC, SO_THUA) VALUES (" & Sql(Box(1060, 2000, 1080, 2020)) & ", 0, 1, 4)")
             f.mnuRefreshDB.PerformClick()
             Assert.Equal(7, Entry(f, "Ranh Thửa").Geometries.Count)
             Assert.Empty(Messages)
@@ -303,22 +259,13 @@ Public Class MapTests
             Assert.Equal(2, f.MapView1.MapViewSelectedObjects.Count)
             Click(f, 1050, 2010)
             Assert.Equal(1, f.MapView1.MapViewSelectedObjects.Count)
-            Click(f, 900, 2010)
-            Assert.Equal(0, f.MapView1.MapViewSelectedObjects.Count)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub LocateReachesOnlyWithinTheTolerance()
-        Using f = OpenMap()
-            Dim x1, y1, z As Double
-            f.MapView1.WindowToWorld(0, 0, x1, y1, z)
-            Dim x2 As Double
-            f.MapView1.WindowToWorld(1, 0, x2, y1, z)
-            Dim Pixel = x2 - x1
-            Click(f, 1000 - 3 * Pixel, 2010)
-            Assert.Equal(1, f.MapView1.MapViewSelectedObjects.Count)
-            Click(f, 1000 - 6 * Pixel, 2010)
+            ' A click reaches a parcel within the locate tolerance of 4 pixels.
+            Dim x1, x2, y, z As Double
+            f.MapView1.WindowToWorld(0, 0, x1, y, z)
+            f.MapView1.WindowToWorld(1, 0, x2, y, z)
+            Click(f, 1000 - 3 * (x2 - x1), 2010)
+            Assert.Equal(1, CInt(Field(f, "curSelSoThua")))
+            Click(f, 1000 - 6 * (x2 - x1), 2010)
             Assert.Equal(0, f.MapView1.MapViewSelectedObjects.Count)
         End Using
     End Sub
