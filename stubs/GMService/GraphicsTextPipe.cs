@@ -25,7 +25,7 @@ namespace GMService
         {
             var f = InputRecordset.GFields;
             var names = f.Cast<GField>().Select(x => x.Name).ToList();
-            var c = NtsGeometry.ToNts(GeometryBlob.FromBytes(f[InputGeometryFieldName].Value as byte[])).InteriorPoint.Coordinate;
+            var c = NtsGeometry.FromBlob(f[InputGeometryFieldName].Value as byte[]).InteriorPoint.Coordinate;
             var t = new TextPointGeometryClass { Alignment = (int)Alignment };
             t.Origin.X = c.X;
             t.Origin.Y = c.Y;

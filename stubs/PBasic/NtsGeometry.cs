@@ -12,6 +12,9 @@ namespace PBasic
     {
         public static readonly GeometryFactory Factory = new GeometryFactory();
 
+        // A storage blob (GeometryBlob format) as a NetTopologySuite geometry.
+        public static Geometry FromBlob(byte[] blob) => ToNts(GeometryBlob.FromBytes(blob));
+
         public static Geometry ToNts(object geometry)
         {
             var f = Factory;

@@ -79,9 +79,9 @@ namespace PClient
             if (!(a[1] is byte[] g)) return 0L;
             var f = (byte[])a[2];
             if (last == null || !f.SequenceEqual(last))
-                filter = NetTopologySuite.Geometries.Prepared.PreparedGeometryFactory.Prepare(NtsGeometry.ToNts(GeometryBlob.FromBytes(last = f)));
+                filter = NetTopologySuite.Geometries.Prepared.PreparedGeometryFactory.Prepare(NtsGeometry.FromBlob(last = f));
             if (Convert.ToInt32(a[0]) != 3) throw new NotSupportedException("Spatial operator " + a[0]);
-            return filter.Intersects(NtsGeometry.ToNts(GeometryBlob.FromBytes(g))) ? 1L : 0L;
+            return filter.Intersects(NtsGeometry.FromBlob(g)) ? 1L : 0L;
         }
     }
 }

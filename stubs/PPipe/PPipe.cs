@@ -19,7 +19,7 @@ namespace PPipe
         public GRecordset OutputRecordset => output ?? (output = GRecordsetStandIn.Derived(InputRecordset, new[] { OutputGeometryFieldName }, new short[] { 32 },
             () => new[] { new object[] { GeometryBlob.ToBytes(NtsGeometry.FromNts(Nts(InputRecordset.GFields[InputGeometryFieldName]).InteriorPoint)) } }));
 
-        internal static Geometry Nts(GField f) => NtsGeometry.ToNts(GeometryBlob.FromBytes(f.Value as byte[]));
+        internal static Geometry Nts(GField f) => NtsGeometry.FromBlob(f.Value as byte[]);
     }
 
     public class SpatialIntersectionPipe

@@ -22,7 +22,7 @@ namespace Topology
         public int BeginInputGroup() { groups.Add(new List<Geometry>()); return groups.Count; }
         public void EndInputGroup() { }
         public void BeginInputFeature() => parts = new List<Geometry>();
-        public void AddGeometryBlob(object blob) => parts.Add(NtsGeometry.ToNts(Blob.FromBytes((byte[])blob)));
+        public void AddGeometryBlob(object blob) => parts.Add(NtsGeometry.FromBlob((byte[])blob));
         public void EndInputFeature() => groups[groups.Count - 1].Add(NtsGeometry.Factory.BuildGeometry(parts));
         public void ClearAll() => groups = new List<List<Geometry>>();
 
