@@ -114,6 +114,11 @@ Partial Public Class frmMapWindow
             Me.cmbPPTimThua.Items.Add("Theo BĐĐC mới")
             Me.cmbPPTimThua.Items.Add("Theo bản đồ cũ")
             Me.cmbPPTimThua.SelectedIndex = 0
+            ' Mono's ToolStrip sizes a ToolStripTextBox by its text, dropping the designer's widths: the search boxes are held at them.
+            For Each objBox In {(txtSoThuaSrch, 60), (txtSoToSrch, 35), (txtTenChuSrch, 150)}
+                objBox.Item1.TextBox.MinimumSize = New Size(objBox.Item2, 0)
+                objBox.Item1.TextBox.MaximumSize = objBox.Item1.TextBox.MinimumSize
+            Next
 
             ' All function panels are placed at the top edge of the map.
             Dim curTop As Integer

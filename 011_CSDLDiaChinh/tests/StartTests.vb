@@ -12,4 +12,16 @@ Public Class StartTests
             Assert.Empty(Messages)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ToolbarSearchBoxesKeepTheirDesignedWidths()
+        Microsoft.Win32.Registry.SetValue(Params_Reg_Path, "GeoDatabase", "")
+        WatchMessages()
+        Using f As New frmMapWindow
+            f.Show()
+            f.txtTenChuSrch.Text = "Nguyễn Văn An, Trần Thị Bình, Lê Văn Cúc"
+            Pump()
+            Assert.Equal({60, 35, 150}, {f.txtSoThuaSrch.Width, f.txtSoToSrch.Width, f.txtTenChuSrch.Width})
+        End Using
+    End Sub
 End Class
