@@ -91,7 +91,12 @@ Partial Public Class frmMapWindow
             If LocateObject.Count = 0 Then Exit Sub
             MapView1.MapViewSelectedObjects.IsMember(LocateObject.Item(1), IsMember)
             If Not IsMember Then MapView1.MapViewSelectedObjects.Add(LocateObject.Item(1))
-            If FVal(LocateObject.Item(1).Recordset.GFields("LANDTYPE"), -1) = 0 Then
+            ' A layer without LANDTYPE (a zone) is selected too; only a land parcel (LANDTYPE 0) sets the sheet and number.
+            Dim LandType As Integer = -1
+            For Each objField In LocateObject.Item(1).Recordset.GFields
+                If objField.Name = "LANDTYPE" Then LandType = FVal(objField, -1)
+            Next
+            If LandType = 0 Then
                 curSelSoTo = FVal(LocateObject.Item(1).Recordset.GFields("SO_BDDC"), 0)
                 curSelSoThua = FVal(LocateObject.Item(1).Recordset.GFields("SO_THUA"), 0)
             End If

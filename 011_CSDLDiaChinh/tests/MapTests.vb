@@ -271,6 +271,21 @@ Public Class MapTests
     End Sub
 
     <Fact>
+    Public Sub ClickOnAZoneLayerChosenInTheLayerListSelectsTheZone()
+        Using f = TestHelpers.OpenMap(NewDatabase(Data & "INSERT INTO LO_GIOI_VG (Geometry) VALUES (" & Sql(Box(1000, 1980, 1060, 1995)) & ");" &
+                "INSERT INTO DM_LOP_HIEN_THI VALUES (4, 'Lộ giới', 'LO_GIOI_VG', 'Geometry', NULL, -1, 'Area', NULL, 15, 255, 0, -1, 12648447, -1);"))
+            Click(f, 1010, 2010)
+            f.lstMapLayers.SelectedItem = "Lộ giới"
+            Click(f, 1030, 1990)
+            Assert.Equal(1, f.MapView1.MapViewSelectedObjects.Count)
+            ' A zone has no LANDTYPE: it is not a parcel, so no sheet and number are kept.
+            Assert.Equal(0, CInt(Field(f, "curSelSoThua")))
+            Assert.Empty(Messages)
+            Assert.True(f.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChangeInformationOpensTheSelectedParcel()
         Using f = OpenMap()
             f.mnuEditThuocTinh.PerformClick()
