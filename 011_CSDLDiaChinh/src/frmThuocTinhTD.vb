@@ -65,6 +65,9 @@ Public Class frmThuocTinhTD
 
                 'them rows
                 .RowCount = MaxOfRow + 1
+                ' Mono begins editing the first cell as the rows are added (EditOnEnter), before its text is set below;
+                ' that edit is ended here, so its empty box is not written over the text when the current cell leaves it.
+                .EndEdit()
 
                 'Set Header Text
                 .Rows(TT_ROWS.MA_THUA).HeaderCell.Value = "Mã Thửa"

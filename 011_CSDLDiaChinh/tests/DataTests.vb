@@ -85,6 +85,26 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub NoteSaveKeepsTheRegisteredWithoutDossierMark()
+        WatchMessages()
+        OpenBehindCheck(NewDatabase(Layout() & "UPDATE RANH_THUA_Vg SET ID_HS_THUADAT=0 WHERE SO_THUA=1;"))
+        Dim frm As New frmThuocTinhTD, Shown As String = Nothing
+        frm.objThuaDat_RS = GetGRecoset("SELECT * FROM RANH_THUA_Vg WHERE SO_THUA=1")
+        OnDialog(Of frmThuocTinhTD)(Sub(f)
+                                        Dim Note = f.DataGridView1.Rows(frmThuocTinhTD.TT_ROWS.GHI_CHU).Cells(frmThuocTinhTD.TT_COLS.USER_VAL)
+                                        f.DataGridView1.CurrentCell = Note
+                                        Note.Value = "Ghi chú mới"
+                                        Shown = f.DataGridView1.Rows(frmThuocTinhTD.TT_ROWS.KKDK).Cells(frmThuocTinhTD.TT_COLS.USER_VAL).Value
+                                        f.btnOK.PerformClick()
+                                    End Sub)
+        frm.ShowDialog()
+        Assert.Equal("Chưa KKĐK", Shown)
+        Assert.Equal(New Object() {"Ghi chú mới", 0}, {Cell("GHI_CHU", 1), CInt(Cell("ID_HS_THUADAT", 1))})
+        Assert.Equal({"Thay đổi thuộc tính GHI_CHU, "}, Rows("SELECT NOI_DUNG FROM LOG_BIEN_DONG"))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
     Public Sub AttributeSaveRefusesASheetAndParcelNumberInUse()
         WatchMessages()
         OpenBehindCheck(NewDatabase(Layout()))
