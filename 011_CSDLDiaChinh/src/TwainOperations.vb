@@ -12,15 +12,18 @@ Public Module TwainOperations
                         Optional CloseScannerUIAfterImageTransfer As Boolean = True) As List(Of String)
         Try
             Dim scanner As modScan.TwainHandler = New modScan.TwainHandler
-            Dim result = scanner.SelectSourceAndScan(".jpg", CloseScannerUIAfterImageTransfer, ScannerInfo)
-            ' Nothing also compares equal to "", so either value counts as no scanner given. The
-            ' chosen source is then written back through ByRef for the caller to reuse.
-            If ScannerInfo = "" Then
-                ScannerInfo = scanner.GetScanObj.GetSelectedSourceInfo()
-            End If
-            scanner.Close()
-            scanner.Dispose()
-            Return result
+            Try
+                Dim result = scanner.SelectSourceAndScan(ImageType, CloseScannerUIAfterImageTransfer, ScannerInfo)
+                ' Nothing also compares equal to "", so either value counts as no scanner given. The
+                ' chosen source is then written back through ByRef for the caller to reuse.
+                If ScannerInfo = "" Then
+                    ScannerInfo = scanner.GetScanObj.GetSelectedSourceInfo()
+                End If
+                Return result
+            Finally
+                scanner.Close()
+                scanner.Dispose()
+            End Try
         Catch ex As Exception
             ' Any failure returns an empty list, which callers cannot tell apart from a scan that
             ' produced no images.
@@ -31,12 +34,14 @@ Public Module TwainOperations
     Public Function GetScanSource() As String
         Try
             Dim scanner As modScan.TwainHandler = New modScan.TwainHandler
-            Dim scanobj = scanner.GetScanObj
-            scanobj.SelectImageSource()
-            Dim result As String = scanobj.GetSelectedSourceInfo()
-            scanner.Close()
-            scanner.Dispose()
-            Return result
+            Try
+                Dim scanobj = scanner.GetScanObj
+                scanobj.SelectImageSource()
+                Return scanobj.GetSelectedSourceInfo()
+            Finally
+                scanner.Close()
+                scanner.Dispose()
+            End Try
         Catch ex As Exception
             ' Failure is reported as an empty string rather than an exception.
             Return ""
