@@ -3,6 +3,7 @@ Option Explicit On
 
 Imports System
 Imports System.Threading
+Imports System.Globalization
 Imports MicroStationDGN
 
 Partial Public Class clsDGN_File
@@ -389,12 +390,12 @@ Partial Public Class clsDGN_File
                 ' of Scale about the origin. For example, Scale 2 moves point (10,10) to (20,20).
                 .SendCommand("XY=0,0", False)
                 .SendCommand("XY=1,1", False)
-                .SendCommand("XY=" & Scale.ToString & "," & Scale.ToString, False)
+                .SendCommand("XY=" & Scale.ToString(CultureInfo.InvariantCulture) & "," & Scale.ToString(CultureInfo.InvariantCulture), False)
                 ' The move comes after the scale, so the origin lands exactly on (Xo, Yo) and the
                 ' scale is not applied to the offset.
                 .SendCommand("FENCE MOVE", False)
                 .SendCommand("XY=0,0", False)
-                .SendCommand("XY=" & Xo.ToString & "," & Yo.ToString, False)
+                .SendCommand("XY=" & Xo.ToString(CultureInfo.InvariantCulture) & "," & Yo.ToString(CultureInfo.InvariantCulture), False)
                 .SendCommand("PLACE FENCE ICON ", False)
                 .SendCommand("CHOOSE ELEMENT ", False)
                 .SendReset()
@@ -444,7 +445,7 @@ Partial Public Class clsDGN_File
                         ' after CDbl, so such fields must hold numeric values.
                         dinhdangfield = chuoi.Substring(vitri2 + 1)
                         tenfield = chuoi.Substring(0, vitri2)
-                        rvAddDisName &= IIf(IsDBNull(objDataRS.GFields(tenfield).Value), "", CDbl(objDataRS.GFields(tenfield).Value).ToString(dinhdangfield))
+                        rvAddDisName &= If(IsDBNull(objDataRS.GFields(tenfield).Value), "", CDbl(objDataRS.GFields(tenfield).Value).ToString(dinhdangfield))
                     Else
                         rvAddDisName &= UNICODEtoTCVN3(FVal(objDataRS.GFields(chuoi)))
                     End If
