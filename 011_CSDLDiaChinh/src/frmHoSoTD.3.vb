@@ -77,6 +77,7 @@ Partial Public Class frmHoSoTD
             Case "01", "03", "05", "07", "08", "10", "12" : strGiua = "31"
             Case "04", "06", "09", "11" : strGiua = "30"
             Case "02"
+                If Not IsNumeric(strDauTien) Then Return TH
                 i = CLng(strDauTien)
                 ' Leap years are divisible by 4, except centuries not divisible by 400: "2/2000"
                 ' gives 29 and "2/2100" gives 28.
@@ -183,16 +184,16 @@ Partial Public Class frmHoSoTD
         ' -1 and the selection is cleared.
         Dim strSelectedXuDong As String = cmbXuDong.Text
         cmbXuDong.Items.Clear()
-        If Not (objXuDong_RS.EOF And objXuDong_RS.BOF) Then
+        If objXuDong_RS.RecordCount > 0 Then
             cmbXuDong.BeginUpdate()
             objXuDong_RS.MoveFirst()
             Do While Not objXuDong_RS.EOF
                 cmbXuDong.Items.Add(FVal(objXuDong_RS.Fields("TEN")))
                 objXuDong_RS.MoveNext()
             Loop
-            objXuDong_RS.Close()
             cmbXuDong.EndUpdate()
         End If
+        objXuDong_RS.Close()
         EnableGroups(True)
         grpQLXuDong.Visible = False
         cmbXuDong.SelectedIndex = cmbXuDong.FindStringExact(strSelectedXuDong)
@@ -232,8 +233,10 @@ Partial Public Class frmHoSoTD
     End Sub
 
     Private Sub lblDienTich_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDienTich.Click, mnuDienTichBD.Click
+        Dim dTongDT As Double = 0
+        If IsNumeric(txtTongDT.Text) Then dTongDT = CDbl(txtTongDT.Text)
         MsgBox("Diện tích BĐ: " & DienTichBD.ToString("#0.0") & vbCrLf & _
-               "Lệch : " & (DienTichBD - CDbl(txtTongDT.Text)).ToString("#0.0"), _
+               "Lệch : " & (DienTichBD - dTongDT).ToString("#0.0"), _
                MsgBoxStyle.Information, "Thông Tin Diện Tích")
     End Sub
     Private Sub Load_ThuaDat(ByVal SoTo As String, ByVal SoThua As String)

@@ -136,7 +136,7 @@ Public Class DossierTests
         Open(Parcel)
         Using f = OpenDossier(3, 12)
             For Each c In {({"lau dai", "Lâu dài"}), ({"2045", "31/12/2045"}), ({"6/2030", "30/06/2030"}), ({"2/2000", "29/02/2000"}),
-                           ({"2/2100", "28/02/2100"}), ({"13/2030", "13/2030"})}
+                           ({"2/2100", "28/02/2100"}), ({"2/abc", "2/abc"}), ({"13/2030", "13/2030"})}
                 SetTerm(f, c(0))
                 Assert.Equal(c(1), f.txtThoiHan01.Text)
             Next
