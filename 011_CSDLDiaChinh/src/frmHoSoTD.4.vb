@@ -186,6 +186,7 @@ Partial Public Class frmHoSoTD
         Dim i As Integer = 1
         Dim DbRS As DAO.Recordset
         Dim gridRow As DataGridViewRow
+        Dim removeRows As New System.Collections.Generic.List(Of DataGridViewRow)
         DbRS = objDAO_DB.OpenRecordset("SELECT * FROM HS_NHAN_KHAU", DAO.RecordsetTypeEnum.dbOpenDynaset)
         If DbRS.EOF = False Or DbRS.BOF = False Then
             DbRS.MoveLast()
@@ -196,12 +197,15 @@ Partial Public Class frmHoSoTD
             If gridRow.IsNewRow = False Then
                 DbRS.FindFirst("ID=" & gridRow.Cells(0).Value)
                 If DbRS.NoMatch Then
-                    gridDSChuSD.Rows.Remove(gridRow)
+                    removeRows.Add(gridRow)
                 Else
                     gridRow.Cells(1).Value = i.ToString
                     i = i + 1
                 End If
             End If
+        Next
+        For Each gridRow In removeRows
+            gridDSChuSD.Rows.Remove(gridRow)
         Next
         DbRS.Close()
     End Sub
@@ -338,6 +342,7 @@ Partial Public Class frmHoSoTD
                 HS_ID = FieldsUpdate_HS_KKDK(DbRS, True, isHS_GOC)
             End If
             DbRS.Close()
+            DbRS = Nothing
 
             'Kiem tra Chu SD co thay doi hay khong?
             ChuSDChanged = False
@@ -387,6 +392,7 @@ Partial Public Class frmHoSoTD
                 CapNhat_ChuLanCan(DbRS.Fields("Geometry").Value, False)
             End If
             DbRS.Close()
+            DbRS = Nothing
             cSoToThua = New clsSoTo_Thua(txtSoTo.Text, txtSoThua.Text)
             ' Keeps the edited-parcel list without duplicates, newest first.
             iDx = cmbDSThuaEdited.FindStringExact(cSoToThua.ToString)
@@ -410,6 +416,12 @@ Partial Public Class frmHoSoTD
             Return True
         Catch ex As Exception
             MsgBox("Đã có lỗi khi lưu dữ liệu!" & vbNewLine & "Có thể do dữ liệu sai kiểu, dữ liệu quá dài." & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Không Cập Nhật Được")
+            If DbRS IsNot Nothing Then
+                Try
+                    DbRS.Close()
+                Catch
+                End Try
+            End If
             Return False
         End Try
     End Function
