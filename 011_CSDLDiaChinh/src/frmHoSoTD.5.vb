@@ -16,6 +16,7 @@ Partial Public Class frmHoSoTD
             objWord.Visible = True
         Catch ex As Exception
             MsgBox("Không thể truy cập file " & strfDuongDB & "\Config\Template\Don_Cap_Doi_Trang01.dot", MsgBoxStyle.Exclamation)
+            objWord.Quit()
             Exit Sub
         End Try
         Try
@@ -127,7 +128,9 @@ Partial Public Class frmHoSoTD
             VitriFR = Nothing
 
             tbChuSD.Close()
+            tbChuSD = Nothing
             If Not tbChuSD02 Is Nothing Then tbChuSD02.Close()
+            tbChuSD02 = Nothing
 
             'Tạo folder nếu chưa tồn tại
             Try
@@ -145,6 +148,8 @@ Partial Public Class frmHoSoTD
             objWord.Activate()
         Catch
             MsgBox("File Mẫu không đúng chuẩn nên gây lỗi khi xuất dữ liệu", MsgBoxStyle.Exclamation)
+            If Not tbChuSD Is Nothing Then tbChuSD.Close()
+            If Not tbChuSD02 Is Nothing Then tbChuSD02.Close()
             Exit Sub
         End Try
     End Sub

@@ -15,6 +15,7 @@ namespace Office
         public bool Visible { get; set; }
         public WordDocuments Documents { get; } = new WordDocuments();
         public void Activate() { }
+        public void Quit(object SaveChanges = null) { }
     }
 
     public class WordDocuments
