@@ -14,8 +14,8 @@ Partial Public Class frmHoSoTD
         strAppPath = Path.GetDirectoryName(DataBase_FileName)
         Dim i As Integer
 
-        Dim rsNK As DAO.Recordset
-        Dim rsNK2 As DAO.Recordset
+        Dim rsNK As DAO.Recordset = Nothing
+        Dim rsNK2 As DAO.Recordset = Nothing
 
         Dim objWord_1 As Object
         Dim srtTemp As String
@@ -30,6 +30,7 @@ Partial Public Class frmHoSoTD
             objWordApp.Visible = True
         Catch ex As Exception
             MsgBox("Không thể truy cập file " & strAppPath & "\Config\Template\Don_Cap_Moi_Trang01.dot", MsgBoxStyle.Exclamation)
+            objWordApp.Quit(False)
             Exit Sub
         End Try
         '============ MỞ CÁC DATABASE CẦN ĐƯA DỮ LIỆU VÀO
@@ -125,7 +126,9 @@ Partial Public Class frmHoSoTD
             End With
 
             rsNK.Close()
+            rsNK = Nothing
             If Not rsNK2 Is Nothing Then rsNK2.Close()
+            rsNK2 = Nothing
             Try
                 If Not Directory.Exists(strAppPath & "\Don_KKDK\") Then
                     Directory.CreateDirectory(strAppPath & "\Don_KKDK\")
@@ -140,6 +143,8 @@ Partial Public Class frmHoSoTD
             objWordApp.Activate()
 
         Catch
+            If Not rsNK Is Nothing Then rsNK.Close()
+            If Not rsNK2 Is Nothing Then rsNK2.Close()
             MsgBox("File Mẫu không đúng chuẩn nên gây lỗi khi xuất dữ liệu", MsgBoxStyle.Exclamation)
         End Try
     End Sub
