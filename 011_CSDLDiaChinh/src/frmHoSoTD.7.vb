@@ -29,6 +29,7 @@ Partial Public Class frmHoSoTD
             wdoc = wapp.Documents.Add(str_Path & "\Config\Template\Don_Bien_Dong_Trang01.dot")
             wapp.Visible = True
         Catch
+            wapp.Quit()
             MsgBox("Không thể truy cập file " & str_Path & "\Config\Template\Don_Bien_Dong_Trang01.dot", MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
@@ -61,6 +62,7 @@ Partial Public Class frmHoSoTD
 
                 End If
                 rs.Close()
+                rs = Nothing
 
                 If gridDSChuSD.Rows.Count < 2 Then
 
@@ -85,6 +87,7 @@ Partial Public Class frmHoSoTD
 
                     End If
                     rs.Close()
+                    rs = Nothing
 
                 End If
             End If
@@ -107,6 +110,7 @@ Partial Public Class frmHoSoTD
             End Try
             wapp.Activate()
         Catch
+            If rs IsNot Nothing Then rs.Close()
             MsgBox("File Mẫu không đúng chuẩn nên gây lỗi khi xuất dữ liệu", MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
@@ -160,7 +164,7 @@ Partial Public Class frmHoSoTD
 
                 ' The exceeding area must be strictly between zero and the total area. For a total
                 ' of 500, only 0 < x < 500 is accepted.
-                If CDbl(txtDienTich03.Text) <= 0 OrElse (CDbl(txtDienTich03.Text) >= CDbl(txtTongDT.Text)) Then
+                If CDbl(txtDienTich03.Text) <= 0 OrElse Not IsNumeric(txtTongDT.Text) OrElse (CDbl(txtDienTich03.Text) >= CDbl(txtTongDT.Text)) Then
                     bIsError = True
                     ErrorProvider1.SetError(txtDienTich03, "Diện tích không hợp lệ")
                 Else
