@@ -61,8 +61,11 @@ Partial Class frmHoSoTD
                 ' SQL.
                 Call ChuyenHSDK_Sang_XUAT_GCN("HSTD.SO_BDDC=" & Val(txtSoTo.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND HSTD.SO_THUA=" & Val(txtSoThua.Text).ToString(System.Globalization.CultureInfo.InvariantCulture))
                 Dim frm As New frmTrichLuc_HSTD
-                Call frm.Export_GCN("")
-                frm.Dispose()
+                Try
+                    Call frm.Export_GCN("")
+                Finally
+                    frm.Dispose()
+                End Try
             Catch ex As Exception
                 Call ExceptionHandler(ex, True)
                 MsgBox("Có lỗi khi trích lục GCN sang file DGN." & vbCrLf & _
@@ -86,7 +89,7 @@ Partial Class frmHoSoTD
         Else
             frmHSQuet.Focus()
         End If
-        frmHSQuet.TimHoSo(CInt(txtSoTo.Text), CInt(txtSoThua.Text))
+        frmHSQuet.TimHoSo(CInt(Val(txtSoTo.Text)), CInt(Val(txtSoThua.Text)))
         frmHSQuet.Ma_Ho_So = cmbMaHSScan.Text.Trim
 
     End Sub
