@@ -338,7 +338,7 @@ Partial Public Class frmMapWindow
             objTextGeo.Alignment = 0
             objTextGeo.Origin.X = objCentroid01.X
             objTextGeo.Origin.Y = objCentroid01.Y
-            objTextGeo.Origin.Z = objCentroid01.Y
+            objTextGeo.Origin.Z = objCentroid01.Z
             ' "#,##0.0" groups thousands using the current culture, e.g. 1234.56 becomes
             ' "1,234.6".
             objTextGeo.text = " Thửa-01" & vbLf & "DT:" & OUT_TD01_Area.ToString("#,##0.0") & " m2"
@@ -346,7 +346,7 @@ Partial Public Class frmMapWindow
             objTextGeo.Alignment = 0
             objTextGeo.Origin.X = objCentroid02.X
             objTextGeo.Origin.Y = objCentroid02.Y
-            objTextGeo.Origin.Z = objCentroid02.Y
+            objTextGeo.Origin.Z = objCentroid02.Z
             objTextGeo.text = " Thửa-02" & vbLf & "DT:" & OUT_TD02_Area.ToString("#,##0.0") & " m2"
             objTDCon_DisplaySvc.AppendGeometry(objTextGeo, objTDOutLabel_Style)
         Catch ex As Exception
