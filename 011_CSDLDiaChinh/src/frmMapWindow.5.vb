@@ -91,6 +91,9 @@ Partial Public Class frmMapWindow
                                             ' edge along y = 3 gives x² + 9 = 25, points (-4,3)
                                             ' and (4,3); a click at (3,3) picks (4,3). With no
                                             ' intersection the click does nothing.
+                                            If outSnapGeometry.Type = "BoundaryGeometry" Then
+                                                outSnapGeometry = outSnapGeometry.Exterior
+                                            End If
                                             IntersCount = FindLineCircleIntersections(objOrigin01.Origin, Radius01, outSnapGeometry.Points(outSnapVertexID), outSnapGeometry.Points(outSnapVertexID + 1), point1, point2)
                                             If IntersCount > 0 Then
                                                 If IntersCount = 1 Then
@@ -177,6 +180,9 @@ Partial Public Class frmMapWindow
                                             ' The snapped edge runs from vertex outSnapVertexID to
                                             ' the next vertex and becomes the first reference
                                             ' edge.
+                                            If outSnapGeometry.Type = "BoundaryGeometry" Then
+                                                outSnapGeometry = outSnapGeometry.Exterior
+                                            End If
                                             objLine01.Start.X = outSnapGeometry.Points(outSnapVertexID).X
                                             objLine01.Start.Y = outSnapGeometry.Points(outSnapVertexID).Y
                                             objLine01.Start.Z = outSnapGeometry.Points(outSnapVertexID).Z
@@ -191,6 +197,9 @@ Partial Public Class frmMapWindow
                                         End If
                                     Case 3
                                         If IsSnapped Then
+                                            If outSnapGeometry.Type = "BoundaryGeometry" Then
+                                                outSnapGeometry = outSnapGeometry.Exterior
+                                            End If
                                             objLine02.Start.X = outSnapGeometry.Points(outSnapVertexID).X
                                             objLine02.Start.Y = outSnapGeometry.Points(outSnapVertexID).Y
                                             objLine02.Start.Z = outSnapGeometry.Points(outSnapVertexID).Z
