@@ -141,7 +141,7 @@ Partial Public Class frmMapWindow
     End Sub
 
     Private Sub Search_ViTri_ThuaCu(ByVal SoTo As String, ByVal SoThua As String)
-        Dim objRs As DAO.Recordset
+        Dim objRs As DAO.Recordset = Nothing
         Dim geo As Object, Filter As String = ""
         SoTo = SoTo.Trim() : SoThua = SoThua.Trim()
         If SoTo <> "" Then Filter &= "AND (SoTo='" & SoTo.Replace("'", "''") & "')"
@@ -166,12 +166,13 @@ Partial Public Class frmMapWindow
                         End If
                         objRs.MoveNext()
                     Loop
-                    cmbDSThua.SelectedIndex = 0
+                    If cmbDSThua.Items.Count > 0 Then cmbDSThua.SelectedIndex = 0
                 End If
-                objRs.Close()
             End If
         Catch
             MsgBox("Dữ liệu không có lớp số thửa bản đồ cũ!", MsgBoxStyle.Exclamation)
+        Finally
+            If objRs IsNot Nothing Then objRs.Close()
         End Try
     End Sub
 
@@ -346,6 +347,7 @@ Partial Public Class frmMapWindow
                     objRs.MoveNext()
                 Loop
             End If
+            objRs.Close()
             ' Chưa có lớp ranh thửa thì thêm lớp mặc định
             If RanhThua_Index = 0 Then
                 Map_Add_Layer("Ranh_Thua_Vg", TD_GEOMETRY_FN, "", "Ranh Thửa", PView.DisplayModeConstants.dgmDisplayMode_Automatic, True, GetAreaStyle(15, RGB(180, 180, 180), 0, False, RGB(222, 199, 155), 19), True, i)
