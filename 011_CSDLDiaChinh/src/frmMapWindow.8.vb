@@ -446,13 +446,13 @@ Partial Public Class frmMapWindow
             oRS.MoveLast() : oRS.MoveFirst()
             ' MAX returns null on an empty table. FVal turns that into 0, so no sheets are listed.
             SoToMax = FVal(oRS.Fields("SoToMax"), 0)
-            oRS.Close()
+            oRS.Close() : oRS = Nothing
             chkLstNhanThua.Items.Clear()
             For i = 1 To SoToMax
                 chkLstNhanThua.Items.Add("Tờ BĐ số " & i.ToString)
                 ' Item i-1 in the list is sheet i. A sheet is preselected only when its number
-                ' appears in DS_ToBD_HienNhan wrapped in commas, after the leading -9 entry.
-                If DS_ToBD_HienNhan.IndexOf("," & i.ToString & ",") > 0 Then
+                ' appears in DS_ToBD_HienNhan as a comma-separated entry after the leading -9 entry.
+                If (DS_ToBD_HienNhan & ",").IndexOf("," & i.ToString & ",") > 0 Then
                     chkLstNhanThua.SetSelected(i - 1, True)
                 End If
             Next
@@ -466,6 +466,8 @@ Partial Public Class frmMapWindow
             End If
             frmPG.Close()
         Catch ex As Exception
+            If frmPG IsNot Nothing Then frmPG.Close()
+            If oRS IsNot Nothing Then oRS.Close()
             ExceptionHandler(ex, False)
         End Try
     End Sub

@@ -71,6 +71,9 @@ Public Class MapTests
             objDAO_DB.Execute("UPDATE RANH_THUA_Vg SET TEN_CHU='An Moi', DIEN_TICH_BD=100.5 WHERE SO_BDDC=1 AND SO_THUA=1")
             f.mnuRefreshDB.PerformClick()
             Assert.Contains("1/1 DT: 100.5" & vbLf & "An Moi", Texts(Entry(f, "Nhãn Thửa")))
+            ' Loading the map again keeps the chosen sheet ticked.
+            Run(f, "LoadMapData", False)
+            Assert.True(f.chkLstNhanThua.GetSelected(0))
         End Using
     End Sub
 
