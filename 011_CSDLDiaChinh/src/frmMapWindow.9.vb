@@ -215,7 +215,7 @@ Partial Public Class frmMapWindow
     End Sub
 
     Private Sub StatusText1_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStatus.DoubleClick
-        Clipboard.SetText(txtStatus.Text)
+        If txtStatus.Text <> "" Then Clipboard.SetText(txtStatus.Text)
     End Sub
 
     Private Sub mnuTKExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTKExcel.Click
