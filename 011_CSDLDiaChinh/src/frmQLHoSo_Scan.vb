@@ -124,6 +124,7 @@ EndFnct:
             Dim strDSThua As String = ""
             RS = objDAO_DB.OpenRecordset("SELECT * FROM HS_MaHS_SCAN WHERE MA_HO_SO='" & Replace(MaHS, "'", "''") & "' ORDER BY SO_TO, SO_THUA", DAO.RecordsetTypeEnum.dbOpenDynaset)
 
+            TxtNgayLap.Text = ""
             If RS.EOF And RS.BOF Then GoTo EndFnct
             RS.MoveLast()
             RS.MoveFirst()
@@ -334,7 +335,7 @@ EndFnct:
                 RS.Close()
                 If MaHS <> "" Then
                     ' FindString matches by prefix, against items of the form "code ~ date".
-                    Dim FoundIndex As Integer = lstDSHoSo.FindString(MaHS)
+                    Dim FoundIndex As Integer = lstDSHoSo.FindString(MaHS & " ~ ")
                     If FoundIndex >= 0 Then
                         lstDSHoSo.SelectedIndex = FoundIndex : cmbDSHoSo.SelectedIndex = FoundIndex
                     Else
