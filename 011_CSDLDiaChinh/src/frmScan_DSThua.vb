@@ -97,7 +97,7 @@ Public Class frmScan_DSThua
 
     Private Sub txtSoToThua_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSoToThua.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Dim S As String, P As Integer, SoThua As String, SoTo As String
+            Dim S As String, P As Integer, SoThua As String, SoTo As String, N As Integer
             S = txtSoToThua.Text
             P = S.IndexOf(" "c)
             ' P > 0 rejects a leading space, e.g. "12 3" gives SoThua "12", SoTo "3".
@@ -105,7 +105,7 @@ Public Class frmScan_DSThua
                 SoThua = S.Substring(0, P).Trim
                 SoTo = S.Substring(P + 1).Trim
             End If
-            If P < 0 Or Not (IsNumeric(SoTo) And IsNumeric(SoThua)) Then
+            If P < 0 Or Not (Integer.TryParse(SoTo, System.Globalization.NumberStyles.None, System.Globalization.CultureInfo.InvariantCulture, N) And Integer.TryParse(SoThua, System.Globalization.NumberStyles.None, System.Globalization.CultureInfo.InvariantCulture, N)) Then
                 MsgBox("Số thửa, số tờ phải là số nguyên dương." & vbCrLf & _
                        " Số thửa trước, Số tờ sau và cách nhau một khoảng trắng.", MsgBoxStyle.Exclamation, "Lỗi Nhập Liệu")
             Else
