@@ -86,14 +86,16 @@ Public Class frmTKExcel
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
+        Dim objTempRS As DAO.Recordset = Nothing
         Try
             ' The query text runs as typed. Any failure in opening or exporting shows the same
             ' message.
-            Dim objTempRS As DAO.Recordset = objDAO_DB.OpenRecordset(txtQuery.Text, dao.RecordsetTypeEnum.dbOpenDynaset)
+            objTempRS = objDAO_DB.OpenRecordset(txtQuery.Text, dao.RecordsetTypeEnum.dbOpenDynaset)
             exportExcel(objTempRS, txtTenCot.Text, txtTenTK.Text)
-            objTempRS.Close()
         Catch
             MsgBox("Không truy vấn dữ liệu được. Hãy kiểm tra lại nội dung câu lệnh.", MsgBoxStyle.Exclamation)
+        Finally
+            If objTempRS IsNot Nothing Then objTempRS.Close()
         End Try
     End Sub
 End Class
