@@ -260,7 +260,7 @@ Public Class frmThuocTinhTD
                 Try
                     ' A non-integer or a negative sheet or parcel number is rejected. 0 is allowed
                     ' for temporary parcels.
-                    If CInt(DataGridView1.Rows(TT_ROWS.SO_BDDC).Cells(TT_COLS.USER_VAL).Value) < 0 Or CInt(DataGridView1.Rows(TT_ROWS.SO_THUA).Cells(TT_COLS.USER_VAL).Value) < 0 Then
+                    If Integer.Parse(CStr(DataGridView1.Rows(TT_ROWS.SO_BDDC).Cells(TT_COLS.USER_VAL).Value)) < 0 Or Integer.Parse(CStr(DataGridView1.Rows(TT_ROWS.SO_THUA).Cells(TT_COLS.USER_VAL).Value)) < 0 Then
                         MsgBox("Kiểm tra lại giá trị của Số tờ, Số thửa.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
@@ -325,8 +325,8 @@ Public Class frmThuocTinhTD
 
 #Region "ModUtils"
     Private Function GetCellVal(ByVal Value As Object, ByVal DefValue As Object) As String
-        ' Nothing or "" yields the default as a string. Any other value is trimmed text.
-        If (Value Is Nothing) Or Value = "" Then
+        ' Nothing, a null or "" yields the default as a string. Any other value is trimmed text.
+        If (Value Is Nothing) OrElse IsDBNull(Value) OrElse Value.ToString = "" Then
             GetCellVal = CStr(DefValue)
         Else
             GetCellVal = Value.ToString.Trim

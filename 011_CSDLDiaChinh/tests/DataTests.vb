@@ -74,7 +74,9 @@ Public Class DataTests
         frm.objThuaDat_RS = GetGRecoset("SELECT * FROM RANH_THUA_Vg WHERE SO_THUA=3")
         OnDialog(Of frmThuocTinhTD)(Sub(f)
                                         f.DataGridView1.Rows(frmThuocTinhTD.TT_ROWS.TEN_CHU).Cells(frmThuocTinhTD.TT_COLS.USER_VAL).Value = "Cuong Moi"
-                                        f.btnOK.PerformClick()
+                                        ' A cell the user clears holds a null.
+                                        f.DataGridView1.Rows(frmThuocTinhTD.TT_ROWS.GHI_CHU).Cells(frmThuocTinhTD.TT_COLS.USER_VAL).Value = DBNull.Value
+                                        f.BeginInvoke(Sub() f.btnOK.PerformClick())
                                     End Sub)
         frm.ShowDialog()
         Assert.Equal("Cuong Moi", Cell("TEN_CHU", 3))
