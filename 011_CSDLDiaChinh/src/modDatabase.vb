@@ -193,11 +193,11 @@ Module modDatabase
         ' Kiem tra su ton tai cua file *.ABK
         SArr = Directory.GetFiles(DBPath, "*.ABK")
         ' UBound of an empty result is -1, so the loop is skipped. A file of the same name already
-        ' in BAK_UP makes File.Move throw, which ends the connect with -1.
+        ' in BAK_UP is kept, and the file in the database folder is left where it is.
         For I = 0 To UBound(SArr)
             S1 = SArr(I)
             S2 = Path.Combine(DBPath & "BAK_UP\", System.IO.Path.GetFileName(S1))
-            File.Move(S1, S2)
+            If Not File.Exists(S2) Then File.Move(S1, S2)
         Next
         'ADD HS_THUADAT_TAM & HS_THUADAT TABLE GCN_QUYET_DINH FIELD 19/02/2010
         Try
@@ -1046,7 +1046,7 @@ Module modDatabase
                 End If
                 ' The input is DD/MM/YYYY and is reordered to MM/DD/YYYY. A bad date, or input
                 ' without exactly three parts, gives Nothing.
-                Return CDate(SArr(1) & "/" & SArr(0) & "/" & SArr(2))    'MM/DD/YYYY
+                Return Date.Parse(SArr(1) & "/" & SArr(0) & "/" & SArr(2), System.Globalization.CultureInfo.InvariantCulture)    'MM/DD/YYYY
             Catch
                 Return Nothing
             End Try
@@ -1109,9 +1109,9 @@ Module modDatabase
 
         ' Doan 1:
         If (Bang = 0) And (ty = 0) And (tr = 0) And (n = 0) And (Dv = 0) Then
-            ' An integer part of zero skips straight to the decimal step.
+            ' An integer part of zero skips to the units step, which writes "phẩy".
             Rong = "không "
-            Dem = 5
+            Dem = 4
         Else
             Rong = ""
             Dem = 0
@@ -1165,9 +1165,9 @@ Module modDatabase
                     Rong = Rong + IIf(dvi <> 0, Trim(ArrChu(dvi)) & " " & TenDvi & " ", TenDvi & " ")
                 End If
             Else
-                ' An empty units group still writes "phẩy" when there is a fraction.
-                If (Dem = 4) And (SThapPhan > 0) Then
-                    Rong = Rong & Donvi
+                ' An empty units group still writes "phẩy".
+                If (Dem = 4) Then
+                    Rong = Rong & Donvi & " "
                 ElseIf ((Dem = 5) And (Tmp > 0)) Then
                     ' The fraction is read digit by digit, for example 25 reads "hai năm".
                     tram = Int(Tmp / 100)

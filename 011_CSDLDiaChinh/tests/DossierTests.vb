@@ -275,6 +275,9 @@ Public Class DossierTests
     Public Sub ScannedDossierLinksAndDateAreKept()
         Dim Folder = Open(Scanned)
         Page(Folder, "P1") : Page(Folder, "P2")
+        ' On a machine that writes dates day first.
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
         Using f As New frmQLHoSo_Scan
             f.Show()
             f.txtMaHS_Srch.Text = "a0"
@@ -298,6 +301,7 @@ Public Class DossierTests
             f.txtSoTo.Text = "x"
             f.btnTimToThua.PerformClick()
         End Using
+        Threading.Thread.CurrentThread.CurrentCulture = Culture
         Assert.Equal({"Đã cập nhật ngày lập hồ sơ cho bộ hồ sơ hiện tại", "Ngày tháng không hợp lệ", "Số tờ bản đồ, số thửa phải là số nguyên dương.",
                       "Nhập mã hồ sơ cần tìm.", "Số tờ bản đồ, số thửa không hợp lệ."}, Messages)
         Assert.Equal("4 7", Value("SELECT SO_TO & ' ' & SO_THUA FROM HS_MaHS_SCAN"))

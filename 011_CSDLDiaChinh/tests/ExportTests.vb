@@ -94,6 +94,8 @@ Public Class ExportTests
     <InlineData("1005,25", "Một ngàn không trăm lẻ năm phẩy hai năm mét vuông")>
     <InlineData("2341,5", "Hai ngàn ba trăm bốn mươi mốt phẩy năm mét vuông")>
     <InlineData("", "không mét vuông")>
+    <InlineData("1000,5", "Một ngàn phẩy năm mét vuông")>
+    <InlineData("0,5", "Không phẩy năm mét vuông")>
     Public Sub AreaIsReadInWords(ByVal Area As String, ByVal Words As String)
         Assert.Equal(Words, SoRaChu(Area))
     End Sub
