@@ -515,7 +515,7 @@ Module modGEO_Extract_DGN
         objDGN.DrawLine(Pxy(Xo + 10 * scale, Yo), Pxy(Xo + 10 * scale, endY), 0, 0, 0, level)
         ' This divider stops 5 below the top so the title cell spans both coordinate columns.
         objDGN.DrawLine(Pxy(Xo + 28 * scale, Yo), Pxy(Xo + 28 * scale, endY - (5 * scale)), 0, 0, 0, level)
-        objDGN.DrawLine(Pxy(Xo + 46 * scale, Yo), Pxy(Xo + 46 * scale, endY), 0, 0, 0, 15)
+        objDGN.DrawLine(Pxy(Xo + 46 * scale, Yo), Pxy(Xo + 46 * scale, endY), 0, 0, 0, level)
         objDGN.DrawLine(Pxy(Xo, endY - (10 * scale)), Pxy(Xo + 56 * scale, endY - (10 * scale)), 0, 0, 0, level)
         objDGN.DrawLine(Pxy(Xo + 10 * scale, endY - (5 * scale)), Pxy(Xo + 46 * scale, endY - (5 * scale)), 0, 0, 0, level)
 
