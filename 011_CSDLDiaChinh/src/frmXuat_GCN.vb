@@ -12,8 +12,11 @@ Public Class frmXuat_GCN
             Dim frm As New frmTrichLuc_HSTD
             ' Both modes export only rows not yet exported, so continuing resumes an unfinished
             ' batch.
-            frm.Export_GCN("DA_XUAT=FALSE")
-            frm.Dispose()
+            Try
+                frm.Export_GCN("DA_XUAT=FALSE")
+            Finally
+                frm.Dispose()
+            End Try
         Catch ex As Exception
             ExceptionHandler(ex, True)
             MsgBox("Có lỗi khi trích lục GCN sang file DGN." & vbCrLf & _
