@@ -97,8 +97,8 @@ Partial Public Class frmHoSoTD
     End Function
     ''' <summary>
     ''' Checks a day/month/year string and, only when valid, rewrites Data through ByRef. The parts
-    ''' go to IsDate in month/day/year order. At least two slashes are required. Data is trimmed
-    ''' even when the check fails.
+    ''' are read as an invariant month/day/year date. At least two slashes are required. Data is
+    ''' trimmed even when the check fails.
     ''' </summary>
     Private Function Sua_NgayThang(ByRef Data As String) As Boolean
         Dim strParts() As String
@@ -108,7 +108,7 @@ Partial Public Class frmHoSoTD
         Dim iThang As Integer = Data.IndexOf("/"c, iNgay + 1)
         If iNgay < 0 Or iThang < 0 Then Return False
         strParts = Data.Split("/"c)
-        bIsDate = IsDate(strParts(1) & "/" & strParts(0) & "/" & strParts(2))
+        bIsDate = Date.TryParse(strParts(1) & "/" & strParts(0) & "/" & strParts(2), System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, Nothing)
         If bIsDate Then
             ' Pads the day and month and widens a two-digit year: "5/3/07" becomes "05/03/2007",
             ' and "5/3/62" becomes "05/03/1962".
