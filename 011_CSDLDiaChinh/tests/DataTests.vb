@@ -1,7 +1,7 @@
 Imports PBasic
 
 ''' <summary>
-''' The GeoMedia data side: connecting and the coordinate system, Build Database (J31), the attribute save (J16) with
+''' The GeoMedia data side: connecting and the coordinate system, Build Database, the attribute save with
 ''' the neighbours' owner names, and the spatial rules and storage they rest on.
 ''' </summary>
 Public Class DataTests

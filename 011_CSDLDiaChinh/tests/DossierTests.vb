@@ -62,7 +62,7 @@ Public Class DossierTests
         f.cmbNguonGoc01.SelectedIndex = 0
     End Sub
 
-#Region "J20 Hồ sơ KKĐK"
+#Region "Hồ sơ KKĐK"
     <Fact>
     Public Sub NewOfficialDossierIsSavedAndShownAgain()
         Open(Parcel)
@@ -212,7 +212,7 @@ Public Class DossierTests
     End Sub
 #End Region
 
-#Region "J21 In đơn"
+#Region "In đơn"
     <Fact>
     Public Sub PrintedFormsHoldTheDossierValues()
         Dim Folder = Open(Parcel)
@@ -240,7 +240,7 @@ Public Class DossierTests
     End Sub
 #End Region
 
-#Region "J24 Hồ sơ quét"
+#Region "Hồ sơ quét"
     Private Shared Sub Page(ByVal Folder As String, ByVal Name As String)
         Directory.CreateDirectory(Path.Combine(Folder, "HS_SCAN", "MA01"))
         Using b As New Bitmap(40, 60), s = File.Create(Path.Combine(Folder, "HS_SCAN", "MA01", Name & ".jpg"))
@@ -309,7 +309,7 @@ Public Class DossierTests
     End Sub
 #End Region
 
-#Region "J25 Quét hồ sơ mới"
+#Region "Quét hồ sơ mới"
     ' Creates dossier Code through "Tạo Hồ sơ", entering parcel 12(3) in frmScan_DSThua.
     Private Shared Sub NewScanDossier(ByVal f As frmScan_HoSo, ByVal Code As String)
         OnDialog(Of frmScan_DSThua)(Sub(d)

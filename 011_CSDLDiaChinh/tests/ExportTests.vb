@@ -1,7 +1,7 @@
 Imports PBasic
 
 ''' <summary>
-''' The certificates (J28) and the parcel plan extract (J29) as design files, the map export (J30),
+''' The certificates and the parcel plan extract as design files, the map export,
 ''' and the rules they rest on: the area in words, the filling of a sheet's fields, the extract settings, vertex labels.
 ''' </summary>
 Public Class ExportTests
