@@ -1,4 +1,0 @@
-Partial Class frmHoSoTD
-    Inherits System.Windows.Forms.Form
-
-End Class
