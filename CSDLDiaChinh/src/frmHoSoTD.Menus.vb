@@ -101,7 +101,7 @@ Partial Class frmHoSoTD
     End Sub
 
     Private Sub mnuQLHS_Scan_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuQLHS_Scan.Click
-        ' frmHSQuet is Nothing until the viewer is first opened.
+        ' A closed viewer is disposed, so a new instance is needed to show it again.
         If frmHSQuet Is Nothing OrElse frmHSQuet.IsDisposed Then frmHSQuet = New frmQLHoSo_Scan
         If frmHSQuet.Visible Then
             frmHSQuet.SearchMode = True
