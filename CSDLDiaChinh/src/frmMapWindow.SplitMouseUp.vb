@@ -53,6 +53,9 @@ Partial Public Class frmMapWindow
                         ' outSnapVertexID are only used below when IsSnapped is True.
                         IsSnapped = GetSnapedPoint(MapviewDispatch, TempPoint, OUT_TDGoc_Geo, _
                                                 1023, outSnapClassID, outSnapGeometry, outSnapVertexID)
+                        ' A boundary is replaced by its exterior ring so the vertex indexes below are
+                        ' read from that ring's points.
+                        If IsSnapped AndAlso outSnapGeometry.Type = "BoundaryGeometry" Then outSnapGeometry = outSnapGeometry.Exterior
                         Select Case SplitType
                             Case 0
                                 'Neu chia thua chi khong luu du lieu thi khong chia
@@ -91,9 +94,6 @@ Partial Public Class frmMapWindow
                                             ' edge along y = 3 gives x² + 9 = 25, points (-4,3)
                                             ' and (4,3); a click at (3,3) picks (4,3). With no
                                             ' intersection the click does nothing.
-                                            If outSnapGeometry.Type = "BoundaryGeometry" Then
-                                                outSnapGeometry = outSnapGeometry.Exterior
-                                            End If
                                             IntersCount = FindLineCircleIntersections(objOrigin01.Origin, Radius01, outSnapGeometry.Points(outSnapVertexID), outSnapGeometry.Points(outSnapVertexID + 1), point1, point2)
                                             If IntersCount > 0 Then
                                                 If IntersCount = 1 Then
@@ -180,9 +180,6 @@ Partial Public Class frmMapWindow
                                             ' The snapped edge runs from vertex outSnapVertexID to
                                             ' the next vertex and becomes the first reference
                                             ' edge.
-                                            If outSnapGeometry.Type = "BoundaryGeometry" Then
-                                                outSnapGeometry = outSnapGeometry.Exterior
-                                            End If
                                             objLine01.Start.X = outSnapGeometry.Points(outSnapVertexID).X
                                             objLine01.Start.Y = outSnapGeometry.Points(outSnapVertexID).Y
                                             objLine01.Start.Z = outSnapGeometry.Points(outSnapVertexID).Z
@@ -197,9 +194,6 @@ Partial Public Class frmMapWindow
                                         End If
                                     Case 3
                                         If IsSnapped Then
-                                            If outSnapGeometry.Type = "BoundaryGeometry" Then
-                                                outSnapGeometry = outSnapGeometry.Exterior
-                                            End If
                                             objLine02.Start.X = outSnapGeometry.Points(outSnapVertexID).X
                                             objLine02.Start.Y = outSnapGeometry.Points(outSnapVertexID).Y
                                             objLine02.Start.Z = outSnapGeometry.Points(outSnapVertexID).Z
@@ -243,11 +237,6 @@ Partial Public Class frmMapWindow
                                     Case 4
                                         If IsSnapped Then
 
-                                            ' A boundary is replaced by its exterior ring so the
-                                            ' vertex index below is read from that ring's points.
-                                            If outSnapGeometry.Type = "BoundaryGeometry" Then
-                                                outSnapGeometry = outSnapGeometry.Exterior
-                                            End If
                                             ' With Option Compare Text this test ignores case, so
                                             ' any type name starting with "poly" in any case is
                                             ' taken as an edge source.
