@@ -416,12 +416,7 @@ Partial Public Class frmHoSoTD
             Return True
         Catch ex As Exception
             MsgBox("Đã có lỗi khi lưu dữ liệu!" & vbNewLine & "Có thể do dữ liệu sai kiểu, dữ liệu quá dài." & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Không Cập Nhật Được")
-            If DbRS IsNot Nothing Then
-                Try
-                    DbRS.Close()
-                Catch
-                End Try
-            End If
+            If DbRS IsNot Nothing Then DbRS.Close()
             Return False
         End Try
     End Function
