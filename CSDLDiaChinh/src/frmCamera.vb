@@ -87,22 +87,24 @@ Partial Public Class frmCamera
             ' Frames arriving with no pending file name are dropped, including the first frame
             ' requested by the constructor.
             If NextImage_FileName = "" Then Exit Sub
-            Dim NewBMP As New System.Drawing.Bitmap(ImageSize.Width, ImageSize.Height)
-            Dim DrawArea As System.Drawing.Graphics = _
-              System.Drawing.Graphics.FromImage(NewBMP)
-            With DrawArea
-                .SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighQuality
-                .InterpolationMode = Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
-                .PixelOffsetMode = Drawing.Drawing2D.PixelOffsetMode.HighQuality
-                .DrawImage(Frame, _
-                              New Rectangle(0, 0, ImageSize.Width, ImageSize.Height))
-            End With
-            'Xoay file ảnh
-            NewBMP.RotateFlip(CType(KieuXoay, System.Drawing.RotateFlipType))
+            Using NewBMP As New System.Drawing.Bitmap(ImageSize.Width, ImageSize.Height)
+                Using DrawArea As System.Drawing.Graphics = _
+                  System.Drawing.Graphics.FromImage(NewBMP)
+                    With DrawArea
+                        .SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighQuality
+                        .InterpolationMode = Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
+                        .PixelOffsetMode = Drawing.Drawing2D.PixelOffsetMode.HighQuality
+                        .DrawImage(Frame, _
+                                      New Rectangle(0, 0, ImageSize.Width, ImageSize.Height))
+                    End With
+                End Using
+                'Xoay file ảnh
+                NewBMP.RotateFlip(CType(KieuXoay, System.Drawing.RotateFlipType))
 
-            ' Through a stream: Mono's GDI+ takes the path as given (no MONO_IOMAP).
-            Using ImageStream As New IO.FileStream(NextImage_FileName, IO.FileMode.Create)
-                NewBMP.Save(ImageStream, System.Drawing.Imaging.ImageFormat.Jpeg)
+                ' Through a stream: Mono's GDI+ takes the path as given (no MONO_IOMAP).
+                Using ImageStream As New IO.FileStream(NextImage_FileName, IO.FileMode.Create)
+                    NewBMP.Save(ImageStream, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
             End Using
             lblThongBao.Visible = False
             RaiseEvent CaptureEnd(Me, NextImage_FileName)
