@@ -282,7 +282,7 @@ Partial Public Class clsDGN_File
         DrawEllipse.Redraw()
     End Function
 
-    Public Overloads Function DrawEllipse(ByVal TemplateEle As Object, ByVal Origin As MicroStationDGN.Point3d, ByVal PrimaryRadius As Double, ByVal SecondaryRadius As Double, ByVal Rotation As Double, ByVal FillMode As MicroStationDGN.MsdFillMode) As MicroStationDGN.ShapeElement
+    Public Overloads Function DrawEllipse(ByVal TemplateEle As Object, ByVal Origin As MicroStationDGN.Point3d, ByVal PrimaryRadius As Double, ByVal SecondaryRadius As Double, ByVal Rotation As Double, ByVal FillMode As MicroStationDGN.MsdFillMode) As MicroStationDGN.EllipseElement
         DrawEllipse = objMSApp.CreateEllipseElement2(TemplateEle, Origin, PrimaryRadius, SecondaryRadius, objMSApp.Matrix3dFromAxisAndRotationAngle(2, Rotation / 180 * Math.PI), FillMode)
 
         Call objMSApp.ActiveModelReference.AddElement(DrawEllipse)
