@@ -380,6 +380,7 @@ Module modGEO_Extract_DGN
         Dim TextNhan As String
         ThuaArea = GeometryArea(objPoly)
         polyCen = getCentroid(objPoly)
+        If polyCen Is Nothing Then polyCen = objPoly.Points.Item(1)
         ' The area has one decimal with a comma separator; 152.26 gives "(152,3)".
         TextNhan = "(" & ThuaArea.ToString("0.0").Replace("."c, ","c) & ")"
         objDGN.PlaceText(TextNhan, Pxy(polyCen.X, polyCen.Y), 0, 0, level, 0, "#160", _

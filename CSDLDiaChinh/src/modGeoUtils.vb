@@ -805,7 +805,7 @@ Module modGeoUtils
   End Function
   ''' <summary>
   ''' Copies the points into a temporary polygon so the geometry overload can be used; only X and Y
-  ''' of the centroid are returned.
+  ''' of the centroid are returned. Points that form no face give their first point.
   ''' </summary>
   Public Sub getCentroid(ByRef objPoly As PBasic.Points, ByRef Xcen As Double, ByRef Ycen As Double)
     Dim i As Integer
@@ -815,6 +815,7 @@ Module modGeoUtils
     Next
     Dim CentroidPoint As PBasic.point
     CentroidPoint = getCentroid(TmpPoly, False)
+    If CentroidPoint Is Nothing Then CentroidPoint = objPoly.Item(1)
     Xcen = CentroidPoint.X
     Ycen = CentroidPoint.Y
   End Sub

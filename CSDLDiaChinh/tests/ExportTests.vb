@@ -153,12 +153,16 @@ Public Class ExportTests
         Next
         Dim Table(0) As BangToaDo
         Dat_NhanDinh(DGN, Ps, New Boolean(5) {}, 3, Table, 1)
+        ' A name or a zone's area on points that form no face stands at their first point.
+        Dat_TenChu(Box(3, 4, 9, 4).Points, "An", 1, DGN)
+        Ve_NhanDTLG(Get_InMemRecordset(Box(3, 4, 9, 4)), "Geometry", 1, DGN)
         DGN.CloseFile(True)
         Assert.Equal({"3 0 10", "4 12 8", "5 10 0", "6 0 0", "3 0 10"}, Table.Skip(1).Select(Function(r) r.No & " " & r.X & " " & r.Y))
         Assert.Equal({Math.Sqrt(148), Math.Sqrt(68), 10, 10, -1}, Table.Skip(1).Select(Function(r) r.Len))
         ' Each number stands outside the parcel, KC_NodeLable from its vertex.
         Dim Labels = Elements(DGNFile, "Text", 11)
         Assert.Equal(4, Labels.Length)
+        Assert.Equal({"points=3,4,0", "points=3,4,0"}, Elements(DGNFile, "Text", 13).Concat(Elements(DGNFile, "Text", 50)).Select(Function(l) l.Split(vbTab)(5)))
         For Each L In Labels
             Dim XY = L.Split(vbTab)(5).Substring(7).Split(","c).Select(Function(c) CDbl(c)).ToArray()
             Dim V = Table.First(Function(r) r.No = L.Substring(L.IndexOf("text=") + 5))
